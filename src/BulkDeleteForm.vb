@@ -20,7 +20,7 @@ Public Class BulkDeleteForm
         End If
         Try
             strICAOType = UCase(ICAOBox.Text)
-            Dim msg As Object = MsgBox("This DELETE operation MUST NOT be run whilst BaseStation is running. Please take a backup first as there is no UNDO function for this function. Are you sure you want to DELETE ALL DALTETEC Aircraft data and Flights for ICAO Type " & strICAOType & "?", style:=MsgBoxStyle.YesNo, Title:="DALTETEC DB ICAO Type Delete")
+            Dim msg As Object = MsgBox("This DELETE operation MUST NOT be run whilst BaseStation is running. Please take a backup first as there is no UNDO function for this function. Are you sure you want to DELETE ALL DALTETEC Aircraft data and Flights for ICAO Type " & strICAOType & "?", Buttons:=MsgBoxStyle.YesNo, Title:="DALTETEC DB ICAO Type Delete")
             If (msg = vbYes) Then
                 ' Only an empty box is rejected, and only after the user has confirmed.
                 If ICAOBox.Text <> "" Then

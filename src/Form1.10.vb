@@ -346,12 +346,12 @@ Partial Public Class Form1
     ''' </summary>
     Public Function UnicodeConvert(ByVal InString) As Object
         ' Function to handle unicode charaters on some XML files
-        Dim asciiEncoding As Text.Encoding = Text.Encoding.ASCII
-        Dim unicdEncoding As Text.Encoding = Text.Encoding.Unicode
+        Dim asciiEncoding As System.Text.Encoding = System.Text.Encoding.ASCII
+        Dim unicdEncoding As System.Text.Encoding = System.Text.Encoding.Unicode
 
         ' Convert Unicode strings to ASCII First
         Dim unicodeByte As Byte() = unicdEncoding.GetBytes(InString)
-        Dim asciiByte As Byte() = Text.Encoding.Convert(unicdEncoding, _
+        Dim asciiByte As Byte() = System.Text.Encoding.Convert(unicdEncoding, _
                                                         asciiEncoding, unicodeByte)
 
         ' Convert bytes to chars

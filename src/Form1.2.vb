@@ -4,7 +4,7 @@ Partial Public Class Form1
     Public WithEvents sqliteDeleteCommand1 As System.Data.SQLite.SQLiteCommand
     Public WithEvents sqliteSelectCommand1 As System.Data.SQLite.SQLiteCommand
 
-    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sBuff As String = ""
         Dim nLStatus As Integer = 0
         Dim nLCode As Integer = 0
@@ -55,13 +55,13 @@ Partial Public Class Form1
             nAltDiff = CType(ReadIni("GAS", "Functions", "AltDiff"), Integer)
             ' With LogName "Field", the menu items read "Generate Field Log" and "Generate Field
             ' Arrivals Log".
-            ZalritecLogToolStripMenuItem.Text = "Generate " & strLocalName & " Log"
-            ZalritecLogToolStripMenuItem.Visible = True
+            GatwickLogToolStripMenuItem.Text = "Generate " & strLocalName & " Log"
+            GatwickLogToolStripMenuItem.Visible = True
             GenerateLocalArrivalsLogToolStripMenuItem.Text = "Generate " & strLocalName & " Arrivals Log"
             GenerateLocalArrivalsLogToolStripMenuItem.Visible = True
         Else
             'Do not implement Local Log Function
-            ZalritecLogToolStripMenuItem.Visible = False
+            GatwickLogToolStripMenuItem.Visible = False
             GenerateLocalArrivalsLogToolStripMenuItem.Visible = False
         End If
 
