@@ -1,0 +1,89 @@
+Imports System.Data.SQLite
+Imports PeltaRix
+
+''' <summary>
+''' Sets up what the program needs as the start command does (GAS.ini beside the program, a
+''' database folder made from stubs/), opens the program's own main window through its default
+''' instance, and answers the message boxes that a job shows.
+''' </summary>
+Friend Module TestSupport
+
+    Friend ReadOnly DbFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "peltarix-tests") & "/"
+
+    Friend Function RepoRoot() As String
+        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.Directory.Exists(IO.Path.Combine(folder, "stubs"))
+            folder = IO.Path.GetDirectoryName(folder.TrimEnd("/"c))
+        Loop
+        Return folder
+    End Function
+
+    ''' <summary>A new empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown.</summary>
+    Friend Function Prepare() As Form1
+        IO.Directory.CreateDirectory(DbFolder)
+        IO.File.Delete(DbFolder & "BaseStation.sqb")
+        Using conn As New SQLiteConnection("data source=" & DbFolder & "BaseStation.sqb")
+            conn.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(IO.Path.Combine(RepoRoot(), "stubs/BaseStation.sql")), conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        IO.File.Copy(IO.Path.Combine(RepoRoot(), "stubs/BaseStation.ini"), DbFolder & "BaseStation.ini", True)
+        IO.File.Copy(IO.Path.Combine(RepoRoot(), "src/GAS.ini"), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GAS.ini"), True)
+        WriteIni("Paths", "DataBase", DbFolder)
+        Dim main As Form1 = PeltaRix.My.MyProject.Forms.Form1
+        If Not main.Visible Then main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>Runs SQL with @p0, @p1 ... parameters on the test database and returns the rows.</summary>
+    Friend Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim table As New DataTable
+        Using conn As New SQLiteConnection("data source=" & DbFolder & "BaseStation.sqb")
+            conn.Open()
+            Using cmd As New SQLiteCommand(sql, conn)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                table.Load(cmd.ExecuteReader())
+            End Using
+        End Using
+        Return table
+    End Function
+
+    ''' <summary>
+    ''' Answers the next message boxes, in order, by clicking the button with each caption given;
+    ''' returns the title and message of each box answered.
+    ''' </summary>
+    Friend Function Answer(ByVal ParamArray captions() As String) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If f.GetType().Name.Contains("MessageBox") AndAlso seen.Count < captions.Length Then
+                        seen.Add(f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                        For Each b As Button In FindButtons(f)
+                            If b.Text.Replace("&", "") = captions(seen.Count - 1) Then b.PerformClick()
+                        Next
+                        If seen.Count = captions.Length Then timer.Stop()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Return seen
+    End Function
+
+    Private Function FindButtons(ByVal parent As Control) As List(Of Button)
+        Dim found As New List(Of Button)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button Then found.Add(CType(c, Button))
+            found.AddRange(FindButtons(c))
+        Next
+        Return found
+    End Function
+
+
+End Module
