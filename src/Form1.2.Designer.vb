@@ -1410,7 +1410,7 @@ Partial Class Form1
         'UserBool1Box
         '
         Me.UserBool1Box.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.UserBool1Box.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AircraftBindingSource, "UserBool1", True))
+        Me.UserBool1Box.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.AircraftBindingSource, "UserBool1", True))
         Me.UserBool1Box.Location = New System.Drawing.Point(320, 265)
         Me.UserBool1Box.Name = "UserBool1Box"
         Me.UserBool1Box.Size = New System.Drawing.Size(97, 17)
@@ -1462,7 +1462,7 @@ Partial Class Form1
         'UserBool3Box
         '
         Me.UserBool3Box.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.UserBool3Box.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AircraftBindingSource, "UserBool3", True))
+        Me.UserBool3Box.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.AircraftBindingSource, "UserBool3", True))
         Me.UserBool3Box.Location = New System.Drawing.Point(320, 317)
         Me.UserBool3Box.Name = "UserBool3Box"
         Me.UserBool3Box.Size = New System.Drawing.Size(97, 17)
@@ -1475,7 +1475,7 @@ Partial Class Form1
         'UserBool2Box
         '
         Me.UserBool2Box.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.UserBool2Box.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AircraftBindingSource, "UserBool2", True))
+        Me.UserBool2Box.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.AircraftBindingSource, "UserBool2", True))
         Me.UserBool2Box.Location = New System.Drawing.Point(320, 291)
         Me.UserBool2Box.Name = "UserBool2Box"
         Me.UserBool2Box.Size = New System.Drawing.Size(97, 17)
@@ -1568,7 +1568,7 @@ Partial Class Form1
         'InterestedBox
         '
         Me.InterestedBox.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.InterestedBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AircraftBindingSource, "Interested", True))
+        Me.InterestedBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.AircraftBindingSource, "Interested", True))
         Me.InterestedBox.Location = New System.Drawing.Point(458, 214)
         Me.InterestedBox.Name = "InterestedBox"
         Me.InterestedBox.Size = New System.Drawing.Size(97, 17)

@@ -45,15 +45,15 @@ Partial Public Class Form1
         Try
             ' Checked before the confirmation prompt, so the user is never asked to confirm values
             ' that would be rejected.
-            If Not IsNumeric(UserInt1Box.Text) Then
+            If UserInt1Box.Text <> "" And Not IsNumeric(UserInt1Box.Text) Then
                 MsgLabel.Text = "UserInt1 field must be numeric - Please Re-enter"
                 Exit Sub
             End If
-            If Not IsNumeric(UserInt2Box.Text) Then
+            If UserInt2Box.Text <> "" And Not IsNumeric(UserInt2Box.Text) Then
                 MsgLabel.Text = "UserInt2 field must be numeric - Please Re-enter"
                 Exit Sub
             End If
-            If Not IsNumeric(UserInt3Box.Text) Then
+            If UserInt3Box.Text <> "" And Not IsNumeric(UserInt3Box.Text) Then
                 MsgLabel.Text = "UserInt3 field must be numeric - Please Re-enter"
                 Exit Sub
             End If

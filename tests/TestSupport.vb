@@ -54,13 +54,16 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Answers the next message boxes, in order, by clicking the button with each caption given;
-    ''' returns the title and message of each box answered.
+    ''' returns the title and message of each box answered. Gives up after five seconds.
     ''' </summary>
     Friend Function Answer(ByVal ParamArray captions() As String) As List(Of String)
         Dim seen As New List(Of String)
         Dim timer As New Timer With {.Interval = 100}
+        Dim ticks As Integer = 0
         AddHandler timer.Tick,
             Sub()
+                ticks = ticks + 1
+                If ticks > 50 Then timer.Stop()
                 For Each f As Form In Application.OpenForms
                     If f.GetType().Name.Contains("MessageBox") AndAlso seen.Count < captions.Length Then
                         seen.Add(f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
