@@ -30,12 +30,35 @@ Friend Module TestSupport
         End Using
         IO.File.Copy(IO.Path.Combine(RepoRoot(), "stubs/BaseStation.ini"), DbFolder & "BaseStation.ini", True)
         IO.File.Copy(IO.Path.Combine(RepoRoot(), "src/GAS.ini"), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GAS.ini"), True)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BaseStation.exe"), DbFolder & "BaseStation.exe", True)
         WriteIni("Paths", "DataBase", DbFolder)
+        StartWebStandIn()
         Dim main As Form1 = PeltaRix.My.MyProject.Forms.Form1
         If Not main.Visible Then main.Show()
+        main.TabControl1.SelectedTab = main.TabPage1
         Application.DoEvents()
         Return main
     End Function
+
+    Private WebStandIn As Process
+
+    ''' <summary>Starts the web stand-in once, on the port of http_proxy, as the start command does.</summary>
+    Private Sub StartWebStandIn()
+        If WebStandIn IsNot Nothing Then Exit Sub
+        Dim port As String = New Uri(Environment.GetEnvironmentVariable("http_proxy")).Port.ToString()
+        WebStandIn = Process.Start(New ProcessStartInfo("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebStandIn.exe") & " " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        WebStandIn.BeginOutputReadLine()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() WebStandIn.Kill()
+        For i As Integer = 1 To 100
+            Try
+                Using probe As New Net.Sockets.TcpClient("127.0.0.1", CInt(port))
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
 
     ''' <summary>Runs SQL with @p0, @p1 ... parameters on the test database and returns the rows.</summary>
     Friend Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable

@@ -1,0 +1,106 @@
+Imports PeltaRix
+
+Public Class LookupTests
+
+    Private Function PrepareAircraft(ByVal ParamArray codes() As String) As Form1
+        Dim main As Form1 = Prepare()
+        For Each code As String In codes
+            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
+                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, 0, 0, 0, 0, 0, 0)", code)
+        Next
+        main.ClearFields()
+        Return main
+    End Function
+
+    ''' <summary>Sets a column of the rows of the codes given.</summary>
+    Private Sub SetColumn(ByVal column As String, ByVal value As String, ByVal ParamArray codes() As String)
+        For Each code As String In codes
+            Query("UPDATE Aircraft SET " & column & " = @p0 WHERE ModeS = @p1", value, code)
+        Next
+    End Sub
+
+    Private Function Row(ByVal code As String) As DataRow
+        Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
+        Return If(rows.Rows.Count = 0, Nothing, rows.Rows(0))
+    End Function
+
+    <Fact>
+    Public Sub GASLoadWritesTheSitesDetailsWithAutoUpdateYes()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        main.AutoButton.Checked = True
+
+        main.CodeBox.Text = "4ca123"
+        main.GASLoadButton.PerformClick()
+        Assert.Equal("Details from the Gatwick Aviation Society Website successfully entered on the DALTETEC DB", main.MsgLabel.Text)
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
+        Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
+        Assert.Equal("RYR", Row("4CA123")("OperatorFlagCode"))
+        Assert.Equal("Ireland", Row("4CA123")("ModeSCountry"))
+
+        main.CodeBox.Text = "400A01"
+        main.GASLoadButton.PerformClick()
+        Assert.Equal("G-ABCD", Row("400A01")("Registration"))
+        Assert.Equal("Airbus A320-214", Row("400A01")("Type"))
+
+        main.CodeBox.Text = "4CA999"
+        main.GASLoadButton.PerformClick()
+        Assert.Equal("Details for code 4CA999 cannot be found on the GAS DB", main.MsgLabel.Text)
+        Assert.Null(Row("4CA999"))
+    End Sub
+
+    <Fact>
+    Public Sub PopulateFillsOnlyTheEmptyFieldsOfTheRange()
+        Dim main As Form1 = PrepareAircraft("4CA120", "4CA123", "4CA124", "400A01")
+        SetColumn("Registration", "EI-OLD", "4CA123")
+        main.TabControl1.SelectedTab = main.TabPage2
+        main.StartCodeBox.Text = "4CA120"
+        main.EndCodeBox.Text = "4ca124"
+        Dim asked As List(Of String) = Answer("Yes")
+
+        main.PopulateButton.PerformClick()
+
+        Assert.Contains("Populate entries in your DALTETEC Database between codes 4CA120 and 4CA124", asked(0))
+        Assert.Equal("Records processed 3", main.MsgLabel.Text)
+        Assert.Equal("EI-OLD", Row("4CA123")("Registration"))
+        Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
+        Assert.Equal("EI-ABD", Row("4CA124")("Registration"))
+        Assert.True(IsDBNull(Row("4CA120")("Registration")))
+        Assert.True(IsDBNull(Row("400A01")("Registration")))
+    End Sub
+
+    <Fact>
+    Public Sub RePopulateOverwritesTheFieldsOfTheRange()
+        Dim main As Form1 = PrepareAircraft("4CA123", "4CA124", "400A01")
+        SetColumn("Registration", "EI-OLD", "4CA123", "400A01")
+        main.TabControl1.SelectedTab = main.TabPage4
+        main.RPStartCodeBox.Text = "4CA123"
+        main.RPEndCodeBox.Text = "4CA124"
+        Answer("Yes")
+
+        main.RePopulateButton.PerformClick()
+
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
+        Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
+        Assert.Equal("EI-ABD", Row("4CA124")("Registration"))
+        Assert.Equal("EI-OLD", Row("400A01")("Registration"))
+    End Sub
+
+    <Fact>
+    Public Sub PopulateFlagReplacesTheOperatorFlagCodeOfTheRange()
+        Dim main As Form1 = PrepareAircraft("4CA120", "4CA123", "4CA124", "400A01")
+        SetColumn("OperatorFlagCode", "XXX", "4CA120", "4CA123", "400A01")
+        main.TabControl1.SelectedTab = main.TabPage5
+        main.FPStartCodeBox.Text = "4CA120"
+        main.FPEndCodeBox.Text = "4CA124"
+        Answer("Yes")
+
+        main.FlagPopulateButton.PerformClick()
+
+        Assert.Equal("RYR", Row("4CA123")("OperatorFlagCode"))
+        Assert.Equal("RYR", Row("4CA124")("OperatorFlagCode"))
+        Assert.Equal("XXX", Row("4CA120")("OperatorFlagCode"))
+        Assert.Equal("XXX", Row("400A01")("OperatorFlagCode"))
+        Assert.True(IsDBNull(Row("4CA123")("Registration")))
+    End Sub
+
+End Class
