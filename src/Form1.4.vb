@@ -113,8 +113,9 @@ Partial Public Class Form1
                                 ' one. A run of 102 such lines makes z reach 101 and stops the
                                 ' load with result 99. Any gap resets z to 0. nCode starts at 0,
                                 ' so a first code of 1 also counts.
+                                ValidateCode(strCode, "")
                                 x = nCode
-                                nCode = HexToDec(strCode)
+                                If nCodeError = False Then nCode = HexToDec(strCode)
                                 If x + 1 = nCode Then
                                     z = z + 1
                                     If z > 100 Then
@@ -124,7 +125,6 @@ Partial Public Class Form1
                                 Else
                                     z = 0
                                 End If
-                                ValidateCode(strCode, "")
                                 If nCodeError = False Then
                                     strRegistration = FileLine.Substring(7, FileLine.Length - 7)
                                     nEncOperator = strRegistration

@@ -103,4 +103,38 @@ Public Class LookupTests
         Assert.True(IsDBNull(Row("4CA123")("Registration")))
     End Sub
 
+    <Fact>
+    Public Sub AutoPopulateAlertsNotSeenAircraftAndFillsUnknownOnesUntilStopped()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        Query("INSERT INTO Sessions (LocationID, StartTime) VALUES (1, '2026-12-01 08:00:00')")
+        Query("INSERT INTO Flights (SessionID, AircraftID, StartTime, Callsign) VALUES (1, 1, '2026-12-01 09:00:00', 'RYR1AB')")
+        nSleepPeriod = 50
+        main.TabControl1.SelectedTab = main.TabPage3
+        Answer("Yes")
+        WhenTrue(Function() main.PopulatedBox.Text.Contains("4CA123"), Sub() main.StopButton.PerformClick())
+
+        main.StartButton.PerformClick()
+
+        Assert.Contains("4CA123", main.AlertBox.Text)
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
+        Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
+        Assert.Equal("Records processed 1", main.MsgLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BSILoadWithGASLookupAddsAndUpdatesEachCodeOfTheFile()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        Dim file As String = DbFolder & "bsi.txt"
+        IO.File.WriteAllLines(file, {"4CA123 EI-XXX", "400A01|G-ABCD", "4CA999,EI-NEW", "4CA12X EI-BAD"})
+        Answer("file:" & file, "Yes")
+
+        main.BSILoadWithGASLookupToolStripMenuItem.PerformClick()
+
+        Assert.Equal("Number of BSI Records successfully processed - 4", main.MsgLabel.Text)
+        Assert.Equal("Number of Database Records - Added 2 Updated 1 Invalid Codes 1", main.Msg2Label.Text)
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
+        Assert.Equal("Airbus A320-214", Row("400A01")("Type"))
+        Assert.Equal("EI-NEW", Row("4CA999")("Registration"))
+    End Sub
+
 End Class

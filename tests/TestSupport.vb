@@ -76,31 +76,57 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Answers the next message boxes, in order, by clicking the button with each caption given;
-    ''' returns the title and message of each box answered. Gives up after five seconds.
+    ''' Answers the next message boxes and file dialogs, in order: a message box by clicking the
+    ''' button with the caption given, a file dialog by typing the path given after "file:" and
+    ''' clicking Open or Save. Returns the title and message of each box answered. Gives up after
+    ''' ten seconds.
     ''' </summary>
-    Friend Function Answer(ByVal ParamArray captions() As String) As List(Of String)
+    Friend Function Answer(ByVal ParamArray answers() As String) As List(Of String)
         Dim seen As New List(Of String)
         Dim timer As New Timer With {.Interval = 100}
         Dim ticks As Integer = 0
         AddHandler timer.Tick,
             Sub()
                 ticks = ticks + 1
-                If ticks > 50 Then timer.Stop()
+                If ticks > 100 Or seen.Count = answers.Length Then timer.Stop() : Exit Sub
                 For Each f As Form In Application.OpenForms
-                    If f.GetType().Name.Contains("MessageBox") AndAlso seen.Count < captions.Length Then
+                    Dim reply As String = answers(seen.Count)
+                    If f.GetType().Name.Contains("MessageBox") Then
                         seen.Add(f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                        For Each b As Button In FindButtons(f)
-                            If b.Text.Replace("&", "") = captions(seen.Count - 1) Then b.PerformClick()
+                    ElseIf f.GetType().Name = "DialogForm" AndAlso reply.StartsWith("file:") Then
+                        seen.Add(f.Text)
+                        For Each box As Control In f.Controls
+                            If TypeOf box Is ComboBox AndAlso CType(box, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then box.Text = reply.Substring(5)
                         Next
-                        If seen.Count = captions.Length Then timer.Stop()
-                        Exit For
+                        reply = "Open|Save"
+                    Else
+                        Continue For
                     End If
+                    For Each b As Button In FindButtons(f)
+                        If reply.Split("|"c).Contains(b.Text.Replace("&", "")) Then b.PerformClick()
+                    Next
+                    Exit For
                 Next
             End Sub
         timer.Start()
         Return seen
     End Function
+
+    ''' <summary>Runs an action once a condition holds, as a user who watches the screen would.</summary>
+    Friend Sub WhenTrue(ByVal condition As Func(Of Boolean), ByVal action As Action)
+        Dim timer As New Timer With {.Interval = 50}
+        Dim ticks As Integer = 0
+        AddHandler timer.Tick,
+            Sub()
+                ticks = ticks + 1
+                If ticks > 200 Then timer.Stop()
+                If condition() Then
+                    timer.Stop()
+                    action()
+                End If
+            End Sub
+        timer.Start()
+    End Sub
 
     Private Function FindButtons(ByVal parent As Control) As List(Of Button)
         Dim found As New List(Of Button)
