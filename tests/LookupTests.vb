@@ -111,7 +111,7 @@ Public Class LookupTests
         nSleepPeriod = 50
         main.TabControl1.SelectedTab = main.TabPage3
         Answer("Yes")
-        WhenTrue(Function() main.PopulatedBox.Text.Contains("4CA123"), Sub() main.StopButton.PerformClick())
+        WhenShown(main.PopulatedBox, "4CA123", Sub() main.StopButton.PerformClick())
 
         main.StartButton.PerformClick()
 
@@ -135,6 +135,68 @@ Public Class LookupTests
         Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
         Assert.Equal("Airbus A320-214", Row("400A01")("Type"))
         Assert.Equal("EI-NEW", Row("4CA999")("Registration"))
+    End Sub
+
+    <Fact>
+    Public Sub GASLoadWithAutoUpdateNoOnlyFillsTheBoxes()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        main.NoAutoButton.Checked = True
+
+        main.CodeBox.Text = "4CA124"
+        main.GASLoadButton.PerformClick()
+
+        Assert.Equal("EI-ABD", main.RegistrationBox.Text)
+        Assert.Equal("Boeing 737-8AS", main.TypeBox.Text)
+        Assert.Null(Row("4CA124"))
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsAPopulateAfterTheRowInHand()
+        Dim main As Form1 = PrepareAircraft("4CA123", "4CA124")
+        main.TabControl1.SelectedTab = main.TabPage2
+        main.StartCodeBox.Text = "4CA123"
+        main.EndCodeBox.Text = "4CA124"
+        Answer("Yes")
+        WhenShown(main.Msg2Label, "Records populated so far 1", Sub() main.StopPopulateButton.PerformClick())
+
+        main.PopulateButton.PerformClick()
+
+        Assert.Equal("Populate has been stopped", main.Msg3Label.Text)
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
+        Assert.True(IsDBNull(Row("4CA124")("Registration")))
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesTheRangesOfThePopulateTabs()
+        Dim main As Form1 = Prepare()
+        For Each pair In {Tuple.Create(main.TabPage2, main.ClearPopButton), Tuple.Create(main.TabPage4, main.Button2), Tuple.Create(main.TabPage5, main.FlagClearButton)}
+            main.StartCodeBox.Text = "4CA123"
+            main.RPStartCodeBox.Text = "4CA123"
+            main.FPEndCodeBox.Text = "4CA124"
+            main.TabControl1.SelectedTab = pair.Item1
+            pair.Item2.PerformClick()
+            Assert.Equal("", main.StartCodeBox.Text & main.RPStartCodeBox.Text & main.FPEndCodeBox.Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AWriteWithBSRefreshStartsTheReceiverProgram()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        IO.File.Delete(DbFolder & "BaseStation.log")
+        WriteIni("Defaults", "BSRefresh", "1")
+        main.Form1_Load(main, EventArgs.Empty)
+        main.AutoButton.Checked = True
+
+        main.CodeBox.Text = "4CA123"
+        main.GASLoadButton.PerformClick()
+        bRefresh = False
+
+        Assert.Equal("Details from the Gatwick Aviation Society Website successfully entered on the DALTETEC DB", main.MsgLabel.Text)
+        For i As Integer = 1 To 50
+            If IO.File.Exists(DbFolder & "BaseStation.log") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("Started", IO.File.ReadAllText(DbFolder & "BaseStation.log"))
     End Sub
 
 End Class

@@ -112,20 +112,16 @@ Friend Module TestSupport
         Return seen
     End Function
 
-    ''' <summary>Runs an action once a condition holds, as a user who watches the screen would.</summary>
-    Friend Sub WhenTrue(ByVal condition As Func(Of Boolean), ByVal action As Action)
-        Dim timer As New Timer With {.Interval = 50}
-        Dim ticks As Integer = 0
-        AddHandler timer.Tick,
-            Sub()
-                ticks = ticks + 1
-                If ticks > 200 Then timer.Stop()
-                If condition() Then
-                    timer.Stop()
-                    action()
-                End If
-            End Sub
-        timer.Start()
+    ''' <summary>Runs an action as soon as a control shows a text, as a user who watches it would.</summary>
+    Friend Sub WhenShown(ByVal watched As Control, ByVal text As String, ByVal action As Action)
+        Dim handler As EventHandler = Nothing
+        handler = Sub()
+                      If watched.Text.Contains(text) Then
+                          RemoveHandler watched.TextChanged, handler
+                          action()
+                      End If
+                  End Sub
+        AddHandler watched.TextChanged, handler
     End Sub
 
     Private Function FindButtons(ByVal parent As Control) As List(Of Button)

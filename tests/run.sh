@@ -5,4 +5,4 @@ set -e
 cd "$(dirname "$0")/.."
 dotnet build tests -o build/tests -v q -nologo -clp:ErrorsOnly
 RUNNER="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-MONO_IOMAP=all http_proxy=http://127.0.0.1:8182 timeout 1200 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" build/tests/PeltaRix.Tests.dll -parallel none -noshadow "$@"
+MONO_IOMAP=all http_proxy=http://127.0.0.1:8182 timeout 1200 xvfb-run -a -n $((100 + $$ % 400)) -s "-screen 0 1280x1024x24" mono "$RUNNER" build/tests/PeltaRix.Tests.dll -parallel none -noshadow "$@"
