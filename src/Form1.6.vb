@@ -397,7 +397,7 @@ LookupEnd:
                         MatchStart = str5.IndexOf("<br>")
                         str5 = str5.Substring(MatchStart, intWorkLength - MatchStart)
                         curChar = str5.IndexOf("</font><td onM")
-                        TypeBox.Text = strHTML.Substring(MatchStart + 1, (MatchStart + curChar) - (MatchStart + 1))
+                        TypeBox.Text = str5.Substring(4, curChar - 4)
                         MatchStart = strHTML.IndexOf(strReg)
                         If MatchStart > -1 Then
                             str5 = strHTML.Substring(MatchStart, CodeLength - MatchStart)
@@ -416,6 +416,7 @@ LookupEnd:
                                 OperatorBox.Text = OperatorBox.Text.Substring(0, MatchStart)
                             End If
                         End If
+                        bFoundMatch = True
                     Catch
                         MsgLabel.Text = "RL4 Website retrieval error - check connection " & Err.Number & " " & Err.Description
                     Finally
@@ -971,9 +972,8 @@ LookupEnd:
                     Try
                         CodeBox.Text = UCase(strCodePart)
                         ' strCode and strRegistration are form-level, not locals, so their values
-                        ' remain after this click. If the code is missing from the list,
-                        ' strRegistration keeps its earlier value, and the detail search below
-                        ' uses it.
+                        ' remain after this click. strRegistration is cleared before the list is
+                        ' searched, so a code missing from the list finds no registration.
                         strCode = CodeBox.Text
                         strHTML = FetchURL("http://www.newfoundland.nl/cgi-bin/rld_getlvr.cgi")
                         CodeLength = strHTML.Length
@@ -986,6 +986,7 @@ LookupEnd:
                             ' starting 500 characters before the match. A match within the first
                             ' 500 characters makes MatchStart negative, and Substring throws into
                             ' the Catch.
+                            strRegistration = ""
                             MatchStart = strHTML.IndexOf("1" & strCodePart)
                             If MatchStart > -1 Then
                                 MatchStart = MatchStart - 500

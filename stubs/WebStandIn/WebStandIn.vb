@@ -3,15 +3,22 @@
 ' are: the request line carries the whole address (host and path) and the answer depends on it.
 '   modeslookup.asp (the lookup site): decodes the request that EncCode builds back into the Mode S
 '   code, and answers the six inputs GetGASData reads from aircraft.txt, or Registration "Not Found".
+'   The national registers that Reg Lookup reads (Canada, UK by registration and by code,
+'   Switzerland, Denmark, the Netherlands, the FAA): each page is built from registers.txt in the
+'   markup and at the places the program reads it, or is the site's not-found page.
 ' Usage: mono WebStandIn.exe PORT
 
 Module WebStandIn
 
     Private ReadOnly Aircraft As New Dictionary(Of String, String())
+    Private ReadOnly Register As New List(Of String())
 
     Sub Main(ByVal args() As String)
         For Each line As String In File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "aircraft.txt"))
             If line <> "" AndAlso Not line.StartsWith("#") Then Aircraft(line.Split("|"c)(0)) = line.Split("|"c)
+        Next
+        For Each line As String In File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "registers.txt"))
+            If line <> "" AndAlso Not line.StartsWith("#") Then Register.Add(line.Split("|"c))
         Next
         Dim listener As New TcpListener(IPAddress.Loopback, CInt(args(0)))
         listener.Start()
@@ -58,8 +65,100 @@ Module WebStandIn
     ''' <summary>The page for an address, or Nothing where the stand-in has none.</summary>
     Private Function Answer(ByVal address As Uri, ByVal body As String) As String
         Dim query As Specialized.NameValueCollection = Web.HttpUtility.ParseQueryString(address.Query)
+        Dim form As Specialized.NameValueCollection = Web.HttpUtility.ParseQueryString(body)
+        Select Case address.Host & address.AbsolutePath
+            Case "wwwapps2.tc.gc.ca/Saf-Sec-Sur/2/ccarcs/aspscripts/en/current.asp"
+                Return CanadaPage(Find("CA", 1, "C-" & form("x_Mark")))
+            Case "www.caa.co.uk/application.aspx"
+                If query("mode") = "summary" Then Return UKPage(Find("GB", 2, query("modes")), "No records matched your search criteria")
+                Return UKPage(Find("GB", 1, "G-" & query("fullregmark")), "")
+            Case "www.bazl.admin.ch/fachleute/luftfahrzeugregister/index.html"
+                If query("lfrSucheTs") Is Nothing Then Return "<form><input type=""hidden"" name=""lfrSucheTs"" value=""" & Now.ToString("yyMMddHHmm") & """></form>"
+                If query("lfrSucheDetailKnz") Is Nothing Then Return SwissSearchPage(Find("CH", 1, "HB-" & query("nummer")))
+                Return SwissPage(Find("CH", 1, query("lfrSucheDetailKnz")))
+            Case "dcaa.slv.dk/natregister/index.php"
+                Return DanishPage(query("show"), Find("DK", 1, query("show").TrimStart("/"c)))
+            Case "www.newfoundland.nl/cgi-bin/rld_search.cgi"
+                Return DutchPage(Find("NL", 1, address.Query.Replace("?kort", "")))
+            Case "www.newfoundland.nl/cgi-bin/rld_getlvr.cgi"
+                Return DutchList()
+            Case "registry.faa.gov/aircraftinquiry/NNum_Results.aspx"
+                Return FAAPage(Find("US", 1, "N" & query("NNumbertxt")), query("NNumbertxt"))
+        End Select
         If address.AbsolutePath.EndsWith("/modeslookup.asp") Then Return LookupPage(DecodeCode(query))
         Return Nothing
+    End Function
+
+    ''' <summary>The register entry of a country whose column (1 registration, 2 Mode S code) matches, or Nothing.</summary>
+    Private Function Find(ByVal country As String, ByVal column As Integer, ByVal value As String) As String()
+        For Each entry As String() In Register
+            If entry(0) = country AndAlso String.Equals(entry(column), value, StringComparison.OrdinalIgnoreCase) Then Return entry
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>A label, then filler up to the place where the program starts reading, then the value and its end marker.</summary>
+    Private Function Field(ByVal label As String, ByVal offset As Integer, ByVal value As String, ByVal ending As String) As String
+        Return label & Space(offset - label.Length) & value & ending & vbCrLf
+    End Function
+
+    Private Function CanadaPage(ByVal entry() As String) As String
+        If entry Is Nothing Then Return "<p>0  matches found</p>"
+        Return "<table>" & Field("<td><b>Common Name:", 55, entry(3), "</span></td>") & Field("<td><b>Model Name:", 54, entry(4), "</span></td>") &
+            Field("<td><b>Serial No:", 53, entry(5), "</span></td>") &
+            Field("<td><b>24-bit address:", 58, Convert.ToString(Convert.ToInt32(entry(2), 16), 2).PadLeft(24, "0"c), "</span></td>") &
+            Field("<td><b>Name:", 48, entry(6), "</span></td>") & "</table><p>1  matches found</p>"
+    End Function
+
+    Private Function UKPage(ByVal entry() As String, ByVal notFound As String) As String
+        If entry Is Nothing Then Return "<p>" & notFound & "</p><span id=""currentModule_currentModule_Registration""></span>"
+        Return "<span id=""currentModule_currentModule_Registration"">" & entry(1) & "</span>" & vbCrLf &
+            "<span id=""currentModule_currentModule_Type"">" & entry(3) & " " & entry(4) & "</span>" & vbCrLf &
+            "<span id=""currentModule_currentModule_SerialNo"">" & entry(5) & "</span>" & vbCrLf &
+            "Mode S Hex: " & entry(2) & "<BR>" & vbCrLf &
+            "<span id=""currentModule_currentModule_RegisteredOwners"">" & vbCrLf & "  " & entry(6) & "<br>UNITED KINGDOM</span>"
+    End Function
+
+    Private Function SwissSearchPage(ByVal entry() As String) As String
+        Return "<p>Aircraft " & If(entry Is Nothing, "0 from 0", "1 from 1") & "</p>"
+    End Function
+
+    Private Function SwissPage(ByVal entry() As String) As String
+        If entry Is Nothing Then Return "<p>0 from 0</p>"
+        Dim row As String = "<tr><td class=""label"">{0}</td><td class=""wert"">{1}</td></tr>" & vbCrLf
+        Return "<table>" & String.Format(row, "Manufacturer", entry(3)) & String.Format(row, "Aircraft model/type", entry(4)) &
+            String.Format(row, "Aircraft Address", Convert.ToInt32(entry(2), 16) & " (dec)<br />" & entry(2).ToLower() & " (hex)") &
+            String.Format(row, "Work number", entry(5)) & String.Format(row, "Details of owner and operator     ", entry(6) & "<br />Switzerland") & "</table>"
+    End Function
+
+    Private Function DanishPage(ByVal shown As String, ByVal entry() As String) As String
+        If entry Is Nothing Then Return "<H4>Din soegning gav intet resultat.</H4>"
+        Return "<table><tr><td>MANUFACTURER AND TYPE<br>" & entry(3) & " " & entry(4) & "</font><td onMouseOver="""">" & vbCrLf &
+            "<tr><td>" & shown & ": " & entry(5) & "</font><td onMouseOver="""">" & vbCrLf &
+            "<span id=""currentModule_currentModule_RegisteredOwners"">" & entry(6) & "<br>Danmark</span></table>"
+    End Function
+
+    Private Function DutchPage(ByVal entry() As String) As String
+        If entry Is Nothing Then Return "<p>Er is een fout opgetreden</p>"
+        Return "<table>" & Field("<tr><td><font>Type Luchtvaartuig", 82, entry(3) & " " & entry(4), "</font></td></tr>") &
+            Field("<tr><td><font>Serienummer", 122, entry(5), "</font></font></td></tr>") &
+            Field("<tr><td><font>Houder", 117, entry(6) & "<br>Nederland", "</font></font></td></tr>") & "</table>"
+    End Function
+
+    ''' <summary>The Dutch list: a long header, then a 600-character record per aircraft that starts with its registration and holds "1" and its code.</summary>
+    Private Function DutchList() As String
+        Dim list As New StringBuilder(Space(600))
+        For Each entry As String() In Register
+            If entry(0) = "NL" Then list.Append((entry(1) & " 1" & entry(2) & " " & entry(3) & " " & entry(4)).PadRight(600))
+        Next
+        Return list.ToString().PadRight(12000)
+    End Function
+
+    Private Function FAAPage(ByVal entry() As String, ByVal number As String) As String
+        If entry Is Nothing Then Return "<p>N" & number & " is not Assigned/Reserved</p>"
+        Return "<table>" & Field("<td>Mode S Code", 137, Convert.ToString(Convert.ToInt32(entry(2), 16), 8).PadLeft(8, "0"c), "</span></td>") &
+            Field("<td>Manufacturer Name", 141, entry(3), "</span></td>") & Field("<td><span>Model<", 133, entry(4), "</span></td>") &
+            Field("<td>Serial Number</span></td>", 139, entry(5), "</span></td>") & Field("<td><span>Name</span></td>", 186, entry(6), "</span></td>") & "</table>"
     End Function
 
     ''' <summary>
