@@ -18,10 +18,10 @@ Friend Module TestSupport
         Return folder
     End Function
 
-    ''' <summary>A new empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown.</summary>
+    ''' <summary>A new database folder with an empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown.</summary>
     Friend Function Prepare() As Form1
+        If IO.Directory.Exists(DbFolder) Then IO.Directory.Delete(DbFolder, True)
         IO.Directory.CreateDirectory(DbFolder)
-        IO.File.Delete(DbFolder & "BaseStation.sqb")
         Using conn As New SQLiteConnection("data source=" & DbFolder & "BaseStation.sqb")
             conn.Open()
             Using cmd As New SQLiteCommand(IO.File.ReadAllText(IO.Path.Combine(RepoRoot(), "stubs/BaseStation.sql")), conn)
