@@ -76,9 +76,8 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' Answers the next message boxes and file dialogs, in order: a message box by clicking the
-    ''' button with the caption given, a file dialog by typing the path given after "file:" and
-    ''' clicking Open or Save. Returns the title and message of each box answered. Gives up after
+    ''' Answers the next message boxes and dialogs, in order: by clicking the button with the caption
+    ''' given, or in a file dialog by typing the path given after "file:" and clicking Open or Save. Returns the title and message of each box answered. Gives up after
     ''' ten seconds.
     ''' </summary>
     Friend Function Answer(ByVal ParamArray answers() As String) As List(Of String)
@@ -93,12 +92,14 @@ Friend Module TestSupport
                     Dim reply As String = answers(seen.Count)
                     If f.GetType().Name.Contains("MessageBox") Then
                         seen.Add(f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                    ElseIf f.GetType().Name = "DialogForm" AndAlso reply.StartsWith("file:") Then
+                    ElseIf f.GetType().Name = "DialogForm" Then
                         seen.Add(f.Text)
-                        For Each box As Control In f.Controls
-                            If TypeOf box Is ComboBox AndAlso CType(box, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then box.Text = reply.Substring(5)
-                        Next
-                        reply = "Open|Save"
+                        If reply.StartsWith("file:") Then
+                            For Each box As Control In f.Controls
+                                If TypeOf box Is ComboBox AndAlso CType(box, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then box.Text = reply.Substring(5)
+                            Next
+                            reply = "Open|Save"
+                        End If
                     Else
                         Continue For
                     End If
@@ -111,6 +112,23 @@ Friend Module TestSupport
         timer.Start()
         Return seen
     End Function
+
+    ''' <summary>Works in the next form of type T that opens (as a menu opens it), then closes it.</summary>
+    Friend Sub OnForm(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If TypeOf f Is T Then
+                        timer.Stop()
+                        action(CType(f, T))
+                        f.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+    End Sub
 
     ''' <summary>Runs an action as soon as a control shows a text, as a user who watches it would.</summary>
     Friend Sub WhenShown(ByVal watched As Control, ByVal text As String, ByVal action As Action)
