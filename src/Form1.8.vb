@@ -390,14 +390,11 @@ Partial Public Class Form1
             If result = MsgBoxResult.Yes Then
 
                 BaseStation.Clear()
-                ' Both commands take the same @ModeS. Fill loads the row to delete, and Update
-                ' runs the delete command for it.
+                ' Fill loads the row to delete, and Update runs the form's delete command, which
+                ' deletes it by its AircraftID.
                 sqliteSelectCommand1.CommandText = "Select * From Aircraft Where (ModeS = @ModeS)"
                 sqliteSelectCommand1.Parameters.Clear()
                 sqliteSelectCommand1.Parameters.AddWithValue("@ModeS", strCode)
-                sqliteDeleteCommand1.CommandText = "DELETE FROM [Aircraft] WHERE (ModeS = @ModeS)"
-                sqliteDeleteCommand1.Parameters.Clear()
-                sqliteDeleteCommand1.Parameters.AddWithValue("@ModeS", strCode)
 
                 SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
 

@@ -218,6 +218,7 @@ Public Class SessionsManagementForm
                     SessionsRow.Delete()
 
                     Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Sessions)
+                    Form1.sqliteDeleteCommand1.CommandText = "DELETE FROM [Aircraft] WHERE (([AircraftID] = @Original_AircraftID))"
                     SessionMsg2Label.Text = "Session beginning " & strSaveTemp & " successfully deleted"
                     Application.DoEvents()
                 Next

@@ -104,13 +104,13 @@ Public Class SplitForm
                         ' remainder.
                         If strDelim = " " Then
                             strICAOType = Trim(strICAOType)
-                        Else
+                        ElseIf "({[<".Contains(strDelim) Then
                             iLen = strICAOType.Length
-                            ' Drops the last character, taken to be the right-hand partner of the
-                            ' separator. For example, "G-ABCD (A320)" with "(" gives "A320)", then
+                            ' An opening bracket has a right-hand partner, so the last character
+                            ' is dropped. For example, "G-ABCD (A320)" with "(" gives "A320)", then
                             ' "A320", and the registration becomes "G-ABCD". If nothing follows
                             ' the separator, Substring(0, -1) throws and the loop stops in the
-                            ' Catch.
+                            ' Catch. Other separators have no partner: "G-ABCD/A320" gives "A320".
                             strICAOType = strICAOType.Substring(0, iLen - 1)
                         End If
                     End If

@@ -48,7 +48,10 @@ Friend Module TestSupport
         Dim port As String = New Uri(Environment.GetEnvironmentVariable("http_proxy")).Port.ToString()
         WebStandIn = Process.Start(New ProcessStartInfo("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebStandIn.exe") & " " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         WebStandIn.BeginOutputReadLine()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() WebStandIn.Kill()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             WebStandIn.Kill()
+                                                             DisposeForms()
+                                                         End Sub
         For i As Integer = 1 To 100
             Try
                 Using probe As New Net.Sockets.TcpClient("127.0.0.1", CInt(port))
@@ -58,6 +61,19 @@ Friend Module TestSupport
                 Threading.Thread.Sleep(100)
             End Try
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Disposes the program's forms while the runtime can still draw, main window last; left to
+    ''' the finalizers at unload, a form that had an owner fails and the unload times out.
+    ''' </summary>
+    Private Sub DisposeForms()
+        Dim forms As Object = PeltaRix.My.MyProject.Forms
+        For Each field As Reflection.FieldInfo In forms.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim form As Form = TryCast(field.GetValue(forms), Form)
+            If form IsNot Nothing AndAlso TypeOf form IsNot Form1 Then form.Dispose()
+        Next
+        PeltaRix.My.MyProject.Forms.Form1.Dispose()
     End Sub
 
     ''' <summary>Runs SQL with @p0, @p1 ... parameters on the test database and returns the rows.</summary>
