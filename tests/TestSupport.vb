@@ -18,7 +18,7 @@ Friend Module TestSupport
         Return folder
     End Function
 
-    ''' <summary>A new database folder with an empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown.</summary>
+    ''' <summary>A new database folder with an empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown and loaded from them.</summary>
     Friend Function Prepare() As Form1
         If IO.Directory.Exists(DbFolder) Then IO.Directory.Delete(DbFolder, True)
         IO.Directory.CreateDirectory(DbFolder)
@@ -34,7 +34,7 @@ Friend Module TestSupport
         WriteIni("Paths", "DataBase", DbFolder)
         StartWebStandIn()
         Dim main As Form1 = PeltaRix.My.MyProject.Forms.Form1
-        If Not main.Visible Then main.Show()
+        If main.Visible Then main.Form1_Load(main, EventArgs.Empty) Else main.Show()
         main.TabControl1.SelectedTab = main.TabPage1
         Application.DoEvents()
         Return main
