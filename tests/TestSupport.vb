@@ -32,7 +32,7 @@ Friend Module TestSupport
         IO.File.Copy(IO.Path.Combine(RepoRoot(), "src/GAS.ini"), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GAS.ini"), True)
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BaseStation.exe"), DbFolder & "BaseStation.exe", True)
         WriteIni("Paths", "DataBase", DbFolder)
-        StartWebStandIn()
+        StartStandIns()
         Dim main As Form1 = PeltaRix.My.MyProject.Forms.Form1
         If main.Visible Then main.Form1_Load(main, EventArgs.Empty) Else main.Show()
         main.TabControl1.SelectedTab = main.TabPage1
@@ -41,25 +41,32 @@ Friend Module TestSupport
     End Function
 
     Private WebStandIn As Process
+    Private SmtpStandIn As Process
+    Friend ReadOnly MailFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "peltarix-mail")
 
-    ''' <summary>Starts the web stand-in once, on the port of http_proxy, as the start command does.</summary>
-    Private Sub StartWebStandIn()
+    ''' <summary>Starts the web stand-in once, on the port of http_proxy, and the mail stand-in on port 25, as the start command does.</summary>
+    Private Sub StartStandIns()
         If WebStandIn IsNot Nothing Then Exit Sub
         Dim port As String = New Uri(Environment.GetEnvironmentVariable("http_proxy")).Port.ToString()
         WebStandIn = Process.Start(New ProcessStartInfo("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebStandIn.exe") & " " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         WebStandIn.BeginOutputReadLine()
+        SmtpStandIn = Process.Start(New ProcessStartInfo("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SmtpStandIn.exe") & " 25 " & MailFolder) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        SmtpStandIn.BeginOutputReadLine()
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              WebStandIn.Kill()
+                                                             SmtpStandIn.Kill()
                                                              DisposeForms()
                                                          End Sub
-        For i As Integer = 1 To 100
-            Try
-                Using probe As New Net.Sockets.TcpClient("127.0.0.1", CInt(port))
-                End Using
-                Exit For
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
+        For Each listening As String In {port, "25"}
+            For i As Integer = 1 To 100
+                Try
+                    Using probe As New Net.Sockets.TcpClient("127.0.0.1", CInt(listening))
+                    End Using
+                    Exit For
+                Catch ex As Net.Sockets.SocketException
+                    Threading.Thread.Sleep(100)
+                End Try
+            Next
         Next
     End Sub
 
@@ -93,7 +100,8 @@ Friend Module TestSupport
 
     ''' <summary>
     ''' Answers the next message boxes and dialogs, in order: by clicking the button with the caption
-    ''' given, or in a file dialog by typing the path given after "file:" and clicking Open or Save. Returns the title and message of each box answered. Gives up after
+    ''' given, in a file dialog by typing the path given after "file:" and clicking Open or Save, in
+    ''' an InputBox by typing the text given after "input:" and clicking OK. Returns the title and message of each box answered. Gives up after
     ''' ten seconds.
     ''' </summary>
     Friend Function Answer(ByVal ParamArray answers() As String) As List(Of String)
@@ -108,6 +116,12 @@ Friend Module TestSupport
                     Dim reply As String = answers(seen.Count)
                     If f.GetType().Name.Contains("MessageBox") Then
                         seen.Add(f.Text & " " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                    ElseIf f.GetType() Is GetType(Form) AndAlso reply.StartsWith("input:") Then
+                        seen.Add(f.Text)
+                        For Each box As Control In f.Controls
+                            If TypeOf box Is TextBox Then box.Text = reply.Substring(6)
+                        Next
+                        reply = "OK"
                     ElseIf f.GetType().Name = "DialogForm" Then
                         seen.Add(f.Text)
                         If reply.StartsWith("file:") Then
