@@ -5,7 +5,8 @@ Public Class LogsTests
     ''' <summary>
     ''' Four aircraft; session 1 with an arrival (4CA123, 3000 to 500 ft), the same flight again ten
     ''' minutes later, a departure (400A01, 400 to 4000 ft) and a high overflight (4CA124); session 2
-    ''' with an arrival of 400A02; each flight lasts 20 minutes. The local log is "Field", below 5000 ft, changes of 1000 ft or more.
+    ''' with an arrival of 400A02; each flight lasts 20 minutes. The local log is "Field", below 5000 ft,
+    ''' changes of 1000 ft or more, its menus enabled as at a new start.
     ''' </summary>
     Private Function PrepareSessions() As Form1
         Dim main As Form1 = Prepare()
@@ -28,6 +29,8 @@ Public Class LogsTests
         WriteIni("Functions", "UpperAlt", "5000")
         WriteIni("Functions", "AltDiff", "1000")
         main.Form1_Load(main, EventArgs.Empty)
+        main.GatwickLogToolStripMenuItem.Enabled = True
+        main.GenerateLocalArrivalsLogToolStripMenuItem.Enabled = True
         Return main
     End Function
 

@@ -18,7 +18,10 @@ Friend Module TestSupport
         Return folder
     End Function
 
-    ''' <summary>A new database folder with an empty database and the stub BaseStation.ini, a fresh GAS.ini, and the main window shown and loaded from them.</summary>
+    ''' <summary>
+    ''' A new database folder with an empty database and the stub BaseStation.ini, a fresh GAS.ini,
+    ''' and the main window shown and loaded from them.
+    ''' </summary>
     Friend Function Prepare() As Form1
         If IO.Directory.Exists(DbFolder) Then IO.Directory.Delete(DbFolder, True)
         IO.Directory.CreateDirectory(DbFolder)
@@ -143,7 +146,7 @@ Friend Module TestSupport
         Return seen
     End Function
 
-    ''' <summary>Works in the next form of type T that opens (as a menu opens it), then closes it.</summary>
+    ''' <summary>Works in the next form of type T that opens (as a menu opens it), then closes it unless it closed itself.</summary>
     Friend Sub OnForm(Of T As Form)(ByVal action As Action(Of T))
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
@@ -152,7 +155,7 @@ Friend Module TestSupport
                     If TypeOf f Is T Then
                         timer.Stop()
                         action(CType(f, T))
-                        f.Close()
+                        If f.Visible Then f.Close()
                         Exit For
                     End If
                 Next
