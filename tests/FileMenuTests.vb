@@ -12,11 +12,6 @@ Public Class FileMenuTests
         Return main
     End Function
 
-    Private Function Row(ByVal code As String) As DataRow
-        Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
-        Return If(rows.Rows.Count = 0, Nothing, rows.Rows(0))
-    End Function
-
     Private Function WriteFile(ByVal name As String, ByVal ParamArray lines() As String) As String
         IO.File.WriteAllLines(DbFolder & name, lines)
         Return DbFolder & name

@@ -19,11 +19,6 @@ Public Class LookupTests
         Next
     End Sub
 
-    Private Function Row(ByVal code As String) As DataRow
-        Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
-        Return If(rows.Rows.Count = 0, Nothing, rows.Rows(0))
-    End Function
-
     <Fact>
     Public Sub GASLoadWritesTheSitesDetailsWithAutoUpdateYes()
         Dim main As Form1 = PrepareAircraft("4CA123")

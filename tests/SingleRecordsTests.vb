@@ -12,11 +12,6 @@ Public Class SingleRecordsTests
         Return main
     End Function
 
-    Private Function Row(ByVal code As String) As DataRow
-        Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
-        Return If(rows.Rows.Count = 0, Nothing, rows.Rows(0))
-    End Function
-
     <Fact>
     Public Sub GetShowsTheAircraftFoundByCodeOrByRegistration()
         Dim main As Form1 = PrepareTwoAircraft()

@@ -86,6 +86,12 @@ Friend Module TestSupport
         PeltaRix.My.MyProject.Forms.Form1.Dispose()
     End Sub
 
+    ''' <summary>The Aircraft row of a Mode S code in the test database, or Nothing.</summary>
+    Friend Function Row(ByVal code As String) As DataRow
+        Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
+        Return If(rows.Rows.Count = 0, Nothing, rows.Rows(0))
+    End Function
+
     ''' <summary>Runs SQL with @p0, @p1 ... parameters on the test database and returns the rows.</summary>
     Friend Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
         Dim table As New DataTable
