@@ -7,8 +7,7 @@ Public Class DataMenuTests
         Dim main As Form1 = Prepare()
         For Each entry In {({"4CA123", "EI-ABC", "B738", "Boeing 737-8AS", "Ryanair", "France"}), ({"4CA124", "EI-ABD/B738", "B738", "Boeing 737-8AS", "Ryanair", ""}),
                            ({"400A01", "G-ABCD/A320", "A320", "Airbus A320-214", "British Airways", ""}), ({"400A02", "G-ABCE", "A319", "Airbus A319-111", "easyJet", ""})}
-            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Registration, ICAOTypeCode, Type, RegisteredOwners, ModeSCountry, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, @p1, @p2, @p3, @p4, @p5, 0, 0, 0, 0, 0, 0)", entry(0), entry(1), entry(2), entry(3), entry(4), entry(5))
+            AddAircraft(entry(0), "Registration", entry(1), "ICAOTypeCode", entry(2), "Type", entry(3), "RegisteredOwners", entry(4), "ModeSCountry", entry(5))
         Next
         For Each day As String In {"2026-12-01", "2026-12-02"}
             Query("INSERT INTO Sessions (LocationID, StartTime, EndTime) VALUES (1, @p0, @p1)", day & " 08:00:00", day & " 20:00:00")

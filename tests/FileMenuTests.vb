@@ -5,8 +5,7 @@ Public Class FileMenuTests
     Private Function PrepareAircraft(ByVal ParamArray aircraft()() As String) As Form1
         Dim main As Form1 = Prepare()
         For Each entry As String() In aircraft
-            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Registration, Type, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, @p1, @p2, 0, 0, 0, 0, 0, 0)", entry(0), entry(1), entry(2))
+            AddAircraft(entry(0), "Registration", entry(1), "Type", entry(2))
         Next
         main.ClearFields()
         Return main

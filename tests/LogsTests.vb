@@ -11,8 +11,7 @@ Public Class LogsTests
     Private Function PrepareSessions() As Form1
         Dim main As Form1 = Prepare()
         For Each entry In {({"4CA123", "EI-ABC", "B738"}), ({"4CA124", "EI-ABD", "B738"}), ({"400A01", "G-ABCD", "A320"}), ({"400A02", "G-ABCE", "A319"})}
-            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Registration, ICAOTypeCode, Type, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, @p1, @p2, 'Airliner', 0, 0, 0, 0, 0, 0)", entry(0), entry(1), entry(2))
+            AddAircraft(entry(0), "Registration", entry(1), "ICAOTypeCode", entry(2), "Type", "Airliner")
         Next
         Query("INSERT INTO Sessions (LocationID, StartTime, EndTime) VALUES (1, '2026-12-01 08:00:00', '2026-12-01 20:00:00'), (1, '2026-12-02 08:00:00', '2026-12-02 20:00:00')")
         For Each flight In {({"1", "1", "09:00", "RYR1AB", "3000", "500"}), ({"1", "1", "09:10", "RYR1AB", "3000", "500"}), ({"1", "3", "09:30", "BAW123", "400", "4000"}),

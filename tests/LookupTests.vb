@@ -5,8 +5,7 @@ Public Class LookupTests
     Private Function PrepareAircraft(ByVal ParamArray codes() As String) As Form1
         Dim main As Form1 = Prepare()
         For Each code As String In codes
-            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, 0, 0, 0, 0, 0, 0)", code)
+            AddAircraft(code)
         Next
         main.ClearFields()
         Return main

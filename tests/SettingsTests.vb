@@ -8,8 +8,7 @@ Public Class SettingsTests
         Dim other As String = DbFolder & "other"
         IO.Directory.CreateDirectory(other)
         IO.File.Copy(DbFolder & "BaseStation.sqb", other & "/BaseStation.sqb")
-        Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Registration, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-              "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', '4CA123', 'EI-ABC', 0, 0, 0, 0, 0, 0)")
+        AddAircraft("4CA123", "Registration", "EI-ABC")
         main.FolderBrowserDialog1.SelectedPath = other
         Answer("OK")
 

@@ -5,8 +5,7 @@ Public Class SingleRecordsTests
     Private Function PrepareTwoAircraft() As Form1
         Dim main As Form1 = Prepare()
         For Each aircraft In {({"4CA123", "EI-ABC", "Boeing 737-8AS"}), ({"400A01", "G-ABCD", "Airbus A320"})}
-            Query("INSERT INTO Aircraft (FirstCreated, LastModified, ModeS, Registration, Type, ICAOTypeCode, ModeSCountry, UserString1, Interested, UserBool1, UserBool2, UserBool3, UserBool4, UserBool5) " &
-                  "VALUES ('2026-01-01 10:00:00', '2026-01-01 10:00:00', @p0, @p1, @p2, 'B738', 'Ireland', 'Ryanair', 0, 1, 0, 0, 0, 0)", aircraft(0), aircraft(1), aircraft(2))
+            AddAircraft(aircraft(0), "Registration", aircraft(1), "Type", aircraft(2), "ICAOTypeCode", "B738", "ModeSCountry", "Ireland", "UserString1", "Ryanair", "UserBool1", "1")
         Next
         main.ClearFields()
         Return main

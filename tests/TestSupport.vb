@@ -86,6 +86,20 @@ Friend Module TestSupport
         PeltaRix.My.MyProject.Forms.Form1.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Adds an Aircraft row for a code, created on 1 January 2026 with its flags off, and with the
+    ''' columns given as name, value pairs (a pair may also set a flag).
+    ''' </summary>
+    Friend Sub AddAircraft(ByVal code As String, ByVal ParamArray pairs() As String)
+        Dim columns As New Dictionary(Of String, Object) From {{"FirstCreated", "2026-01-01 10:00:00"}, {"LastModified", "2026-01-01 10:00:00"}, {"ModeS", code},
+            {"Interested", 0}, {"UserBool1", 0}, {"UserBool2", 0}, {"UserBool3", 0}, {"UserBool4", 0}, {"UserBool5", 0}}
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            columns(pairs(i)) = pairs(i + 1)
+        Next
+        Dim names As New List(Of String)(columns.Keys)
+        Query("INSERT INTO Aircraft (" & String.Join(", ", names) & ") VALUES (" & String.Join(", ", names.Select(Function(n, i) "@p" & i)) & ")", columns.Values.ToArray())
+    End Sub
+
     ''' <summary>The Aircraft row of a Mode S code in the test database, or Nothing.</summary>
     Friend Function Row(ByVal code As String) As DataRow
         Dim rows As DataTable = Query("SELECT * FROM Aircraft WHERE ModeS = @p0", code)
