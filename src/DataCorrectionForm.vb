@@ -600,6 +600,7 @@ Public Class DataCorrectionForm
         End If
 
         ''Check start and end Hex codes where entered
+        nCodeError = False
         If StartCodeBox.Text <> "" Then
             ' Codes are upper-cased and written back before ValidateCode and the query, so the
             ' confirmation text and the SQL use the same form.
@@ -613,7 +614,7 @@ Public Class DataCorrectionForm
             ValidateCode(strEndCode, "End")
         End If
         ' The order check runs only when both codes are given. A one-sided range has no check.
-        If StartCodeBox.Text <> "" And EndCodeBox.Text <> "" Then
+        If StartCodeBox.Text <> "" And EndCodeBox.Text <> "" And nCodeError = False Then
             nHexStart = CInt(Form1.HexToDec(strStartCode))
             nHexEnd = CInt(Form1.HexToDec(strEndCode))
             If nHexEnd < nHexStart Then

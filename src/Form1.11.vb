@@ -178,6 +178,11 @@ Partial Public Class Form1
             End If
         End Try
 
+        If BaseStation.Sessions.Rows.Count = 0 Then
+            MsgLabel.Text = "AP29 No Session found in the Database"
+            AutoPopReset()
+            Exit Sub
+        End If
         SessionsRow = GetSessionsRow()
 
         ' The session ID is read once, before the loop. Flights from a session started later are
@@ -231,7 +236,9 @@ Partial Public Class Form1
             End Try
 
             ' Only the newest flight of the session is examined on each pass. If several flights
-            ' arrive within one sleep period, only the last is seen.
+            ' arrive within one sleep period, only the last is seen. A session with no flight yet
+            ' has nothing new: the pass goes straight to its wait.
+            If BaseStation.Flights.Rows.Count = 0 Then GoTo NextPass
             FlightsRow = GetFlightsRow()
 
             '' Populate the FlightsRow fields with the last flights data
@@ -580,6 +587,7 @@ Partial Public Class Form1
                 Msg3Label.Text = "Auto-Populate continuing"
             End If
 
+NextPass:
             ' Sleep is skipped once stopped, so the loop ends without a final wait. While
             ' sleeping, the form does not respond, so a Stop click can take up to nSleepPeriod
             ' milliseconds to be seen.

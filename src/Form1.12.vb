@@ -455,7 +455,7 @@ Partial Public Class Form1
         Msgtxt = MsgBox("Loading a Database may take a long time depending on how many Import records are being processed. Do you wish to continue?", vbYesNo, "Import")
         If Msgtxt = vbYes Then
             Try
-                OpenFileDialog3.ShowDialog()
+                If OpenFileDialog3.ShowDialog() <> DialogResult.OK Then OpenFileDialog3.FileName = ""
                 ' An empty name, or the dialog control's own name, is treated as no file chosen.
                 If OpenFileDialog3.FileName <> "" And OpenFileDialog3.FileName <> "OpenFileDialog3" Then
                     FileOpen(6, OpenFileDialog3.FileName, OpenMode.Input)

@@ -380,7 +380,7 @@ Partial Public Class Form1
                 SqLiteConnection1.ConnectionString = "data source=""" & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb"""
             End If
             SaveFileDialog1.Filter = "Text files (*.txt)|*.TXT"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
             If Not SaveFileDialog1.FileName = "" Then
                 ' File number 6 is used by PrintLine and FileClose below and must not be opened
                 ' elsewhere at the same time.
@@ -520,6 +520,8 @@ Partial Public Class Form1
                     MsgLabel.Text = nAircraftCount & " Records exported"
                     FileClose(6)
                 End Try
+            Else
+                FileClose(6)
             End If
 
         Catch

@@ -67,6 +67,7 @@ Partial Public Class Form1
         End If
 
         ' Validate Code Entry 
+        nCodeError = False
         If RPStartCodeBox.Text <> "" Or RPEndCodeBox.Text <> "" Then
             If RPStartCodeBox.Text <> "" Then
                 ' Codes are uppercased before validation because the SQL filters below compare
@@ -83,7 +84,7 @@ Partial Public Class Form1
 
             ' The order check needs both bounds. The codes are compared as numbers after hex
             ' conversion, e.g. start A00000 with end 9FFFFF is rejected.
-            If RPStartCodeBox.Text <> "" And RPEndCodeBox.Text <> "" Then
+            If RPStartCodeBox.Text <> "" And RPEndCodeBox.Text <> "" And nCodeError = False Then
                 nRPStartCode = CInt(HexToDec(strCodeToEdit))
                 nRPEndCode = CInt(HexToDec(sCode))
                 If nRPEndCode < nRPStartCode Then
@@ -100,7 +101,6 @@ Partial Public Class Form1
 
             Try
                 ' Check for range setting
-                If strCodeToEdit <> "" Or sCode <> "" Then
                     If strCodeToEdit <> "" And sCode <> "" Then
                         strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database between codes " & strCodeToEdit & " and " & sCode & ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
                      "Populate")
@@ -152,7 +152,6 @@ Partial Public Class Form1
                         End If
                     End If
 
-                End If
 
 
                 ' Fetch Base Station records in code order 

@@ -105,10 +105,9 @@ Partial Public Class Form1
             Try
 
 
-                ' The dialog result is not checked; the file name shows whether a file was chosen.
-                ' A blank name, or one still equal to the dialog's own name, is treated as
-                ' cancelled.
-                OpenFileDialog3.ShowDialog()
+                ' A cancel blanks the file name. A blank name, or one still equal to the dialog's
+                ' own name, is treated as cancelled.
+                If OpenFileDialog3.ShowDialog() <> DialogResult.OK Then OpenFileDialog3.FileName = ""
                 Me.Refresh()
 
                 If Not (OpenFileDialog3.FileName = "" Or OpenFileDialog3.FileName = "OpenFileDialog3") Then

@@ -71,7 +71,7 @@ Partial Public Class Form1
         If X = vbYes Then
             ' The filter lists only files whose names end in basestation.sqb.
             SaveFileDialog1.Filter = "SQLite DB files (*.sqb)|*basestation.sqb"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then SaveFileDialog1.FileName = ""
             If SaveFileDialog1.FileName <> "" Then
                 strBackupname = SaveFileDialog1.FileName
             End If
@@ -180,6 +180,7 @@ Partial Public Class Form1
             SqLiteConnection1.ConnectionString = "data source=" & Chr(34) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
         End If
 
+        nCodeError = False
         If FPStartCodeBox.Text <> "" Or FPEndCodeBox.Text <> "" Then
             'Standard start/stop codes found
             If FPStartCodeBox.Text <> "" Then
@@ -194,7 +195,7 @@ Partial Public Class Form1
                 FPEndCodeBox.Text = strEndCode
                 Call ValidateCode(strEndCode, "End")
             End If
-            If FPStartCodeBox.Text <> "" And FPEndCodeBox.Text <> "" Then
+            If FPStartCodeBox.Text <> "" And FPEndCodeBox.Text <> "" And nCodeError = False Then
                 'Range indicated 
                 nStartCode = HexToDec(strStartCode)
                 nEndCode = HexToDec(strEndCode)

@@ -170,6 +170,7 @@ Partial Public Class Form1
         ProgressBar1.PerformStep()
 
         'Check if Code or Registration contains data
+        nCodeError = False
         If CodeBox.Text <> "" Then
             'Buffer Mode S Code then validate
 

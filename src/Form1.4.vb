@@ -55,9 +55,9 @@ Partial Public Class Form1
             SqLiteConnection1.ConnectionString = "data source=" & Chr(34) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
         End If
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then OpenFileDialog1.FileName = ""
 
-        ' A cancelled dialog leaves FileName unchanged, so both an empty name and the designer
+        ' A cancelled dialog's FileName is blanked above, so both an empty name and the designer
         ' default name are treated as cancelled.
         If OpenFileDialog1.FileName <> "" And OpenFileDialog1.FileName <> "OpenFileDialog1" Then
 

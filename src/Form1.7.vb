@@ -61,6 +61,7 @@ Partial Public Class Form1
         End If
 
         ' Establish MODES code source
+        nCodeError = False
         If (StartCodeBox.Text = "" And EndCodeBox.Text = "") = False Then   'MODES codes used
             Select Case StartCodeBox.Text
                 Case Is <> ""                                               'MODES codes used present = start codes
@@ -74,7 +75,7 @@ Partial Public Class Form1
                     EndCodeBox.Text = strEndCode                            'Return to screen
                     ValidateCode(strEndCode, ("End"))
             End Select
-            If StartCodeBox.Text <> "" And EndCodeBox.Text <> "" Then
+            If StartCodeBox.Text <> "" And EndCodeBox.Text <> "" And nCodeError = False Then
                 nStartCode = HexToDec(strStartCode)                         'Find equivalent hexadecimal codes
                 nEndCode = HexToDec(strEndCode)
 

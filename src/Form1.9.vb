@@ -98,7 +98,7 @@ Partial Public Class Form1
             ' including cancel and error.
             DisableButtons()
             Try
-                OpenFileDialog3.ShowDialog()
+                If OpenFileDialog3.ShowDialog() <> DialogResult.OK Then OpenFileDialog3.FileName = ""
                 Me.Refresh()
                 ' A blank name, or the designer default that equals the control name, means no
                 ' file was chosen.

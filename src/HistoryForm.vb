@@ -542,7 +542,7 @@ Public Class HistoryForm
             If areply = MsgBoxResult.Yes Then
 
                 Form1.SaveFileDialog1.Filter = "Text files (*.txt)|*.TXT"
-                Form1.SaveFileDialog1.ShowDialog()    'Ask the user for the filename etc.
+                If Form1.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Form1.SaveFileDialog1.FileName = ""    'Ask the user for the filename etc.
                 If Form1.SaveFileDialog1.FileName = "" Then
                     Exit Sub 'And exit if he/she just cancels
                 End If

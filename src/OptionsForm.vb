@@ -17,6 +17,8 @@ Public Class OptionsForm
         SoundOffButton.Checked = True                                           'Check the Sound OFF Box on the Options Form
         RefreshOnButton.Checked = False
         RefreshOffButton.Checked = True
+        bSoundSelect = False
+        bRefresh = False
 
 
         ' The two log items on the Form1 menu are blanked and hidden as part of the reset.

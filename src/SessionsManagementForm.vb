@@ -218,7 +218,6 @@ Public Class SessionsManagementForm
                     SessionsRow.Delete()
 
                     Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Sessions)
-                    Form1.sqliteDeleteCommand1.CommandText = "DELETE FROM [Aircraft] WHERE (([AircraftID] = @Original_AircraftID))"
                     SessionMsg2Label.Text = "Session beginning " & strSaveTemp & " successfully deleted"
                     Application.DoEvents()
                 Next
@@ -232,6 +231,8 @@ Public Class SessionsManagementForm
                 SessionMsgLabel.Text = "SD1 Delete failed - Error " & Err.Number
                 SessionMsg2Label.Text = Err.Description
                 Exit Sub
+            Finally
+                Form1.sqliteDeleteCommand1.CommandText = "DELETE FROM [Aircraft] WHERE (([AircraftID] = @Original_AircraftID))"
             End Try
         Else
             SessionMsgLabel.Text = "Delete cancelled"
@@ -387,7 +388,7 @@ Public Class SessionsManagementForm
                         End Try
                     End If
                     Form1.SaveFileDialog1.Filter = "Text files (*.txt)|*.TXT"
-                    Form1.SaveFileDialog1.ShowDialog()
+                    If Form1.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Form1.SaveFileDialog1.FileName = ""
                     ' An empty FileName is treated as a cancel.
                     If Form1.SaveFileDialog1.FileName <> "" Then
                         OutputFile = Form1.SaveFileDialog1.FileName
@@ -680,7 +681,7 @@ Public Class SessionsManagementForm
                     Next
 
                     ' Next line determines if the selected flight passes through duplicate and 24 hr filter
-                    If bDupFound = False AndAlso ChopCheckBox.Checked = False Or (ChopCheckBox.Checked = True And CacheDate = desiredCalString) Then
+                    If bDupFound = False AndAlso (ChopCheckBox.Checked = False Or (ChopCheckBox.Checked = True And CacheDate = desiredCalString)) Then
 
                         AircraftID = CLng(FlightsRow("AircraftID"))
                         CallSign = FlightsRow("Callsign").ToString
@@ -710,6 +711,7 @@ Public Class SessionsManagementForm
                         ' every flight. Example: with UpperAlt 5000, a flight first seen at 12000
                         ' and last at 3000 qualifies.
                         boolFiltered = False
+                        DisplayTimeString = ""
                         ' Filter by altitude and ground status
                         If strSessionType = "L" Or strSessionType = "A" Then
                             If NullTest(FlightsRow("FirstAltitude").ToString) = True And NullTest(FlightsRow("LastAltitude").ToString) = True Then

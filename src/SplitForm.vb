@@ -113,16 +113,16 @@ Public Class SplitForm
                             ' Catch. Other separators have no partner: "G-ABCD/A320" gives "A320".
                             strICAOType = strICAOType.Substring(0, iLen - 1)
                         End If
+                        MsgLabel.Text = "Splitting Registration " & strRegistration
+                        ' Lets the progress label repaint during a long run.
+                        Application.DoEvents()
+                        AircraftRow("Registration") = strRegistration
+                        AircraftRow("ICAOTypeCode") = strICAOType
+                        ' Each row is written back as it is split, so rows saved before an error
+                        ' stay changed. A row without the separator is left as it is.
+                        Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
+                        iCnt = iCnt + 1
                     End If
-                    MsgLabel.Text = "Splitting Registration " & strRegistration
-                    ' Lets the progress label repaint during a long run.
-                    Application.DoEvents()
-                    AircraftRow("Registration") = strRegistration
-                    AircraftRow("ICAOTypeCode") = strICAOType
-                    ' Each row is written back as it is split, so rows saved before an error stay
-                    ' changed.
-                    Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
-                    iCnt = iCnt + 1
                     Form1.AircraftBindingSource.MoveNext()
                     AircraftRow = Form1.GetRow()
                 Next
