@@ -112,7 +112,7 @@ Partial Public Class Form1
                             sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", sCode)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS Between @StartCode and @EndCode"
                         Else
-                            MsgLabel.Text = "Re-Populate Terminated"
+                            nRetCode = 2
                             Exit Sub
                         End If
                     End If
@@ -124,7 +124,7 @@ Partial Public Class Form1
                             sqliteSelectCommand1.Parameters.AddWithValue("@StartCode", strCodeToEdit)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS >= @StartCode"
                         Else
-                            MsgLabel.Text = "Re-Populate Terminated"
+                            nRetCode = 2
                             Exit Sub
                         End If
 
@@ -137,7 +137,7 @@ Partial Public Class Form1
                             sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", sCode)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS <= @EndCode"
                         Else
-                            MsgLabel.Text = "Re-Populate Terminated"
+                            nRetCode = 2
                             Exit Sub
                         End If
                     End If
@@ -147,7 +147,7 @@ Partial Public Class Form1
                         If strYesNo = vbYes Then
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft"
                         Else
-                            MsgLabel.Text = "Re-Populate Terminated"
+                            nRetCode = 2
                             Exit Sub
                         End If
                     End If
@@ -402,7 +402,7 @@ ExitProcedure:
                             Call BaseStation_Refresh()
                         End If
 
-                    Case 2  ' Terminated  Not used
+                    Case 2  ' Terminated: No to the range question
                         MsgLabel.Text = "Re-Populate Terminated"
 
                     Case 3  ' Error

@@ -152,6 +152,48 @@ Public Class DataMenuTests
     End Sub
 
     <Fact>
+    Public Sub SplitLeavesTheRowsWithoutTheSeparator()
+        Dim main As Form1 = PrepareFleet()
+        Query("UPDATE Aircraft SET Registration = 'EI-ABD%B38M' WHERE ModeS = '4CA124'")
+        Dim message As String = ""
+        Answer("Yes")
+        OnForm(Of SplitForm)(
+            Sub(form)
+                form.SeparatorBox.Text = "%"
+                form.SplitButton.PerformClick()
+                message = form.MsgLabel.Text
+            End Sub)
+
+        main.RegistrationICAOTypeCodeSplitToolStripMenuItem.PerformClick()
+
+        Assert.Equal("Registration/ICAO Type Code split for" & vbCrLf & "1 Record", message)
+        Assert.Equal("G-ABCD/A320,G-ABCE,EI-ABC,EI-ABD", Column("Registration"))
+        Assert.Equal("A320,A319,B738,B38M", Column("ICAOTypeCode"))
+    End Sub
+
+    <Fact>
+    Public Sub ASingleDeleteAfterAFailedSessionDeleteDeletesTheAircraft()
+        Dim main As Form1 = PrepareFleet()
+        Dim message As String = ""
+        Answer("Yes", "Yes")
+        OnForm(Of SessionsManagementForm)(
+            Sub(form)
+                form.SessionsListBox.SetSelected(1, True)
+                Query("DELETE FROM Sessions WHERE SessionID = 1")
+                form.DeleteSessionButton.PerformClick()
+                message = form.SessionMsgLabel.Text
+            End Sub)
+        main.DeleteSessionsToolStripMenuItem.PerformClick()
+        main.CodeBox.Text = "400A02"
+
+        main.DeleteButton.PerformClick()
+
+        Assert.StartsWith("SD1 Delete failed", message)
+        Assert.Null(Row("400A02"))
+        Assert.Single(Query("SELECT * FROM Sessions").Rows)
+    End Sub
+
+    <Fact>
     Public Sub DeleteSessionsDeletesTheChosenSessionsAndTheirFlights()
         Dim main As Form1 = PrepareFleet()
         Answer("Yes", "Yes")

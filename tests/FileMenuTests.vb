@@ -49,6 +49,38 @@ Public Class FileMenuTests
     End Sub
 
     <Fact>
+    Public Sub CancelInAFileDialogAfterAnEarlierUseDoesNothing()
+        Dim main As Form1 = PrepareAircraft({"4CA123", "EI-ABC", "Boeing 737-8AS"})
+        Dim backup As String = DbFolder & "backup-basestation.sqb"
+        Dim messages As New List(Of String)
+        For Each job In {Tuple.Create(main.BSILoadToolStripMenuItem, {"file:" & WriteFile("plain.bsi", "400A01 G-ABCD"), "Yes"}), Tuple.Create(main.BSILoadToolStripMenuItem, {"Cancel"}),
+                         Tuple.Create(main.ImportToolStripMenuItem, {"Yes", "file:" & WriteFile("major.txt", "400A02|G-ABCE||Airbus A319|||"), "Yes"}),
+                         Tuple.Create(main.ImportToolStripMenuItem, {"Yes", "Cancel"}), Tuple.Create(main.ImportCSVToolStripMenuItem, {"Yes", "Cancel"}),
+                         Tuple.Create(main.BackupDatabaseToolStripMenuItem, {"Yes", "file:" & backup}), Tuple.Create(main.ExportToolStripMenuItem, {"Cancel"}),
+                         Tuple.Create(main.BackupDatabaseToolStripMenuItem, {"Yes", "Cancel"})}
+            Answer(job.Item2)
+            job.Item1.PerformClick()
+            messages.Add(main.MsgLabel.Text)
+        Next
+
+        Assert.Equal({"BSI Load Cancelled", "Import cancelled", "CSV Load cancelled", "Backup cancelled"}, {messages(1), messages(3), messages(4), messages(7)})
+        Assert.Equal(IO.File.ReadAllBytes(DbFolder & "BaseStation.sqb"), IO.File.ReadAllBytes(backup))
+    End Sub
+
+    <Fact>
+    Public Sub ExportAnsweredNoLeavesTheNextImportWorking()
+        Dim main As Form1 = PrepareAircraft({"4CA123", "EI-ABC", "Boeing 737-8AS"})
+        Answer("file:" & DbFolder & "export.txt", "No")
+        main.ExportToolStripMenuItem.PerformClick()
+        Answer("Yes", "file:" & WriteFile("major.txt", "400A01|G-ABCD||Airbus A320|||"), "Yes")
+
+        main.ImportToolStripMenuItem.PerformClick()
+
+        Assert.Equal("1 Imported Records added to Database and 0 updated and 0 skipped", main.MsgLabel.Text)
+        Assert.Equal("G-ABCD", Row("400A01")("Registration"))
+    End Sub
+
+    <Fact>
     Public Sub ImportMajorFieldsAddsAndOverwritesRows()
         Dim main As Form1 = PrepareAircraft({"4CA123", "EI-OLD", "Old type"})
         Dim file As String = WriteFile("major.txt", "ModeS|Registration|ICAOTypeCode|Type|SerialNo|RegisteredOwners|OperatorFlagCode",

@@ -128,6 +128,26 @@ Public Class LogsTests
     End Sub
 
     <Fact>
+    Public Sub ADayOfTheLocalLogDropsDuplicatesAndShowsEachFlightsTime()
+        Dim main As Form1 = PrepareSessions()
+        Query("INSERT INTO Flights (SessionID, AircraftID, StartTime, EndTime, Callsign, FirstIsOnGround, LastIsOnGround) VALUES (1, 4, '2026-12-01 09:20:00', '2026-12-01 09:25:00', 'EZY2', 1, 1)")
+        Dim local As String = DbFolder & "local-day.txt"
+        Answer("input:2026-12-01", "file:" & local, "Yes")
+        OnForm(Of SessionsManagementForm)(
+            Sub(form)
+                form.SessionsListBox.SetSelected(1, True)
+                form.ChopCheckBox.Checked = True
+                form.GatwickLogButton.PerformClick()
+            End Sub)
+
+        main.GatwickLogToolStripMenuItem.PerformClick()
+
+        Dim lines() As String = IO.File.ReadAllLines(local)
+        Assert.Single(lines, Function(l) l.Contains("RYR1AB"))
+        Assert.Contains(lines, Function(l) l.StartsWith("      09:30 BAW123"))
+    End Sub
+
+    <Fact>
     Public Sub SearchFlightsFindsTheFlightsOfACodeAndSavesThem()
         Dim main As Form1 = PrepareSessions()
         Dim results As String = DbFolder & "search.txt"

@@ -80,6 +80,62 @@ Public Class LookupTests
     End Sub
 
     <Fact>
+    Public Sub RePopulateWithNoRangeAsksForTheWholeDatabase()
+        Dim main As Form1 = PrepareAircraft("4CA123", "4CA124", "400A01")
+        main.TabControl1.SelectedTab = main.TabPage4
+        main.RPStartCodeBox.Text = "4CA123"
+        main.RPEndCodeBox.Text = "4CA123"
+        Answer("Yes")
+        main.RePopulateButton.PerformClick()
+        main.RPStartCodeBox.Text = ""
+        main.RPEndCodeBox.Text = ""
+        Dim asked As List(Of String) = Answer("Yes", "No")
+
+        main.RePopulateButton.PerformClick()
+        main.RePopulateButton.PerformClick()
+
+        Assert.Contains("Re-Populate your entire DALTETEC Database", asked(0))
+        Assert.Equal("Re-Populate Terminated", main.MsgLabel.Text)
+        Assert.Equal("EI-ABD", Row("4CA124")("Registration"))
+        Assert.Equal("G-ABCD", Row("400A01")("Registration"))
+    End Sub
+
+    <Fact>
+    Public Sub RangeJobsRefuseANonHexCodeAndForgetItAtTheNextClick()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        SetColumn("Registration", "EI-OLD", "4CA123")
+        Dim asked As New List(Of String)
+        For Each job In {Tuple.Create(main.TabPage2, main.StartCodeBox, main.EndCodeBox, main.PopulateButton),
+                         Tuple.Create(main.TabPage4, main.RPStartCodeBox, main.RPEndCodeBox, main.RePopulateButton),
+                         Tuple.Create(main.TabPage5, main.FPStartCodeBox, main.FPEndCodeBox, main.FlagPopulateButton)}
+            main.TabControl1.SelectedTab = job.Item1
+            job.Item2.Text = "4CA12G"
+            job.Item3.Text = "4CA130"
+            Dim shown As List(Of String) = Answer("OK")
+            job.Item4.PerformClick()
+            asked.AddRange(shown)
+        Next
+        OnForm(Of DataCorrectionForm)(
+            Sub(form)
+                form.StartCodeBox.Text = "4CA12G"
+                form.EndCodeBox.Text = "4CA130"
+                form.DePopulateButton.PerformClick()
+                form.StartCodeBox.Text = ""
+                form.EndCodeBox.Text = "4CA123"
+                form.DePopulateButton.PerformClick()
+            End Sub)
+        Dim corrections As List(Of String) = Answer("OK", "No")
+
+        main.DataCorrectionToolStripMenuItem.PerformClick()
+
+        asked.AddRange(corrections)
+        Assert.Equal(5, asked.Count)
+        Assert.All(asked.Take(4), Sub(message) Assert.Contains("Start Code 4CA12G is invalid", message))
+        Assert.Contains("from the start of your database to code 4CA123", asked(4))
+        Assert.Equal("EI-OLD", Row("4CA123")("Registration"))
+    End Sub
+
+    <Fact>
     Public Sub PopulateFlagReplacesTheOperatorFlagCodeOfTheRange()
         Dim main As Form1 = PrepareAircraft("4CA120", "4CA123", "4CA124", "400A01")
         SetColumn("OperatorFlagCode", "XXX", "4CA120", "4CA123", "400A01")
@@ -113,6 +169,33 @@ Public Class LookupTests
         Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
         Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
         Assert.Equal("Records processed 1", main.MsgLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AutoPopulateStopsWithoutASessionAndWaitsForTheFirstFlightOfOne()
+        Dim main As Form1 = PrepareAircraft("4CA123")
+        nSleepPeriod = 50
+        main.TabControl1.SelectedTab = main.TabPage3
+        Answer("Yes")
+        main.StartButton.PerformClick()
+        Assert.StartsWith("AP29", main.MsgLabel.Text)
+
+        Query("INSERT INTO Sessions (LocationID, StartTime) VALUES (1, '2026-12-01 08:00:00')")
+        Dim ticks As Integer = 0
+        Dim watch As New Timer With {.Interval = 500}
+        AddHandler watch.Tick, Sub()
+                                   ticks += 1
+                                   If ticks = 1 Then Query("INSERT INTO Flights (SessionID, AircraftID, StartTime, Callsign) VALUES (1, 1, '2026-12-01 09:00:00', 'RYR1AB')")
+                                   If ticks = 20 Then main.StopButton.PerformClick()
+                               End Sub
+        watch.Start()
+        Answer("Yes")
+        WhenShown(main.PopulatedBox, "4CA123", Sub() main.StopButton.PerformClick())
+
+        main.StartButton.PerformClick()
+        watch.Stop()
+
+        Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
     End Sub
 
     <Fact>

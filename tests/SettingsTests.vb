@@ -79,14 +79,13 @@ Public Class SettingsTests
                 settings.Add(ReadIni("GAS", "Defaults", "AutoLoad") & ReadIni("GAS", "Defaults", "Sound") & ReadIni("GAS", "Defaults", "BSRefresh"))
                 settings.Add(main.NoAutoButton.Checked & " " & bSoundSelect & " " & bRefresh)
                 form.DefaultsButton.PerformClick()
+                settings.Add(bSoundSelect & " " & bRefresh)
             End Sub)
 
         main.OptionsToolStripMenuItem.PerformClick()
 
-        Assert.Equal({"011", "True True True"}, settings)
+        Assert.Equal({"011", "True True True", "False False"}, settings)
         Assert.Equal("000", ReadIni("GAS", "Defaults", "AutoLoad") & ReadIni("GAS", "Defaults", "Sound") & ReadIni("GAS", "Defaults", "BSRefresh"))
-        bSoundSelect = False
-        bRefresh = False
     End Sub
 
     <Fact>

@@ -50,6 +50,11 @@ Public Class SingleRecordsTests
         main.CodeBox.Text = "4CA12"
         main.GetButton.PerformClick()
         Assert.Contains("4CA12 is invalid", main.Msg3Label.Text)
+
+        main.CodeBox.Text = ""
+        main.RegistrationBox.Text = "G-ABCD"
+        main.GetButton.PerformClick()
+        Assert.Equal("Details retrieved from the DALTETEC Database", main.MsgLabel.Text)
     End Sub
 
     <Fact>
