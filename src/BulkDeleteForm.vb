@@ -12,6 +12,7 @@ Public Class BulkDeleteForm
         Dim DelCount As Integer = 0
         Dim bRetry As Boolean = False
         Dim nRetryCounter As Integer = 0
+        Dim bUpdateFailed As Boolean = False
         ClearMessages()
         ' The database path from the INI file is joined directly to the file name, so the stored
         ' path must end with a separator. The double quotes keep a path with spaces intact.
@@ -19,6 +20,7 @@ Public Class BulkDeleteForm
             Form1.SqLiteConnection1.ConnectionString = "data source=""" & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb"""
         End If
         Try
+            BulkDeleteButton.Enabled = False
             strICAOType = UCase(ICAOBox.Text)
             Dim msg As Object = MsgBox("This DELETE operation MUST NOT be run whilst BaseStation is running. Please take a backup first as there is no UNDO function for this function. Are you sure you want to DELETE ALL DALTETEC Aircraft data and Flights for ICAO Type " & strICAOType & "?", Buttons:=MsgBoxStyle.YesNo, Title:="DALTETEC DB ICAO Type Delete")
             If (msg = vbYes) Then
@@ -74,6 +76,7 @@ Public Class BulkDeleteForm
                         ' can no longer be read.
                         strCode = AircraftRow("ModeS")
                         AircraftRow.Delete()
+                        bUpdateFailed = False
                         Try
                             Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                         Catch When Err.Number = 5
@@ -84,17 +87,18 @@ Public Class BulkDeleteForm
                             While bRetry = True
                                 Try
                                     bRetry = False
-                                    Form1.BaseStation.Clear()
                                     Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                                 Catch When Err.Number = 5
                                     bRetry = True
                                     nRetryCounter = nRetryCounter + 1
                                     If nRetryCounter > nRetryCount Then
                                         MsgLabel.Text = "BD6 DB Update failed - Database unavailable"
+                                        bUpdateFailed = True
                                         Exit While
                                     End If
                                 Catch Ex As Exception
                                     MsgLabel.Text = "BD7 Update Error " & Err.Number & " " & Err.Description
+                                    bUpdateFailed = True
                                 End Try
                             End While
                             If bRetry = False Then
@@ -102,12 +106,13 @@ Public Class BulkDeleteForm
                             End If
                         Catch Ex As Exception
                             MsgLabel.Text = "BD8 Update Error " & Err.Number & " " & Err.Description
+                            bUpdateFailed = True
                         End Try
-                        MsgLabel.Text = "Code " & UCase(strCode) & " deleted from the DALTETEC Database"
+                        If Not bUpdateFailed Then MsgLabel.Text = "Code " & UCase(strCode) & " deleted from the DALTETEC Database"
                         ' This lets the label repaint during the loop, but it also processes other
                         ' queued input.
                         Application.DoEvents()
-                        DelCount = DelCount + 1
+                        If Not bUpdateFailed Then DelCount = DelCount + 1
                         Form1.AircraftBindingSource.MoveNext()
                     Next RecCount
                     MsgLabel.Text = DelCount & " Records deleted for ICAO Type " & strICAOType
@@ -119,6 +124,8 @@ Public Class BulkDeleteForm
             End If
         Catch Ex As Exception
             MsgLabel.Text = "Delete failed at Code " & UCase(strCode)
+        Finally
+            BulkDeleteButton.Enabled = True
         End Try
     End Sub
 
