@@ -108,6 +108,7 @@ Public Class DataCorrectionForm
                 Exit Sub
             End Try
 
+            ChangeTypeButton.Enabled = False
             Try
                 ' Rows are visited through AircraftBindingSource and Form1.GetRow, not by index.
                 ' nRowCount only caps the number of passes.
@@ -135,17 +136,20 @@ Public Class DataCorrectionForm
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CT5 DB Updated failed - Database unavailable"
+                                    nErrorFlag = 1
                                     Exit While
                                 End If
                                 Continue While
                             Catch
                                 MsgLabel.Text = "CT6 Update Error " & Err.Number & " " & Err.Description
+                                nErrorFlag = 1
                             End Try
                         End While
                     End Try
 
-                    ' Counted on every pass, including a pass whose Update ended in one of the
-                    ' error messages above.
+                    ' A pass whose Update ended in one of the error messages above stops the loop
+                    ' and is not counted.
+                    If nErrorFlag <> 0 Then Exit For
                     nChangeCount = nChangeCount + 1
                     Form1.AircraftBindingSource.MoveNext()      '' Move to next record in database
                     AircraftRow = Form1.GetRow()
@@ -156,7 +160,9 @@ Public Class DataCorrectionForm
 
                 Next
 
-                MsgLabel.Text = "Type changed for " & nChangeCount & " Records"
+                If nErrorFlag = 0 Then
+                    MsgLabel.Text = "Type changed for " & nChangeCount & " Records"
+                End If
 
             Catch
                 ' Any exception inside the loop ends up here, including one from GetRow or a cell
@@ -164,6 +170,7 @@ Public Class DataCorrectionForm
                 MsgLabel.Text = "Current Type " & strStoreType & " not found on DALTETEC Database"
 
             End Try
+            ChangeTypeButton.Enabled = True
 
         End If
     End Sub
@@ -251,6 +258,7 @@ Public Class DataCorrectionForm
                 Exit Sub
             End Try
 
+            ChangeOperatorButton.Enabled = False
             Try
                 For nCount = 1 To nRowCount
                     strCode = AircraftRow.Item("ModeS")
@@ -273,15 +281,18 @@ Public Class DataCorrectionForm
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CO5 DB Update failed - Database unavailable"
+                                    nErrorFlag = 1
                                     Exit While
                                 End If
                                 Continue While
                             Catch
                                 MsgLabel.Text = "CO6 Update Error " & Err.Number & " " & Err.Description
+                                nErrorFlag = 1
                             End Try
                         End While
                     End Try
 
+                    If nErrorFlag <> 0 Then Exit For
                     nChangeCount = nChangeCount + 1
                     Form1.AircraftBindingSource.MoveNext()      '' Move to next record in database
                     AircraftRow = Form1.GetRow()
@@ -289,12 +300,15 @@ Public Class DataCorrectionForm
                     System.Windows.Forms.Application.DoEvents()
                 Next
 
-                MsgLabel.Text = "Operator changed for " & nChangeCount & " Records"
+                If nErrorFlag = 0 Then
+                    MsgLabel.Text = "Operator changed for " & nChangeCount & " Records"
+                End If
 
             Catch
                 MsgLabel.Text = "Current Operator " & strStoreOperator & " not found on DALTETEC Database"
 
             End Try
+            ChangeOperatorButton.Enabled = True
 
         End If
     End Sub
@@ -385,6 +399,7 @@ Public Class DataCorrectionForm
                 Exit Sub
             End Try
 
+            ChangeICAOTypeButton.Enabled = False
             Try
                 For nCount = 1 To nRowCount
                     strCode = AircraftRow.Item("ModeS")
@@ -407,16 +422,19 @@ Public Class DataCorrectionForm
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CI2 DB Update failed - Database unavailable"
+                                    nErrorFlag = 1
                                     Exit While
                                 End If
                                 Continue While
                             Catch
                                 MsgLabel.Text = "CI3 Update Error " & Err.Number & " " & Err.Description
+                                nErrorFlag = 1
                             End Try
                         End While
                     End Try
 
 
+                    If nErrorFlag <> 0 Then Exit For
                     nChangeCount = nChangeCount + 1
                     Form1.AircraftBindingSource.MoveNext()      '' Move to next record in database
                     AircraftRow = Form1.GetRow()
@@ -425,12 +443,15 @@ Public Class DataCorrectionForm
 
                 Next
 
-                MsgLabel.Text = "ICAO Type changed for " & nChangeCount & " Records"
+                If nErrorFlag = 0 Then
+                    MsgLabel.Text = "ICAO Type changed for " & nChangeCount & " Records"
+                End If
 
             Catch
                 MsgLabel.Text = "Current ICAO Type " & strStoreICAOType & " not found on DALTETEC Database"
 
             End Try
+            ChangeICAOTypeButton.Enabled = True
 
         End If
     End Sub
