@@ -156,7 +156,12 @@ Public Class EMailSetUpForm
             ' The name, the enabled flag and the menu items are already applied at this point. A
             ' rejected altitude below exits without changing the stored UpperAlt or AltDiff. CInt
             ' rounds decimals to the nearest even number, so "12.5" gives 12 and "13.5" gives 14.
-            nUpperAltitude = CInt(MaxAltitudeBox.Text)          'current altitude to be considered as top of diff
+            Try
+                nUpperAltitude = CInt(MaxAltitudeBox.Text)          'current altitude to be considered as top of diff
+            Catch ex As OverflowException
+                EMailMsgLabel.Text = "Invalid Maximium Altitude"
+                Exit Sub
+            End Try
         Else
             EMailMsgLabel.Text = "Invalid Maximium Altitude"
             Exit Sub
@@ -172,7 +177,12 @@ Public Class EMailSetUpForm
         End If
 
         If IsNumeric(AltitudeDiffBox.Text) And AltitudeDiffBox.Text <> "" Then
-            nAltDiff = CInt(AltitudeDiffBox.Text)              'to get max altitudes between entry altitude
+            Try
+                nAltDiff = CInt(AltitudeDiffBox.Text)              'to get max altitudes between entry altitude
+            Catch ex As OverflowException
+                EMailMsgLabel.Text = "Invalid Altitude Difference"
+                Exit Sub
+            End Try
         Else
             EMailMsgLabel.Text = "Invalid Altitude Difference"
             Exit Sub
