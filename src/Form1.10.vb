@@ -176,6 +176,7 @@ Partial Public Class Form1
                     ' Add the text field stuff - Populate with current Type
                     AircraftRow("ICAOTypeCode") = strICAOType
 
+                    bError = False
                     Try
                         ' Update is given the whole table, but the adapter writes only rows whose
                         ' state has changed. Each pass therefore sends just the row that was
@@ -208,13 +209,17 @@ Partial Public Class Form1
 
                             Catch ' Some Other Error
                                 MsgLabel.Text = "IC6 Update Error " & CStr(Err.Number) & " " & Err.Description
+                                bError = True
+                                Exit Do
                             End Try
                         Loop
 
                     End Try
 
                     ' Increment update count
-                    iUpdateCount = iUpdateCount + 1
+                    If bError = False Then
+                        iUpdateCount = iUpdateCount + 1
+                    End If
 
                     ' Move to next record, which makes it the first record to be tackled - need to loop until count = number of records
                     AircraftBindingSource.MoveNext()
@@ -232,9 +237,9 @@ Partial Public Class Form1
                 ' Refresh repaints the label now rather than waiting for the next idle message.
                 Msg2Label.Refresh()
 
-            Catch ' Hex Not Found
+            Catch ' Some Other Error
 
-                MsgLabel.Text = "Code " & UCase(strCode) & " not found on DALTETEC Database"
+                MsgLabel.Text = "ICAO Load Error " & CStr(Err.Number) & " " & Err.Description
                 CodeBox.Text = sMsg
 
             End Try
@@ -291,6 +296,7 @@ Partial Public Class Form1
 
         ' File number 5 must not be open anywhere else while this runs.
         FileOpen(5, strCtryFile, OpenMode.Input) ' Open file.
+        Try
         Do Until EOF(5) ' Loop until end of file.
 
             strMsg = LineInput(5)
@@ -330,8 +336,9 @@ Partial Public Class Form1
             icnt = icnt + 1
 
         Loop
-
-        FileClose(5) ' Close file.
+        Finally
+            FileClose(5) ' Close file.
+        End Try
 
 
     End Sub
@@ -440,7 +447,8 @@ Partial Public Class Form1
                 iRowCount = BaseStation.Aircraft.Rows.Count
 
                 ' Set Progress Bar step
-                ProgressBar1.Step = 100 / iRowCount
+                ProgressBar1.Maximum = iRowCount
+                ProgressBar1.Step = 1
 
                 ' Store the first row in the table
                 AircraftRow = GetRow()
@@ -650,42 +658,42 @@ Partial Public Class Form1
                 ProgressBar1.PerformStep()
 
                 ' Check if Interested field is null & if so set to false
-                If AircraftRow("Interested") Then
+                If Not IsDBNull(AircraftRow("Interested")) AndAlso CBool(AircraftRow("Interested")) Then
                     AircraftRow("Interested") = -1
                 Else
                     AircraftRow("Interested") = 0
                 End If
 
                 ' Check if UserBool1 field is null & if so set to false
-                If AircraftRow("UserBool1") Then
+                If Not IsDBNull(AircraftRow("UserBool1")) AndAlso CBool(AircraftRow("UserBool1")) Then
                     AircraftRow("UserBool1") = -1
                 Else
                     AircraftRow("UserBool1") = 0
                 End If
 
                 ' Check if UserBool2 field is null & if so set to false
-                If AircraftRow("UserBool2") Then
+                If Not IsDBNull(AircraftRow("UserBool2")) AndAlso CBool(AircraftRow("UserBool2")) Then
                     AircraftRow("UserBool2") = -1
                 Else
                     AircraftRow("UserBool2") = 0
                 End If
 
                 ' Check if UserBool3 field is null & if so set to false
-                If AircraftRow("UserBool3") Then
+                If Not IsDBNull(AircraftRow("UserBool3")) AndAlso CBool(AircraftRow("UserBool3")) Then
                     AircraftRow("UserBool3") = -1
                 Else
                     AircraftRow("UserBool3") = 0
                 End If
 
                 ' Check if UserBool4 field is null & if so set to false
-                If AircraftRow("UserBool4") Then
+                If Not IsDBNull(AircraftRow("UserBool4")) AndAlso CBool(AircraftRow("UserBool4")) Then
                     AircraftRow("UserBool4") = -1
                 Else
                     AircraftRow("UserBool4") = 0
                 End If
 
                 ' Check if UserBool5 field is null & if so set to false
-                If AircraftRow("UserBool5") Then
+                If Not IsDBNull(AircraftRow("UserBool5")) AndAlso CBool(AircraftRow("UserBool5")) Then
                     AircraftRow("UserBool5") = -1
                 Else
                     AircraftRow("UserBool5") = 0
