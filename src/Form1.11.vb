@@ -175,6 +175,8 @@ Partial Public Class Form1
                 End If
             Else
                 MsgLabel.Text = "AP24 Read Error " & Err.Number & " " & Err.Description
+                AutoPopReset()
+                Exit Sub
             End If
         End Try
 
@@ -244,8 +246,8 @@ Partial Public Class Form1
             '' Populate the FlightsRow fields with the last flights data
             gAircraftRef = FlightsRow("AircraftID")
             strCallSign = FlightsRow("Callsign").ToString
-            strLastLat = FlightsRow("FirstLat").ToString
-            strLastLong = FlightsRow("FirstLon").ToString
+            strLastLat = FlightsRow("LastLat").ToString
+            strLastLong = FlightsRow("LastLon").ToString
             strLastTrack = FlightsRow("LastTrack").ToString
             ' LastAltitude is read only when present. Otherwise nLastAltitude keeps the value from
             ' an earlier flight.
@@ -254,11 +256,11 @@ Partial Public Class Form1
             End If
             strLastGroundSpeed = FlightsRow("LastGroundSpeed").ToString
 
-            If nLastSquawk > 0 Then
+            If NullTest(FlightsRow("LastSquawk").ToString) = False Then
                 nLastSquawk = FlightsRow("LastSquawk")
             End If
 
-            If nVerticalRate > 0 Then
+            If NullTest(FlightsRow("LastVerticalRate").ToString) = False Then
                 nVerticalRate = FlightsRow("LastVerticalRate")
             End If
             '' Now check the Aircraft table for record matching AircraftID from current flight
@@ -385,9 +387,6 @@ Partial Public Class Form1
                             Application.DoEvents()
                         End If
 
-                        ''new code to initiate the retry cycle unpopulated record found
-                        r = 0
-
                         ' A lookup is made only when Registration or Type is empty. Complete
                         ' records are still counted in cntr2 and checked for the Not Seen alert.
                         If NullTest(AircraftRow("Registration").ToString) OrElse NullTest(AircraftRow("Type").ToString) Then
@@ -405,6 +404,8 @@ Partial Public Class Form1
                             x1 = x1 + 1
 
                             If bGASFail = False Then
+                                ''new code to initiate the retry cycle unpopulated record found
+                                r = 0
 
                                 ' The lookup reports "Not Found" in the registration. Such codes
                                 ' go to the Unknowns list and the record is left unchanged.
@@ -614,7 +615,7 @@ NextPass:
                 Msg2Label.Text = "No DALTETEC DB records have been updated"
             Case 1
                 If nRecordsPopulated = 1 Then
-                    MsgLabel.Text = "Records processed 1"
+                    MsgLabel.Text = "Records processed " & cntr2
                     Msg2Label.Text = "Details from the Gatwick Aviation Society Website added to the DALTETEC DB for " & nRecordsPopulated & " record"
                 Else
                     MsgLabel.Text = "Records processed " & cntr2
