@@ -67,6 +67,7 @@ Partial Public Class Form1
         Dim nBadCode As Integer = 0
         Dim ncount As Integer = 0
         Dim bRetry As Boolean = False
+        Dim bDbFailed As Boolean = False
         Dim icnt As Integer = 0
         Dim nLoaded As Integer = 0
         Dim qReq As Object
@@ -118,11 +119,17 @@ Partial Public Class Form1
 
                     ' Each line is one aircraft and is written before the next line is read, so an
                     ' error part way through leaves all earlier lines stored.
-                    Do While (Not EOF(6))
+                    Do While (Not EOF(6)) And (Not bStopped)
                         ' Every per-line field is reset here, so a column missing from a short
                         ' line stays blank instead of keeping the previous line's value.
                         ' strRegistration, strType, strSerialNo, strStatus, strDeRegDate and
-                        ' strMTOW are form-level and are not reset in this list.
+                        ' strMTOW are form-level and are reset here as well.
+                        strRegistration = ""
+                        strType = ""
+                        strSerialNo = ""
+                        strStatus = ""
+                        strDeRegDate = ""
+                        strMTOW = ""
                         FirstCreated = ""
                         LastModified = ""
                         ModeS = ""
@@ -642,8 +649,9 @@ Partial Public Class Form1
                                 End If
 
                                 ' Everything from here to the Catch is the update path for a code
-                                ' already stored. Any exception raised in this block goes to the
-                                ' Catch, which builds a new row for this code and counts it as
+                                ' already stored. Any exception raised in this block, except a
+                                ' read or update whose retries failed, goes to the Catch, which
+                                ' builds a new row for this code and counts it as
                                 ' added. That includes errors from any call, assignment or
                                 ' conversion below. Inside the block, only a busy error on the
                                 ' first Fill or Update is handled; any other error on that first
@@ -687,7 +695,8 @@ Partial Public Class Form1
                                                 icnt = icnt + 1
                                                 If icnt > nRetryCount Then
                                                     MsgLabel.Text = "CS2 DB Read failed - Database unavailable"
-                                                    Exit Do
+                                                    bDbFailed = True
+                                                    Throw New DataException(MsgLabel.Text)
                                                 End If
 
                                             Catch ex As Exception
@@ -990,23 +999,26 @@ Partial Public Class Form1
                                                 icnt = icnt + 1
                                                 If icnt > nRetryCount Then
                                                     MsgLabel.Text = "CS5 DB Update failed - Database unavailable"
-                                                    Exit Do
+                                                    bDbFailed = True
+                                                    Throw New DataException(MsgLabel.Text)
                                                 End If
                                             Catch ex As Exception
 
                                                 MsgLabel.Text = "CS6 Update Error " + CStr(Err.Number) + " " + Err.Description
+                                                bDbFailed = True
+                                                Throw New DataException(MsgLabel.Text, ex)
 
                                             End Try
                                         Loop
 
                                     End Try
 
-                                    ' Counted once the block above completes. This includes the
-                                    ' case where the update retries gave up or showed an error,
-                                    ' because those handlers do not rethrow.
+                                    ' Counted once the block above completes. If the update
+                                    ' retries gave up or showed an error, those handlers end the
+                                    ' load instead, so the record is not counted.
                                     nUpdated = nUpdated + 1
 
-                                Catch
+                                Catch When Not bDbFailed
 
                                     'Add record
                                     NewAircraftRow = BaseStation.Aircraft.NewRow                   'create a new row
@@ -1306,18 +1318,21 @@ Partial Public Class Form1
                                                 icnt = icnt + 1
                                                 If icnt > nRetryCount Then
                                                     MsgLabel.Text = "CS8 DB Update failed - Database unavailable"
-                                                    Exit Do
+                                                    bDbFailed = True
+                                                    Throw New DataException(MsgLabel.Text)
                                                 End If
                                             Catch ex As Exception
 
                                                 MsgLabel.Text = "CS9 Update Error " + CStr(Err.Number) + " " + Err.Description
+                                                bDbFailed = True
+                                                Throw New DataException(MsgLabel.Text, ex)
 
                                             End Try
                                         Loop
                                     End Try
 
-                                    ' Same rule as for nUpdated: the record counts as added even
-                                    ' if the insert retries gave up or showed an error.
+                                    ' Same rule as for nUpdated: if the insert retries gave up or
+                                    ' showed an error, the load ends and the record is not counted.
                                     nAdded = nAdded + 1                 'Code hasnt been found
                                 End Try
 
