@@ -99,9 +99,9 @@ Partial Public Class Form1
         'Set up tooltip times
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
-        ' 1,000,000 ms is about 16.7 minutes, so a tooltip stays up while the pointer rests on the
-        ' control.
-        ToolTip1.AutoPopDelay = 1000000
+        ' Short.MaxValue (32,767 ms, about 33 seconds) is the longest delay a tip honours, so a
+        ' tooltip stays up as long as it can while the pointer rests on the control.
+        ToolTip1.AutoPopDelay = Short.MaxValue
 
         'Preparation for BaseStation Archive/History Function
         ArchiveToolStripMenuItem.Visible = False
@@ -238,9 +238,11 @@ Partial Public Class Form1
                 If AircraftRow.Item("UserBool3").ToString() <> "" Then bUserBool3 = CType(AircraftRow.Item("UserBool3"), Boolean)
             End If
         Catch ex As Exception
-            ' Every exception in the lookup ends up here, including an empty result that makes
-            ' GetRow throw. So any failure is reported as "not found".
-            If strCode <> "" Then
+            ' Every exception in the lookup ends up here. An empty result makes GetRow throw
+            ' and is reported as "not found"; any other failure shows its own message.
+            If AircraftBindingSource.Current IsNot Nothing OrElse Not TypeOf ex Is NullReferenceException Then
+                MsgLabel.Text = "Lookup failed: " & ex.Message
+            ElseIf strCode <> "" Then
                 MsgLabel.Text = "Code " & UCase(strCode) & " not found on DALTETEC Database"
                 ' Puts the upper-cased text typed by the user back into the box with the failure
                 ' message.
