@@ -29,6 +29,7 @@ Partial Public Class Form1
         Dim FileLine As String
         Dim nQueue As Integer = 0
         Dim nEncOperator As String
+        Dim bReadFail As Boolean = False
 
         ' These shared fields are reset so that values from an earlier run cannot reach the first
         ' record.
@@ -80,13 +81,17 @@ Partial Public Class Form1
                                 Exit While
                             End If
                             ' This is tested before the next line is read, so the loop ends once
-                            ' 2001 lines have been counted.
-                            If nCount >= 2001 Then
+                            ' 2000 lines have been counted.
+                            If nCount >= 2000 Then
+                                nQueue = 5
                                 Exit While
                             End If
                             FileLine = LineInput(3)
+                            If FileLine = "" Then
+                                Continue While
+                            End If
                             ' Each line must hold a six-character code, then one delimiter at
-                            ' position 7, then the registration. A line shorter than seven
+                            ' position 7, then the registration. A non-empty line shorter than seven
                             ' characters raises an exception here, which the outer Catch reports
                             ' before ending the whole load.
                             If FileLine.Substring(6, 1) = "|" Then
@@ -141,6 +146,7 @@ Partial Public Class Form1
                                     ' One timestamp is used for both FirstCreated and LastModified
                                     ' on a new row, and for LastModified on an updated row.
                                     dateNow = Date.Now
+                                    bReadFail = False
 
                                     Try
                                         ' Fill appends to the table, so it is cleared first.
@@ -175,15 +181,21 @@ Partial Public Class Form1
                                                     ' attempts.
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS2 DB Read failed - Database unavailable"
+                                                        bReadFail = True
                                                         Exit Do
                                                     End If
                                                 Catch ex As Exception
                                                     MsgLabel.Text = "BS3 Read Error " & Err.Number & " " & Err.Description
+                                                    bReadFail = True
                                                 End Try
                                             Loop
                                         Catch ex As Exception
                                             Msg3Label.Text = "BS3A LOCKED"
+                                            bReadFail = True
                                         End Try
+                                        If bReadFail Then
+                                            Exit Try
+                                        End If
                                         ' Any exception from here to the end of this Try,
                                         ' including one from GetRow, sends control to the Catch
                                         ' below, and that Catch adds the code as a new aircraft.
@@ -233,8 +245,10 @@ Partial Public Class Form1
 
                                         End If
                                         ' This counts every code handled through the existing-row
-                                        ' path, whether or not a write took place.
-                                        nUpdated = nUpdated + 1
+                                        ' path whose change, if any, was written.
+                                        If Not BaseStation.HasChanges() Then
+                                            nUpdated = nUpdated + 1
+                                        End If
                                     Catch
                                         AircraftDBRow = BaseStation.Aircraft.NewRow
                                         AircraftDBRow("FirstCreated") = dateNow
@@ -290,11 +304,15 @@ Partial Public Class Form1
                                         Catch ex As Exception
                                             Msg3Label.Text = "BS9A LOCKED"
                                         End Try
-                                        nAdded = nAdded + 1
+                                        If Not BaseStation.HasChanges() Then
+                                            nAdded = nAdded + 1
+                                        End If
                                     Finally
-                                        ' Any retry failure message shown in MsgLabel is cleared
-                                        ' here before the next line is read.
-                                        MsgLabel.Text = ""
+                                        ' MsgLabel is cleared here before the next line is read,
+                                        ' unless this line could not be read or written.
+                                        If Not (bReadFail Or BaseStation.HasChanges()) Then
+                                            MsgLabel.Text = ""
+                                        End If
                                     End Try
                                 Else
                                     nBadCodes = nBadCodes + 1
@@ -343,8 +361,13 @@ Partial Public Class Form1
                     msgResult = MsgBox("You are about to load the DALTETEC DB with your selected BSI records. Do you wish to continue?", MsgBoxStyle.YesNo, "BSI Load")
                     If msgResult = MsgBoxResult.Yes Then
 
+                        DisableButtons()
+
                         While EOF(3) = False
                             FileLine = LineInput(3)
+                            If FileLine = "" Then
+                                Continue While
+                            End If
                             If FileLine.Substring(6, 1) = "|" Then
                                 nCheck = FileLine.Length
                                 If FileLine.Substring(7, nCheck - 7).IndexOf("|") > -1 Then
@@ -367,6 +390,7 @@ Partial Public Class Form1
                                     ' The country is worked out before the Try so that strCountry
                                     ' is ready for a new row built in the Catch.
                                     GetCountry()
+                                    bReadFail = False
                                     Try
                                         BaseStation.Clear()
                                         sqliteSelectCommand1.CommandText = "Select * From Aircraft Where (ModeS = @ModeS)"
@@ -392,15 +416,21 @@ Partial Public Class Form1
                                                     nTries = nTries + 1
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS11 DB Read failed - Database unavailable"
+                                                        bReadFail = True
                                                         Exit Do
                                                     End If
                                                 Catch ex As Exception
                                                     MsgLabel.Text = "BS12 Read Error " & Err.Number & " " & Err.Description
+                                                    bReadFail = True
                                                 End Try
                                             Loop
                                         Catch ex As Exception
                                             Msg3Label.Text = "BS12A LOCKED"
+                                            bReadFail = True
                                         End Try
+                                        If bReadFail Then
+                                            Exit Try
+                                        End If
                                         AircraftRow = GetRow()
                                         ' Without a lookup, only the registration of an existing
                                         ' aircraft is changed. LastModified keeps its stored
@@ -431,7 +461,9 @@ Partial Public Class Form1
                                         Catch ex As Exception
                                             Msg3Label.Text = "BS15A LOCKED"
                                         End Try
-                                        nUpdated = nUpdated + 1
+                                        If Not BaseStation.HasChanges() Then
+                                            nUpdated = nUpdated + 1
+                                        End If
                                     Catch
                                         dateNow = Date.Now
                                         AircraftDBRow = BaseStation.Aircraft.NewRow
@@ -472,9 +504,13 @@ Partial Public Class Form1
                                         Catch ex As Exception
                                             Msg3Label.Text = "BS18A LOCKED"
                                         End Try
-                                        nAdded = nAdded + 1
+                                        If Not BaseStation.HasChanges() Then
+                                            nAdded = nAdded + 1
+                                        End If
                                     Finally
-                                        MsgLabel.Text = ""
+                                        If Not (bReadFail Or BaseStation.HasChanges()) Then
+                                            MsgLabel.Text = ""
+                                        End If
                                     End Try
                                 Else
                                     nBadCodes = nBadCodes + 1
