@@ -90,7 +90,7 @@ Partial Public Class Form1
             ' A count takes priority over the Unknowns box.
             Select Case PopulateCountBox.Text                               'Check for records count
                 Case Is <> ""
-                    If IsNumeric(PopulateCountBox.Text) = True Then         'Check for valid number
+                    If IsNumeric(PopulateCountBox.Text) = True AndAlso CDbl(PopulateCountBox.Text) >= 1 AndAlso CDbl(PopulateCountBox.Text) <= 1000 Then         'Check for valid number
                         nPopulateRecords = PopulateCountBox.Text            'Set maximum number of records to populate
                     Else
                         MsgLabel.Text = "The Count value must be within the range 1 through 1000"
@@ -403,6 +403,7 @@ NextRecord:
                         ' An error on any single row ends the whole run. The outer Finally still
                         ' runs.
                         MsgLabel.Text = "Populating Code " & strCode & " failed"
+                        nStatus = 7                                             'Row error, keep message
                         EnableButtons()
                         Exit Sub
                     End Try
@@ -450,7 +451,7 @@ NextRecord:
                         End Select
                     Case Is = 1                                                   'Updates made
                         If nPopulate = 1 Then
-                            MsgLabel.Text = "Records processed 1"
+                            MsgLabel.Text = "Records processed " & i - 1                                            'Adjust for pre-read
                             Msg2Label.Text = "Details from the Gatwick Aviation Society Website added to the DALTETEC DB for " _
                             & nPopulate & " record"
                             BaseStation_Refresh()
@@ -475,7 +476,7 @@ NextRecord:
                                 BaseStation_Refresh()
 
                             Case Else
-                                MsgLabel.Text = "Records processed " & i - 1                                        'Adjust for pre-read
+                                MsgLabel.Text = "Records processed " & i                                            'Loop exited at this row
                                 Msg2Label.Text = "Details from the Gatwick Aviation Society Website added to the DALTETEC DB for " _
                                & nPopulate & " records"
                                 BaseStation_Refresh()
@@ -517,8 +518,8 @@ NextRecord:
     ''' so callers must check the flag rather than the text.
     ''' </summary>
     Public Function FetchURL(ByVal SomeURL As String) As String
-        Dim sr As StreamReader
-        Dim webResponse As HttpWebResponse
+        Dim sr As StreamReader = Nothing
+        Dim webResponse As HttpWebResponse = Nothing
         Dim request As HttpWebRequest
         Dim strString As String = ""
         Try
@@ -537,6 +538,9 @@ NextRecord:
             MsgLabel.Text = "FU1 Website interrupt occurred. Check availability then try again"
             bGASFail = True
             Return strString
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+            If webResponse IsNot Nothing Then webResponse.Close()
         End Try
     End Function
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
