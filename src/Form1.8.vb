@@ -461,6 +461,7 @@ Partial Public Class Form1
 
         strCode = ""
         strRegistration = ""
+        strICAOType = ""
         strType = ""
         strSerialNo = ""
         strOperator = ""
@@ -477,6 +478,7 @@ Partial Public Class Form1
         If OpenFileDialog3.FileName <> "" Then
             ' File number 6 is shared by EOF, LineInput and FileClose below.
             FileOpen(6, OpenFileDialog3.FileName, OpenMode.Input)
+            Try
 
 
             'populate DB
@@ -488,11 +490,12 @@ Partial Public Class Form1
 
                     'this loop loads input from the text file into the DB
                     sBuff = LineInput(6)
+                    If sBuff.Split(","c).Length < 5 Then Continue Do
 
                     nLen = sBuff.Length
                     nStart = sBuff.IndexOf(",")
-                    ' When a line has fewer commas, the fields not found keep their values from
-                    ' the previous line.
+                    ' Lines with fewer than four commas are skipped above, so every field below
+                    ' is taken from the current line.
                     If nStart > -1 Then
                         strRegistration = sBuff.Substring(0, nStart)
                         sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
@@ -587,6 +590,9 @@ Partial Public Class Form1
                 Loop
 
             End If
+            Finally
+                FileClose(6)
+            End Try
         End If
 
         FileClose(6)
