@@ -84,13 +84,18 @@ Public Class ICAOTypeForm
                             ' with nRetryCount 3 the fourth failed retry gives up.
                             If nRetry > nRetryCount Then
                                 MsgLabel.Text = "IC2 DB Read failed - Database unavailable"
-                                Exit Do
+                                Exit Sub
                             End If
                         Catch ex As Exception
                             MsgLabel.Text = "IC3 Read Error " & Err.Number
                             Msg2Label.Text = Err.Description
+                            Exit Sub
                         End Try
                     Loop
+                Catch ex As Exception
+                    MsgLabel.Text = "IC3 Read Error " & Err.Number
+                    Msg2Label.Text = Err.Description
+                    Exit Sub
                 End Try
                 nSelections = Form1.BaseStation.Aircraft.Rows.Count
                 AircraftRow = Form1.GetRow()
@@ -102,6 +107,7 @@ Public Class ICAOTypeForm
             Try
                 ' The loop runs once per selected row. With nSelections 0 the body never runs and
                 ' the message reports 0 records.
+                ICAOPopulateButton.Enabled = False
                 For nIndex = 1 To nSelections
                     AircraftRow("ICAOTypeCode") = strICAOType
                     Try
@@ -120,7 +126,7 @@ Public Class ICAOTypeForm
                                 nRetry = nRetry + 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "IC5 DB Update failed - Database unavailable"
-                                    Exit Do
+                                    Exit For
                                 End If
                             Catch ex As Exception
                                 MsgLabel.Text = "IC6 Update Error " & Err.Number
@@ -143,6 +149,7 @@ Public Class ICAOTypeForm
                 MsgLabel.Text = "ICAO Update failed at Code " _
                 & UCase(strCode)
             End Try
+            ICAOPopulateButton.Enabled = True
         End If
 
         If bStopped = True Then
