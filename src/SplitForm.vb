@@ -81,11 +81,16 @@ Public Class SplitForm
                 ' Single quotes are doubled because ' is an allowed separator and would otherwise
                 ' end the SQL literal.
                 Form1.sqliteSelectCommand1.CommandText = "Select * From Aircraft Where Registration LIKE " & "'%" & strDelim.Replace("'", "''") & "%'"
+                iFound = -1
                 Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                 iFound = Form1.BaseStation.Aircraft.Rows.Count
                 AircraftRow = Form1.GetRow()
             Catch
-                MsgLabel.Text = "The DALTETEC Database has no records with " & vbCrLf & "an ICAO Type Code in the Registration field"
+                If iFound = 0 Then
+                    MsgLabel.Text = "The DALTETEC Database has no records with " & vbCrLf & "an ICAO Type Code in the Registration field"
+                Else
+                    MsgLabel.Text = Err.Description
+                End If
                 Exit Sub
             End Try
 
