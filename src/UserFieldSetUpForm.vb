@@ -33,9 +33,9 @@ Public Class UserFieldSetUpForm
         ' set tooltip delay
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
-        ' Delays are in milliseconds. This value is set far above any reading time so a tip stays
-        ' up while the pointer rests on the control.
-        ToolTip1.AutoPopDelay = 1000000
+        ' Delays are in milliseconds. This value is the longest delay a tip honours, so a tip stays
+        ' up as long as it can while the pointer rests on the control.
+        ToolTip1.AutoPopDelay = Short.MaxValue
 
         strUStr1 = Me.UserString1Box.Text
         strUStr2 = Me.UserString2Box.Text
@@ -57,11 +57,11 @@ Public Class UserFieldSetUpForm
                 strLine = LineInput(9) ' Read a single line from the file
                 If bInUserFields = True Then ' we are in USer Fields section
                     ' If we encounter another Bracketed line then we are out of the UserFields section
-                    If strLine.IndexOf("[") > -1 Then
+                    If strLine.TrimStart().StartsWith("[") Then
                         bInUserFields = False
                         Exit Do
                     End If
-                    If strLine.IndexOf("PictureURL1") > -1 Then
+                    If strLine.StartsWith("PictureURL1=") Then
                         ' Each value line is "Key=Title,NN": strip the key and "=" in front and
                         ' the comma plus two-digit position code behind. For
                         ' "PictureURL1=Photo,00" (length 20), Substring(12, 20 - 15) gives
@@ -69,51 +69,51 @@ Public Class UserFieldSetUpForm
                         ' which lands in the Catch below.
                         PictureURL1Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
-                    If strLine.IndexOf("PictureURL2") > -1 Then
+                    If strLine.StartsWith("PictureURL2=") Then
                         PictureURL2Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
-                    If strLine.IndexOf("PictureURL3") > -1 Then
+                    If strLine.StartsWith("PictureURL3=") Then
                         PictureURL3Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
 
-                    ' Keys are found with IndexOf anywhere in the line, so every key is tested
-                    ' against every line of the section.
-                    If strLine.IndexOf("UserTag") > -1 Then
+                    ' Keys below are matched only at the start of the line, followed by "=", so
+                    ' a title holding another key's name is not taken for that key.
+                    If strLine.StartsWith("UserTag=") Then
                         ' Offsets are key length + 1 and key length + 4: "UserTag=" is 8
                         ' characters and ",10" is 3, so Length - 11 leaves only the title.
                         UserTagBox.Text = strLine.Substring(8, strLine.Length - 11)
                     End If
-                    If strLine.IndexOf("Interested") > -1 Then
+                    If strLine.StartsWith("Interested=") Then
                         InterestedBox.Text = strLine.Substring(11, strLine.Length - 14)
                     End If
-                    If strLine.IndexOf("UserString1") > -1 Then
+                    If strLine.StartsWith("UserString1=") Then
                         UserString1Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
-                    If strLine.IndexOf("UserString2") > -1 Then
+                    If strLine.StartsWith("UserString2=") Then
                         UserString2Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
-                    If strLine.IndexOf("UserString3") > -1 Then
+                    If strLine.StartsWith("UserString3=") Then
                         UserString3Box.Text = strLine.Substring(12, strLine.Length - 15)
                     End If
 
-                    If strLine.IndexOf("UserBool1") > -1 Then
+                    If strLine.StartsWith("UserBool1=") Then
                         UserBool1Box.Text = strLine.Substring(10, strLine.Length - 13)
                     End If
-                    If strLine.IndexOf("UserBool2") > -1 Then
+                    If strLine.StartsWith("UserBool2=") Then
                         UserBool2Box.Text = strLine.Substring(10, strLine.Length - 13)
                     End If
-                    If strLine.IndexOf("UserBool3") > -1 Then
+                    If strLine.StartsWith("UserBool3=") Then
                         UserBool3Box.Text = strLine.Substring(10, strLine.Length - 13)
                     End If
 
-                    If strLine.IndexOf("UserInt1") > -1 Then
+                    If strLine.StartsWith("UserInt1=") Then
                         UserInt1Box.Text = strLine.Substring(9, strLine.Length - 12)
                     End If
 
-                    If strLine.IndexOf("UserInt2") > -1 Then
+                    If strLine.StartsWith("UserInt2=") Then
                         UserInt2Box.Text = strLine.Substring(9, strLine.Length - 12)
                     End If
-                    If strLine.IndexOf("UserInt3") > -1 Then
+                    If strLine.StartsWith("UserInt3=") Then
                         UserInt3Box.Text = strLine.Substring(9, strLine.Length - 12)
                     End If
 
@@ -228,14 +228,14 @@ Public Class UserFieldSetUpForm
 
             Do Until EOF(9)
                 ' check if the in array is full - redim it
-                If (intArrayPointer + 15) > intOutArraySize Then
+                If (intArrayPointer + 16) > intOutArraySize Then
                     intOutArraySize = intOutArraySize + 200 ' give another 200 lines
                     ReDim Preserve strOutArray(intOutArraySize)
                 End If
                 strLine = LineInput(9) ' Read a single line from the file
                 If bInUserFields = True Then ' we are in UserFields section
                     ' If we encounter another Bracketed line then we are out of the UserFields section
-                    If strLine.IndexOf("[") > -1 Then
+                    If strLine.TrimStart().StartsWith("[") Then
                         bInUserFields = False
                     End If
                 End If
