@@ -68,9 +68,8 @@ Partial Public Class Form1
         nRecIn = 0
         bError = False
         lRetryCount = 0
-        ' These fields are not declared in this method. They are cleared once here and not again
-        ' per record, so each keeps its last value until a later line supplies that field.
-        ' strStatus, strDeRegDate and strMTOW are not cleared here at all.
+        ' These fields are not declared in this method. strRegistration, strType and strSerialNo
+        ' are cleared again for every line below, with strStatus, strDeRegDate and strMTOW.
         strCode = ""
         strRegistration = ""
         strType = ""
@@ -108,8 +107,14 @@ Partial Public Class Form1
 
                     FileOpen(6, OpenFileDialog3.FileName, OpenMode.Input)
 
-                    While EOF(6) <> True
+                    While EOF(6) <> True And Not bStopped
                         'Initialise all variables
+                        strRegistration = ""
+                        strType = ""
+                        strSerialNo = ""
+                        strStatus = ""
+                        strDeRegDate = ""
+                        strMTOW = ""
                         strFirstCreated = ""
                         ' The local fields are reset for every line, so a field missing from one
                         ' line does not carry over the previous line's value.
@@ -1201,7 +1206,7 @@ Partial Public Class Form1
             MsgLabel.Text = "CSV Load cancelled"
         End If
 
-        ' bStopped is only read here, after the load has ended.
+        ' bStopped also ends the loop above before the next line.
         If bStopped Then
             Msg3Label.Text = "CSV Load has been stopped"
         End If
