@@ -3,7 +3,7 @@ Public Class BulkDeleteForm
     Private Sub BulkDeleteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
-        ToolTip1.AutoPopDelay = 1000000
+        ToolTip1.AutoPopDelay = Short.MaxValue
     End Sub
 
     Private Sub BulkDeleteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BulkDeleteButton.Click

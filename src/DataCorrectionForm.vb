@@ -836,6 +836,6 @@ Public Class DataCorrectionForm
         '' Set tooltip delays
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
-        ToolTip1.AutoPopDelay = 1000000
+        ToolTip1.AutoPopDelay = Short.MaxValue
     End Sub
 End Class

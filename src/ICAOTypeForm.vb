@@ -172,7 +172,7 @@ Public Class ICAOTypeForm
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
         ' Tooltips stay up far longer than the default.
-        ToolTip1.AutoPopDelay = 1000000
+        ToolTip1.AutoPopDelay = Short.MaxValue
     End Sub
 
     Private Sub ClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click

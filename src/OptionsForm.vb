@@ -49,7 +49,7 @@ Public Class OptionsForm
         ToolTip1.InitialDelay = 500
         ToolTip1.ReshowDelay = 100
         ' 1,000,000 ms is about 16.7 minutes, so a tooltip stays up while the pointer rests on it.
-        ToolTip1.AutoPopDelay = 1000000
+        ToolTip1.AutoPopDelay = Short.MaxValue
 
         OptionsMsgLabel.Text = ""                                               'Blank messages
 

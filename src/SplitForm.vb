@@ -14,7 +14,7 @@ Public Class SplitForm
         'Setting the ToolTip
         ToolTip1.InitialDelay = 500 ' time in milliseconds before tooltip shows up
         ToolTip1.ReshowDelay = 100 ' time it will take for tooltip to move to next control
-        ToolTip1.AutoPopDelay = 1000000 ' time toolltip displayed, don't time out
+        ToolTip1.AutoPopDelay = Short.MaxValue ' time toolltip displayed, don't time out
 
     End Sub
 
