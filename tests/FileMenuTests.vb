@@ -131,7 +131,7 @@ Public Class FileMenuTests
     <Fact>
     Public Sub BSILoadAddsCodesAndChangesRegistrations()
         Dim main As Form1 = PrepareAircraft({"4CA123", "EI-OLD", "Boeing 737-8AS"})
-        Dim file As String = WriteFile("plain.bsi", "4CA123 EI-ABC", "400A01|G-ABCD", "400A02,G-ABCE", "4CA12X EI-BAD")
+        Dim file As String = WriteFile("plain.bsi", "4CA123 EI-ABC", "400A01|G-ABCD", "", "400A02,G-ABCE", "4CA12X EI-BAD", "")
         Answer("file:" & file, "Yes")
 
         main.BSILoadToolStripMenuItem.PerformClick()

@@ -47,9 +47,12 @@ Public Class LookupTests
         Dim main As Form1 = PrepareAircraft("4CA120", "4CA123", "4CA124", "400A01")
         SetColumn("Registration", "EI-OLD", "4CA123")
         main.TabControl1.SelectedTab = main.TabPage2
+        Dim asked As List(Of String) = Answer("Yes")
+        main.PopulateCountBox.Text = "-1"
+        main.PopulateButton.PerformClick()
+        Assert.Equal("The Count value must be within the range 1 through 1000", main.MsgLabel.Text)
         main.StartCodeBox.Text = "4CA120"
         main.EndCodeBox.Text = "4ca124"
-        Dim asked As List(Of String) = Answer("Yes")
 
         main.PopulateButton.PerformClick()
 

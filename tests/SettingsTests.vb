@@ -48,6 +48,37 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub UserFieldsReadsEachTitleByItsOwnKeyAndKeepsEveryOtherLineOfALongIni()
+        Dim main As Form1 = Prepare()
+        Dim kept As New List(Of String) From {"[Settings]"}
+        For n As Integer = 1 To 33
+            kept.Add("Setting" & n & "=" & n)
+        Next
+        Dim lines As New List(Of String)(kept)
+        lines.AddRange({"[UserFields]", "UserTag=Tag,10", "UserBool3=UserTag copy,41", "[Display]", "Units=Metric"})
+        kept.AddRange({"[Display]", "Units=Metric"})
+        IO.File.WriteAllLines(DbFolder & "BaseStation.ini", lines)
+        Dim shown As New List(Of String)
+        OnForm(Of UserFieldSetUpForm)(
+            Sub(form)
+                shown.Add(form.UserTagBox.Text)
+                shown.Add(form.UserBool3Box.Text)
+                For Each box As TextBox In {form.PictureURL1Box, form.PictureURL2Box, form.PictureURL3Box, form.UserTagBox, form.InterestedBox, form.UserString1Box, form.UserString2Box,
+                                            form.UserString3Box, form.UserInt1Box, form.UserInt2Box, form.UserInt3Box, form.UserBool1Box, form.UserBool2Box, form.UserBool3Box}
+                    box.Text = box.Name.Replace("Box", "")
+                Next
+                form.UserFieldSetupButton.PerformClick()
+            End Sub)
+
+        main.UserFieldsToolStripMenuItem.PerformClick()
+
+        Assert.Equal({"Tag", "UserTag copy"}, shown)
+        Dim ini As New List(Of String)(IO.File.ReadAllLines(DbFolder & "BaseStation.ini"))
+        Assert.Equal(kept, ini.GetRange(0, 36))
+        Assert.Equal({"[UserFields]", "UserBool3=UserBool3,41"}, {ini(36), ini(ini.Count - 1)})
+    End Sub
+
+    <Fact>
     Public Sub UserFieldsRefusesACaptionWithAComma()
         Dim main As Form1 = Prepare()
         Dim message As String = ""
@@ -122,6 +153,9 @@ Public Class SettingsTests
         OnForm(Of EMailSetUpForm)(
             Sub(form)
                 form.LocalNameBox.Text = "Field"
+                form.MaxAltitudeBox.Text = "99999999999"
+                form.SetLocalLogButton.PerformClick()
+                messages.Add(form.EMailMsgLabel.Text)
                 form.MaxAltitudeBox.Text = "20000"
                 form.AltitudeDiffBox.Text = "500"
                 form.SetLocalLogButton.PerformClick()
@@ -137,7 +171,7 @@ Public Class SettingsTests
 
         main.EMailToolStripMenuItem.PerformClick()
 
-        Assert.Equal({"Upper Altitude cannot be greater than 18000", "Local Log parameters successfully set", "1 Field 3000 500", "Generate Field Log True True"}, messages)
+        Assert.Equal({"Invalid Maximium Altitude", "Upper Altitude cannot be greater than 18000", "Local Log parameters successfully set", "1 Field 3000 500", "Generate Field Log True True"}, messages)
         Assert.Equal("0", ReadIni("GAS", "Functions", "LocalLog"))
         Assert.False(main.GatwickLogToolStripMenuItem.Available)
     End Sub
