@@ -14,7 +14,8 @@ CREATE TABLE Sessions (
 );
 
 -- Aircraft (DataSet1.Designer.vb:1840-1989). The program inserts rows without setting
--- AircraftID (Form1.4/5/8/9/12/15), and the INSERT binds @AircraftID = NULL, so AircraftID must
+-- AircraftID (Form1.BSILoad, .Update, .GASLoadAndDelete, .ImportCSV, .UserFieldsAndImport,
+-- .ImportCSVExcel), and the INSERT binds @AircraftID = NULL, so AircraftID must
 -- be an INTEGER PRIMARY KEY (rowid alias). ModeS is unique in DataSet1 (Constraint1), and the
 -- code looks rows up by ModeS expecting at most one.
 CREATE TABLE Aircraft (
@@ -117,8 +118,9 @@ CREATE TABLE Flights (
 );
 
 -- Optional extra, not needed for any statement to run. The delete prompts say that deleting a
--- Session (SessionsManagementForm.vb:195/197) or an Aircraft (Form1.8.vb:389, Form1.13.vb:232-233,
--- BulkDeleteForm.vb:23) removes its "Flights" too, but the code deletes only the parent row.
+-- Session (SessionsManagementForm.vb:195/197) or an Aircraft (Form1.GASLoadAndDelete.vb:389,
+-- Form1.CountriesAndExport.vb:232-233, BulkDeleteForm.vb:25) removes its "Flights" too, but the
+-- code deletes only the parent row.
 -- Its connections ("data source=...") never turn on foreign keys, so only triggers can do the
 -- cascade.
 CREATE TRIGGER SessionsDeleteFlights AFTER DELETE ON Sessions
