@@ -42,31 +42,31 @@ Public Class EMailSetUpForm
         Try
             EMailMsgLabel.Text = ""                                     'clear any message
 
-            strFromAddress = CStr(ReadIni("GAS", "EMail", "FromAddr"))  'get/display the from address
+            strFromAddress = ReadIni("GAS", "EMail", "FromAddr")  'get/display the from address
             FromAddrBox.Text = strFromAddress
 
-            strToAddress = CStr(ReadIni("GAS", "EMail", "ToAddr"))      'get/display the to address (or list of addresses)
+            strToAddress = ReadIni("GAS", "EMail", "ToAddr")      'get/display the to address (or list of addresses)
             ToAddrBox.Text = strToAddress
 
-            strCCAddress = CStr(ReadIni("GAS", "EMail", "CCAddr"))      'get/display the CC address
+            strCCAddress = ReadIni("GAS", "EMail", "CCAddr")      'get/display the CC address
             CCAddrBox.Text = strCCAddress
 
-            strBCCAddress = CStr(ReadIni("GAS", "EMail", "BCCAddr"))    'get/display the BCC address
+            strBCCAddress = ReadIni("GAS", "EMail", "BCCAddr")    'get/display the BCC address
             BCCAddrBox.Text = strBCCAddress
 
-            strISPAddress = CStr(ReadIni("GAS", "EMail", "SMTPAddr"))   'get/display the SMTP server address 
+            strISPAddress = ReadIni("GAS", "EMail", "SMTPAddr")   'get/display the SMTP server address 
             ISPAddrBox.Text = strISPAddress
 
-            strUserName = CStr(ReadIni("GAS", "EMail", "UserName"))     'get/display the current username (if any)
+            strUserName = ReadIni("GAS", "EMail", "UserName")     'get/display the current username (if any)
             UserNameBox.Text = strUserName                              'noting that many ISP don't use a username at all
 
-            strPwd = CStr(ReadIni("GAS", "EMail", "PassWd"))            'get/display the password (if any)
+            strPwd = ReadIni("GAS", "EMail", "PassWd")            'get/display the password (if any)
             PWBox.Text = strPwd
 
-            strDALTETECLocation = CStr(ReadIni("GAS", "EMail", "Location"))  'get/display the daltetec location (if any)
+            strDALTETECLocation = ReadIni("GAS", "EMail", "Location")  'get/display the daltetec location (if any)
             DALTETECLocationBox.Text = strDALTETECLocation
 
-            strTimeType = CStr(ReadIni("GAS", "EMail", "TimeZone"))    'get/select the timzone as required
+            strTimeType = ReadIni("GAS", "EMail", "TimeZone")    'get/select the timzone as required
             ' A stored value other than these two strings leaves the designer default, Local,
             ' checked.
             If strTimeType = "GMT/UTC" Then
@@ -76,10 +76,10 @@ Public Class EMailSetUpForm
                 LocalTimeRadioButton.Checked = True
             End If
 
-            strAuthor = CStr(ReadIni("GAS", "EMail", "Author"))  'get/display the log author
+            strAuthor = ReadIni("GAS", "EMail", "Author")  'get/display the log author
             LogAuthorBox.Text = strAuthor
 
-            strLocalName = CStr(ReadIni("GAS", "Functions", "LogName"))
+            strLocalName = ReadIni("GAS", "Functions", "LogName")
             LocalNameBox.Text = strLocalName
 
             nUpperAltitude = CInt(ReadIni("GAS", "Functions", "UpperAlt"))

@@ -61,7 +61,7 @@ Partial Public Class Form1
         ' Test if path set in ini file
         If bPathSet = False Then
             ' Define DB location
-            SqLiteConnection1.ConnectionString = "data source=" & CChar(Chr(34)) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
+            SqLiteConnection1.ConnectionString = "data source=" & Chr(34) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
         End If
         ProgressBar1.PerformStep()
 
@@ -423,7 +423,7 @@ Partial Public Class Form1
         ' Test if path set in ini file
         If bPathSet = False Then
             ' Define DB location
-            SqLiteConnection1.ConnectionString = "data source=" & CChar(Chr(34)) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
+            SqLiteConnection1.ConnectionString = "data source=" & Chr(34) & ReadIni("GAS", "Paths", "DataBase") & "BaseStation.sqb" & Chr(34)
         End If
 
         sChoice = MsgBox("You have chosen to correct the empty fields in your BaseStation DB. These fields will ALL be set to the correct value according to their database definition. Fields containing data will not be affected. Please note that there is NO undo for this operation. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Data Correction")

@@ -65,7 +65,7 @@ Partial Public Class Form1
         'Get Basestation DB path
         If bPathSet = False Then
             ' The stored path is used as is when bPathSet is already True.
-            strFilePath = CStr(ReadIni("GAS", "Paths", "DataBase"))
+            strFilePath = ReadIni("GAS", "Paths", "DataBase")
         End If
         Dim X = MsgBox("Close Basestation before taking a backup of the Database. Do you wish to continue?", MsgBoxStyle.YesNo, "DALTETEC DB Update")
         If X = vbYes Then

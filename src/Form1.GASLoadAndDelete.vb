@@ -103,7 +103,7 @@ Partial Public Class Form1
                         If strICAOOperator <> "" Then AircraftRow.Item("OperatorFlagCode") = strICAOOperator
                         ' The country is only looked up again when the current value is empty or
                         ' NullTest flags it.
-                        If CBool(NullTest(strCountry)) Or strCountry = "" Then GetCountry()
+                        If NullTest(strCountry) Or strCountry = "" Then GetCountry()
                         AircraftRow.Item("ModeSCountry") = strCountry
 
                         ' Without AutoButton checked the row is changed in memory but Update is

@@ -9,7 +9,7 @@ Partial Public Class Form1
         Dim nLStatus As Integer = 0
         Dim nLCode As Integer = 0
 
-        strFilePath = CType(ReadIni("GAS", "Paths", "DataBase"), String)
+        strFilePath = ReadIni("GAS", "Paths", "DataBase")
         ' The path is wrapped in double quotes so a folder with spaces stays one value.
         ' strFilePath is joined straight to the file name, so it must end with a backslash.
         SqLiteConnection1.ConnectionString = "data source=" & Chr(34) & strFilePath & "BaseStation.sqb" & Chr(34)
@@ -31,11 +31,11 @@ Partial Public Class Form1
             Case Else
                 ' Any value other than the listed codes is used as the address itself. The match
                 ' is case-sensitive, so "Master" lands here.
-                strPrimeAddress = CType(ReadIni("GAS", "Refs", "Prime"), String)
+                strPrimeAddress = ReadIni("GAS", "Refs", "Prime")
         End Select
 
         'Set Default Radio Buttons
-        If CType(ReadIni("GAS", "Defaults", "AutoLoad"), String) = "1" Then
+        If ReadIni("GAS", "Defaults", "AutoLoad") = "1" Then
             'Enter Messages in Real-Time Mode
             AutoButton.Checked = True
             NoAutoButton.Checked = False
@@ -46,9 +46,9 @@ Partial Public Class Form1
         End If
 
         'Set up Local Airfield Log property
-        If CType(ReadIni("GAS", "Functions", "LocalLog"), String) = "1" Then
+        If ReadIni("GAS", "Functions", "LocalLog") = "1" Then
             'Implement Local Log Function
-            strLocalName = CType(ReadIni("GAS", "Functions", "LogName"), String)
+            strLocalName = ReadIni("GAS", "Functions", "LogName")
             ' These ini values must hold whole numbers, or the conversion throws and the rest of
             ' the load does not run.
             nUpperAltitude = CType(ReadIni("GAS", "Functions", "UpperAlt"), Integer)
@@ -69,7 +69,7 @@ Partial Public Class Form1
         nRetryCount = CType(ReadIni("GAS", "AntiLock", "Retry"), Long)
 
         'Sound Option
-        If CType(ReadIni("GAS", "Defaults", "Sound"), String) = "1" Then
+        If ReadIni("GAS", "Defaults", "Sound") = "1" Then
             ' Only the exact string "1" turns an option on. A missing or different value turns it
             ' off, and the same rule applies to AutoLoad and LocalLog.
             bSoundSelect = True
@@ -78,7 +78,7 @@ Partial Public Class Form1
         End If
 
         'BaseStation Map Auto Refresh Option
-        If CType(ReadIni("GAS", "Defaults", "BSRefresh"), String) = "1" Then
+        If ReadIni("GAS", "Defaults", "BSRefresh") = "1" Then
             bRefresh = True
         Else
             bRefresh = False

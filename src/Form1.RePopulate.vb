@@ -261,7 +261,7 @@ Partial Public Class Form1
 
                             ' The country is only looked up when none is stored. An existing value
                             ' is written back unchanged.
-                            If CBool(Module1.NullTest(strCountry)) Or strCountry = "" Then
+                            If NullTest(strCountry) Or strCountry = "" Then
                                 Call GetCountry()
                             End If
                             AircraftRow.Item("ModeSCountry") = strCountry
