@@ -100,7 +100,7 @@ Partial Public Class Form1
         End If
 
         ' Style 4 asks for Yes and No buttons.
-        strMessage = MsgBox("Auto-Populate will monitor your live DALTETEC for new entries into your DALTETEC Database. It will check the GAS website for each and fill in known data. You may terminate the monitoring function at any time by clicking Stop. Are you sure you wish to proceed?", 4, "Auto-Populate")
+        strMessage = MsgBox("Auto-Populate will monitor your live DALTETEC for new entries into your DALTETEC Database. It will check the GAS website for each and fill in known data. You may terminate the monitoring function at any time by clicking Stop. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Auto-Populate")
 
         If strMessage = vbNo Then
             MsgLabel.Text = "Populate terminated"

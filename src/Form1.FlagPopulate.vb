@@ -219,7 +219,7 @@ Partial Public Class Form1
                     ' *****************************************************************
                     If strStartCode <> "" And strEndCode <> "" Then
                         'Range indicated - Ask User to confirm
-                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database between codes " + strStartCode + " and " + strEndCode + ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", 4, "Populate"))
+                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database between codes " + strStartCode + " and " + strEndCode + ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Populate"))
                         ' Style 4 is Yes/No. The result is kept as text, and the comparison with
                         ' vbYes relies on Option Strict Off converting between the two.
                         If strChoice = vbYes Then
@@ -239,7 +239,7 @@ Partial Public Class Form1
                     End If
                     If strStartCode <> "" And strEndCode = "" Then
                         'Open Start code - Ask User to confirm
-                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database from code " + strStartCode + " to the end of your Database. This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", 4, "Populate"))
+                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database from code " + strStartCode + " to the end of your Database. This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Populate"))
                         If strChoice = vbYes Then
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS >= @StartCode"
                             sqliteSelectCommand1.Parameters.Clear()
@@ -252,7 +252,7 @@ Partial Public Class Form1
                     End If
                     If strStartCode = "" And strEndCode <> "" Then
                         'Open End code - Ask User to confirm
-                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database from the start of your database to code " + strEndCode + ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", 4, "Populate"))
+                        strChoice = CStr(MsgBox("You have chosen to Flag-Populate entries in your DALTETEC Database from the start of your database to code " + strEndCode + ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Populate"))
                         If strChoice = vbYes Then
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS <= @EndCode"
                             sqliteSelectCommand1.Parameters.Clear()
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     End If
                 Else
                     'No start or end codes used
-                    strChoice = CStr(MsgBox("You have chosen to Flag-Populate your entire DALTETEC Database. This operation may take a long time depending on the size of your Database and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", 4, "Populate"))
+                    strChoice = CStr(MsgBox("You have chosen to Flag-Populate your entire DALTETEC Database. This operation may take a long time depending on the size of your Database and your Internet connection speed. It will completely REPLACE JUST THE OPERATORFLAGFIELD with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo, "Populate"))
                     If strChoice = vbYes Then
                         sqliteSelectCommand1.CommandText = "Select * From Aircraft"
                         sqliteSelectCommand1.Parameters.Clear()

@@ -49,10 +49,9 @@ Public Class SplitForm
             Exit Sub
         End If
 
-        ' The bound 22 is the last index of strAllowed's 23 characters, so adding a separator
-        ' means raising it. Empty text passes the length check above but matches nothing here, so
-        ' it is reported as unsupported.
-        For i = 0 To 22 Step 1
+        ' Empty text passes the length check above but matches nothing here, so it is reported as
+        ' unsupported.
+        For i = 0 To strAllowed.Length - 1 Step 1
             If strDelim = strAllowed.Substring(i, 1) Then
                 AllowedChar = True
                 Exit For
