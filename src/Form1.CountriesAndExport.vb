@@ -591,12 +591,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub EMailModeSGroupLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EMailModeSGroupLogToolStripMenuItem.Click
-        Dim sessionID As String
-        Dim [type] As String = "EMail"
-        Dim fileName As String = ""
-        sessionID = ""
-
-        EMailLog([type], fileName, sessionID)
+        EMailLog("EMail", "", "")
     End Sub
 
     Private Sub DeleteSessionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSessionsToolStripMenuItem.Click

@@ -259,9 +259,7 @@ Partial Public Class Form1
     Private Sub ICAOTypeCodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ICAOTypeCodesToolStripMenuItem.Click
         ' Click to open web page for ICAO Type Code Lookup
         Try
-            strGASCode = RegistrationBox.Text
-
-            GetFromGAS(11, strGASCode)
+            GetFromGAS(11, RegistrationBox.Text)
 
             MsgLabel.Text = "ICAO Type Code Lookup accessed"
 

@@ -54,8 +54,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub GoogleToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleToolStripMenuItem1.Click
         Try
-            strGASCode = RegistrationBox.Text
-            GetFromGAS(5, strGASCode)
+            GetFromGAS(5, RegistrationBox.Text)
             MsgLabel.Text = "Google Website accessed"
         Catch ex As Exception
             MessageBox.Show("Unable to open link that was clicked.")
@@ -66,7 +65,6 @@ Partial Public Class Form1
     Private Sub OnlineToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineToolStripMenuItem1.Click
         'This opens a browser to the online help file
         Try
-            strGASCode = RegistrationBox.Text
             GetFromGAS(10, CStr(0))
             MsgLabel.Text = "GAS Help accessed"
         Catch ex As Exception
