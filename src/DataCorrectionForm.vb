@@ -481,7 +481,6 @@ Public Class DataCorrectionForm
         Dim nPopCount As Integer
         Dim nCSVCount As Integer
         Dim ErrorDescription As String = ""
-        Dim nErrorFlag As Integer
         nRowCount = 0
         nPopCount = 0
         nCSVCount = 0

@@ -24,15 +24,12 @@ Partial Public Class Form1
         '' 16 Feb 11 Version 1.4
 
         '' Local variables
-        Dim nCounter As Integer
         Dim nNextCall As Integer = 100
         Dim nRecordsPopulated As Integer = 0
         Dim nRecordsProcessed As Integer = 0
         Dim r As Integer = 0
         Dim strMessage As String
         Dim strDetails As String = ""
-        Dim strMsg As String
-        Dim strMsg2 As String
         Dim strMsg3 As String = ""
         Dim bPopulated As Boolean = False
         Dim nAircraftCount As Integer = 0
@@ -44,14 +41,8 @@ Partial Public Class Form1
         Dim bFrozen As Boolean = False
 
         Dim bRetry As Boolean
-        Dim z As Long
-        Dim cntr As Integer
-        Dim y As Integer
-        Dim w As Integer
-        Dim x As Integer
         Dim cntr1 As Long
         Dim x1 As Long
-        Dim nLocalCount As Integer
         Dim cnt As Integer
         Dim cntr2 As Integer
         Dim bControl As Boolean = True

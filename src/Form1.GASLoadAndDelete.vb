@@ -15,15 +15,11 @@ Partial Public Class Form1
         Dim nCounter As Integer = 0
         Dim nCodeCount As Integer = 0
         Dim newrowStart As DataRow
-        Dim nStart As Integer
-        Dim nStop As Integer
-        Dim nLen As Integer
         Dim sDummy As String = ""
         Dim nWorkLoad As Integer = 0
         Dim nPages As Integer = 0
         Dim nRecord As Integer = 0
         Dim sWork As String = ""
-        Dim bNext As Boolean
 
         ClearMessages()
         ClearUserFields()
@@ -446,8 +442,6 @@ Partial Public Class Form1
         Dim nPages As Integer = 0
         Dim nRecord As Integer = 0
         Dim sBuff As String
-        Dim sTemp As String
-        Dim nCount As Integer
         Dim tStart As Date
         Dim result As Object
         Dim sWork As String = ""

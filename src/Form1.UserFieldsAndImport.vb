@@ -428,7 +428,6 @@ Partial Public Class Form1
         Dim nImportedCount As Integer = 0
         Dim nUpdateCount As Integer = 0
         Dim nSkipCount As Integer = 0
-        Dim nSkip As Boolean
         Dim nErrorCount As Integer = 0
         Dim nFileLength As Integer = 0
         Dim nCommasPosition As Integer = 0

@@ -2,7 +2,6 @@ Public Class ICAOTypeForm
     Private Sub ICAOLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ICAOPopulateButton.Click
         Dim bMatchError As Boolean
         Dim nIndex As Integer
-        Dim nCount As Integer
         Dim nReply As String
         Dim nSelections As Integer = 0
         Dim nFound As Integer = 0
