@@ -214,7 +214,7 @@ Public Class EMailSetUpForm
 
     End Sub
 
-    Private Sub SetEMailButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetEMailButton.Click
+    Private Sub SetEMailButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetEMailButton.Click
 
         If FromAddrBox.Text <> "" Or ToAddrBox.Text <> "" Then      'else no way of knowing who can send where with how much
             ' This is only a presence check. "@" and "." may appear anywhere, so "a.b@c" passes.

@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' inside it are the only points where clicks such as Stop are handled, so removing them leaves
     ''' no way to end the loop.
     ''' </summary>
-    Private Sub AutoUpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
+    Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
 
         '' Purpose:
         '' Event Handler for Auto Update Button which manages continuous update function.
@@ -623,7 +623,7 @@ NextPass:
 
 
     ''' <summary>
-    ''' Only sets the flag. The loop in AutoUpdateButton_Click sees it at the next While test, after
+    ''' Only sets the flag. The loop in StartButton_Click sees it at the next While test, after
     ''' its current pass completes, because both run on the UI thread.
     ''' </summary>
     Private Sub StopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopButton.Click

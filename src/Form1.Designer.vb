@@ -163,8 +163,8 @@ Partial Public Class Form1
     Friend WithEvents StopPopulateButton As System.Windows.Forms.Button
     Friend WithEvents ClearPopButton As System.Windows.Forms.Button
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents StopRePopButton As System.Windows.Forms.Button
+    Friend WithEvents ClearRePopButton As System.Windows.Forms.Button
     Friend WithEvents RePopulateButton As System.Windows.Forms.Button
     Friend WithEvents RPEndCodeBox As System.Windows.Forms.TextBox
     Friend WithEvents RPStartCodeBox As System.Windows.Forms.TextBox

@@ -341,7 +341,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ImportxmlToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportToolStripMenuItem.Click
+    Private Sub ImportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportToolStripMenuItem.Click
         Call Import()
     End Sub
 

@@ -10,13 +10,13 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "
 #End Region
-    Private Sub ClearRePopButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub ClearRePopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearRePopButton.Click
         'Clear Re-Populate Fields
         ClearFields()
     End Sub
 
-    Private Sub StopRePopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        'Stop Flag-Populate
+    Private Sub StopRePopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopRePopButton.Click
+        'Stop Re-Populate
         bAutoControl = False
         bStopped = True
         EnableButtons()
@@ -547,7 +547,7 @@ Partial Public Class Form1
         ProgressBar1.Value = ProgressBar1.Maximum
 
     End Sub
-    Private Sub FlagClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlagClearButton.Click
+    Private Sub FlagClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlagClearButton.Click
         ClearFields()
     End Sub
     Private Sub FlagStopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlagStopButton.Click

@@ -256,8 +256,8 @@ Partial Class Form1
         Me.ClearPopButton = New System.Windows.Forms.Button
         Me.StopPopulateButton = New System.Windows.Forms.Button
         Me.RePopulateButton = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.Button3 = New System.Windows.Forms.Button
+        Me.ClearRePopButton = New System.Windows.Forms.Button
+        Me.StopRePopButton = New System.Windows.Forms.Button
         Me.FlagStopButton = New System.Windows.Forms.Button
         Me.FlagClearButton = New System.Windows.Forms.Button
         Me.FlagPopulateButton = New System.Windows.Forms.Button
@@ -1638,25 +1638,25 @@ Partial Class Form1
         Me.ToolTip1.SetToolTip(Me.RePopulateButton, resources.GetString("RePopulateButton.ToolTip"))
         Me.RePopulateButton.UseVisualStyleBackColor = True
         '
-        'Button2
+        'ClearRePopButton
         '
-        Me.Button2.Location = New System.Drawing.Point(246, 113)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 4
-        Me.Button2.Text = "Clear"
-        Me.ToolTip1.SetToolTip(Me.Button2, "Clears all Input Boxes and Messages on this Window.")
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.ClearRePopButton.Location = New System.Drawing.Point(246, 113)
+        Me.ClearRePopButton.Name = "ClearRePopButton"
+        Me.ClearRePopButton.Size = New System.Drawing.Size(75, 23)
+        Me.ClearRePopButton.TabIndex = 4
+        Me.ClearRePopButton.Text = "Clear"
+        Me.ToolTip1.SetToolTip(Me.ClearRePopButton, "Clears all Input Boxes and Messages on this Window.")
+        Me.ClearRePopButton.UseVisualStyleBackColor = True
         '
-        'Button3
+        'StopRePopButton
         '
-        Me.Button3.Location = New System.Drawing.Point(401, 113)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(75, 23)
-        Me.Button3.TabIndex = 5
-        Me.Button3.Text = "Stop"
-        Me.ToolTip1.SetToolTip(Me.Button3, "Stops the Populate process.")
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.StopRePopButton.Location = New System.Drawing.Point(401, 113)
+        Me.StopRePopButton.Name = "StopRePopButton"
+        Me.StopRePopButton.Size = New System.Drawing.Size(75, 23)
+        Me.StopRePopButton.TabIndex = 5
+        Me.StopRePopButton.Text = "Stop"
+        Me.ToolTip1.SetToolTip(Me.StopRePopButton, "Stops the Populate process.")
+        Me.StopRePopButton.UseVisualStyleBackColor = True
         '
         'FlagStopButton
         '
@@ -1904,8 +1904,8 @@ Partial Class Form1
         '
         Me.TabPage4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(102, Byte), Integer))
         Me.TabPage4.Controls.Add(Me.Label8)
-        Me.TabPage4.Controls.Add(Me.Button3)
-        Me.TabPage4.Controls.Add(Me.Button2)
+        Me.TabPage4.Controls.Add(Me.StopRePopButton)
+        Me.TabPage4.Controls.Add(Me.ClearRePopButton)
         Me.TabPage4.Controls.Add(Me.RePopulateButton)
         Me.TabPage4.Controls.Add(Me.RPEndCodeBox)
         Me.TabPage4.Controls.Add(Me.RPStartCodeBox)

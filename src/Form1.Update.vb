@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' values into the Aircraft row whose ModeS matches. Any exception after the Try below falls
     ''' through to the catch, which tries to insert a new row instead.
     ''' </summary>
-    Private Sub UpdateButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
+    Private Sub UpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
         Dim inputRow As DataRow
         Dim nResult As Object
         Dim tNow As DateTime

@@ -660,7 +660,7 @@ Partial Public Class Form1
         Import()
     End Sub
 
-    Private Sub DataToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataCorrectionToolStripMenuItem.Click
+    Private Sub DataCorrectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataCorrectionToolStripMenuItem.Click
         DataCorrectionForm.ShowDialog()
     End Sub
 

@@ -1,5 +1,5 @@
 Public Class ICAOTypeForm
-    Private Sub ICAOLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ICAOPopulateButton.Click
+    Private Sub ICAOPopulateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ICAOPopulateButton.Click
         Dim bMatchError As Boolean
         Dim nIndex As Integer
         Dim nReply As String

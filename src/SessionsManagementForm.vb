@@ -243,7 +243,7 @@ Public Class SessionsManagementForm
         LoadSessionSelection()
     End Sub
 
-    Private Sub CreateLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateLogButton.Click
+    Private Sub CreateLogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateLogButton.Click
         GenerateLog()
     End Sub
 

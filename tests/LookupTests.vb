@@ -249,7 +249,7 @@ Public Class LookupTests
     <Fact>
     Public Sub ClearEmptiesTheRangesOfThePopulateTabs()
         Dim main As Form1 = Prepare()
-        For Each pair In {Tuple.Create(main.TabPage2, main.ClearPopButton), Tuple.Create(main.TabPage4, main.Button2), Tuple.Create(main.TabPage5, main.FlagClearButton)}
+        For Each pair In {Tuple.Create(main.TabPage2, main.ClearPopButton), Tuple.Create(main.TabPage4, main.ClearRePopButton), Tuple.Create(main.TabPage5, main.FlagClearButton)}
             main.StartCodeBox.Text = "4CA123"
             main.RPStartCodeBox.Text = "4CA123"
             main.FPEndCodeBox.Text = "4CA124"
