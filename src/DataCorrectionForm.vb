@@ -21,10 +21,10 @@ Public Class DataCorrectionForm
         nTypeCount = 0
         nChangeCount = 0
         nCount = 0
-        Dim strSql As String
+        Dim strPrompt As String
         Dim strResponse As String = ""
         Dim strStoreType As String = ""
-        strSql = ""
+        strPrompt = ""
         errHandler = False
         nRowCount = 0
         strType = ""
@@ -50,10 +50,10 @@ Public Class DataCorrectionForm
             Exit Sub
         End If
 
-        strSql = "You have chosen to change all occurrences of '" & strStoreType & "' in the Type Field to '" & strType & "' in ALL records. Please note that there is NO undo for this operation. Are you sure you wish to proceed?"
+        strPrompt = "You have chosen to change all occurrences of '" & strStoreType & "' in the Type Field to '" & strType & "' in ALL records. Please note that there is NO undo for this operation. Are you sure you wish to proceed?"
         ' MsgBox returns a MsgBoxResult. Storing it in a String and comparing that with vbYes
         ' relies on implicit conversions that Option Strict On would reject.
-        strResponse = MsgBox(strSql, vbYesNo, "Change Type")
+        strResponse = MsgBox(strPrompt, vbYesNo, "Change Type")
         If strResponse = vbYes Then
             Try
                 ' Fill adds to what the table already holds, so the table is emptied first.
@@ -192,10 +192,10 @@ Public Class DataCorrectionForm
         nOperatorCount = 0
         nChangeCount = 0
         nCount = 0
-        Dim strSql As String
+        Dim strPrompt As String
         Dim strResponse As String = ""
         Dim strStoreOperator As String = ""
-        strSql = ""
+        strPrompt = ""
         errHandler = False
         nRowCount = 0
         strOperator = ""
@@ -217,9 +217,9 @@ Public Class DataCorrectionForm
             Exit Sub
         End If
 
-        strSql = "You have chosen to change all occurrences of '" & strStoreOperator & "' in the Operator Field to '" & strOperator & _
+        strPrompt = "You have chosen to change all occurrences of '" & strStoreOperator & "' in the Operator Field to '" & strOperator & _
         "' in ALL records. Please note that there is NO undo for this operation. Are you sure you wish to proceed?"
-        strResponse = MsgBox(strSql, vbYesNo, "Change Operator")
+        strResponse = MsgBox(strPrompt, vbYesNo, "Change Operator")
         If strResponse = vbYes Then
             Try
                 Form1.BaseStation.Clear()
@@ -329,10 +329,10 @@ Public Class DataCorrectionForm
         nICAOTypeCount = 0
         nChangeCount = 0
         nCount = 0
-        Dim strSql As String
+        Dim strPrompt As String
         Dim strResponse As String = ""
         Dim strStoreICAOType As String = ""
-        strSql = ""
+        strPrompt = ""
         errHandler = False
         nRowCount = 0
         strICAOType = ""
@@ -358,9 +358,9 @@ Public Class DataCorrectionForm
             Exit Sub
         End If
 
-        strSql = "You have chosen to change all occurrences of '" & strStoreICAOType & "' in the ICAO Type Field to '" & strICAOType & _
+        strPrompt = "You have chosen to change all occurrences of '" & strStoreICAOType & "' in the ICAO Type Field to '" & strICAOType & _
         "' in ALL records. Please note that there is NO undo for this operation. Are you sure you wish to proceed?"
-        strResponse = MsgBox(strSql, vbYesNo, "Change ICAO Type")
+        strResponse = MsgBox(strPrompt, vbYesNo, "Change ICAO Type")
         If strResponse = vbYes Then
             Try
                 Form1.BaseStation.Clear()
@@ -485,11 +485,11 @@ Public Class DataCorrectionForm
         nPopCount = 0
         nCSVCount = 0
         nCount = 0
-        Dim strSql As String
+        Dim strPrompt As String
         Dim strResponse As String = ""
-        strSql = ""
+        strPrompt = ""
         Dim strTemp As String = ""
-        Dim strHexTemp As String = ""
+        Dim strDelim As String = ""
         strCountry = ""
         MsgLabel.Text = ""      '' Clear Message Box
         Msg2Label.Text = ""     '' Clear second Message Box
@@ -514,11 +514,11 @@ Public Class DataCorrectionForm
                 Exit Sub
             End Try
 
-            ' strHexTemp is the field separator. Each line reads
+            ' strDelim is the field separator. Each line reads
             ' ModeS|Registration|ICAOTypeCode|Type|SerialNo|RegisteredOwners, with empty text for
             ' null fields. A value that itself contains '|' shifts the later fields for anything
             ' that splits on it.
-            strHexTemp = "|"
+            strDelim = "|"
 
             SaveFileDialog1.Filter = "Text files (*.txt)|*.TXT"
             SaveFileDialog1.ShowDialog()
@@ -530,32 +530,32 @@ Public Class DataCorrectionForm
 
             For nCount = 1 To nRowCount
                 strCode = AircraftRow.Item("ModeS")
-                strTemp = strCode & strHexTemp
+                strTemp = strCode & strDelim
                 ' DBNull becomes an empty string through ToString before NullTest sees it.
                 If NullTest(AircraftRow.Item("Registration").ToString) Then
                     strRegistration = ""
                 Else
                     strRegistration = AircraftRow.Item("Registration")
                 End If
-                strTemp = strTemp & strRegistration & strHexTemp
+                strTemp = strTemp & strRegistration & strDelim
                 If NullTest(AircraftRow.Item("ICAOTypeCode").ToString) Then
                     strICAOType = ""
                 Else
                     strICAOType = AircraftRow.Item("ICAOTypeCode")
                 End If
-                strTemp = strTemp & strICAOType & strHexTemp
+                strTemp = strTemp & strICAOType & strDelim
                 If NullTest(AircraftRow.Item("Type").ToString) Then
                     strType = ""
                 Else
                     strType = AircraftRow.Item("Type")
                 End If
-                strTemp = strTemp & strType & strHexTemp
+                strTemp = strTemp & strType & strDelim
                 If NullTest(AircraftRow.Item("SerialNo").ToString) Then
                     strSerialNo = ""
                 Else
                     strSerialNo = AircraftRow.Item("SerialNo")
                 End If
-                strTemp = strTemp & strSerialNo & strHexTemp
+                strTemp = strTemp & strSerialNo & strDelim
                 If NullTest(AircraftRow.Item("RegisteredOwners").ToString) Then
                     strOperator = ""
                 Else
@@ -595,11 +595,11 @@ Public Class DataCorrectionForm
         Dim nHexEnd As Integer
         Dim nCountUpdates As Integer
         Dim nCountRows As Integer
-        Dim strSql As String
+        Dim strPrompt As String
         Dim strResponse As String = ""
         Dim strStartCode As String = ""
         Dim strEndCode As String = ""
-        strSql = ""
+        strPrompt = ""
         errHandler = False
         Dim nReadCounter As Integer
         nReadCounter = 0
@@ -647,10 +647,10 @@ Public Class DataCorrectionForm
             If nCodeError = False Then
                 Try
                     If strStartCode <> "" And strEndCode <> "" Then
-                        strSql = "You have chosen to De-Populate entries in your DALTETEC Database between codes " & strStartCode & " and " & strEndCode & _
+                        strPrompt = "You have chosen to De-Populate entries in your DALTETEC Database between codes " & strStartCode & " and " & strEndCode & _
                                   ".  This operation may take a long time depending on the size of your Database. It will read EVERY record in the range and then blank the primary data fields. " & _
                                  "Are you sure you wish to proceed?"
-                        strResponse = MsgBox(strSql, vbYesNo, "De-Populate")
+                        strResponse = MsgBox(strPrompt, vbYesNo, "De-Populate")
                         If strResponse = vbYes Then
                             ' BETWEEN compares ModeS as text and includes both ends. The range
                             ' follows numeric order only when stored codes have the same length
@@ -662,10 +662,10 @@ Public Class DataCorrectionForm
                         End If
                     End If
                     If strStartCode <> "" And strEndCode = "" Then
-                        strSql = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate entries in your DALTETEC Database from code " & _
+                        strPrompt = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate entries in your DALTETEC Database from code " & _
                                   strStartCode & " to the end of your Database. This operation may take a long time depending on the size of your Database. It will read EVERY record in the range and then blank the primary data fields. " & _
                                  "Are you sure you wish to proceed?"
-                        strResponse = MsgBox(strSql, vbYesNo, "De-Populate")
+                        strResponse = MsgBox(strPrompt, vbYesNo, "De-Populate")
                         If strResponse = vbYes Then
                             Form1.sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS >= '" & Replace(strStartCode, "'", "''") & "'"
                         Else
@@ -674,10 +674,10 @@ Public Class DataCorrectionForm
                         End If
                     End If
                     If strStartCode = "" And strEndCode <> "" Then
-                        strSql = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate entries in your DALTETEC Database from the start of your database to code " & _
+                        strPrompt = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate entries in your DALTETEC Database from the start of your database to code " & _
                                  strEndCode & ". This operation may take a long time depending on the size of your Database. It will read EVERY record in the range and then blank the primary data fields. " & _
                                 "Are you sure you wish to proceed?"
-                        strResponse = MsgBox(strSql, vbYesNo, "De-Populate")
+                        strResponse = MsgBox(strPrompt, vbYesNo, "De-Populate")
                         If strResponse = vbYes Then
                             Form1.sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS <= '" & Replace(strEndCode, "'", "''") & "'"
                         Else
@@ -686,9 +686,9 @@ Public Class DataCorrectionForm
                         End If
                     End If
                     If strStartCode = "" And strEndCode = "" Then
-                        strSql = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate your entire DALTETEC Database. This operation may take a long time depending on the size of your Database. It will read EVERY record and then blank the primary data fields. " & _
+                        strPrompt = "Please ensure BaseStation is NOT running before proceeding. You have chosen to De-Populate your entire DALTETEC Database. This operation may take a long time depending on the size of your Database. It will read EVERY record and then blank the primary data fields. " & _
                                  "Are you sure you wish to proceed?"
-                        strResponse = MsgBox(strSql, vbYesNo, "De-Populate")
+                        strResponse = MsgBox(strPrompt, vbYesNo, "De-Populate")
                         If strResponse = vbYes Then
                             Form1.sqliteSelectCommand1.CommandText = "Select * From Aircraft"
                         Else

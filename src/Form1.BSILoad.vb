@@ -28,7 +28,7 @@ Partial Public Class Form1
         Dim dateNow As Date
         Dim FileLine As String
         Dim nQueue As Integer = 0
-        Dim nEncOperator As String
+        Dim strFileRegistration As String
         Dim bReadFail As Boolean = False
 
         ' These shared fields are reset so that values from an earlier run cannot reach the first
@@ -132,7 +132,7 @@ Partial Public Class Form1
                                 End If
                                 If nCodeError = False Then
                                     strRegistration = FileLine.Substring(7, FileLine.Length - 7)
-                                    nEncOperator = strRegistration
+                                    strFileRegistration = strRegistration
                                     EncCode()
                                     GetGASData()
                                     ' The flag is reset before leaving so that the next run starts
@@ -259,7 +259,7 @@ Partial Public Class Form1
                                         ' registration is stored. The type, serial number and
                                         ' operator fields are left at their defaults.
                                         If strRegistration = "Not Found" Then                         'Not on GAS
-                                            strRegistration = nEncOperator
+                                            strRegistration = strFileRegistration
                                             AircraftDBRow("Registration") = strRegistration
                                         Else
                                             AircraftDBRow("Registration") = strRegistration

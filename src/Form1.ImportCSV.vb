@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ImportCSVToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportCSVToolStripMenuItem.Click
         Dim new_row As DataRow
-        Dim nIsValid As Integer
+        Dim nInvalid As Integer
         Dim lRecNo As Long
         Dim nChanged As Integer = 0
         Dim nRecOut As Integer = 0
@@ -64,7 +64,7 @@ Partial Public Class Form1
         Dim strInt4 As String = ""
         Dim strInt5 As String = ""
 
-        nIsValid = 0
+        nInvalid = 0
         nRecIn = 0
         bError = False
         lRetryCount = 0
@@ -1174,13 +1174,13 @@ Partial Public Class Form1
                             Else
                                 ' Records whose code fails the check never touch the database, but
                                 ' they are still counted in nRecIn.
-                                nIsValid = nIsValid + 1
+                                nInvalid = nInvalid + 1
                             End If
                         End If
                         ' + binds tighter than &, so the three counts are summed before they are
                         ' appended. 10 added, 5 updated and 2 invalid show as record 17. Blank and
                         ' title lines leave the number unchanged.
-                        Msg2Label.Text = "Processing Code " & strModeS & "  CSV Record # " & nRecOut + nChanged + nIsValid
+                        Msg2Label.Text = "Processing Code " & strModeS & "  CSV Record # " & nRecOut + nChanged + nInvalid
                         ' The whole load runs on the UI thread; this lets the form repaint its
                         ' labels between records.
                         System.Windows.Forms.Application.DoEvents()
@@ -1189,7 +1189,7 @@ Partial Public Class Form1
                     ' codes.
                     MsgLabel.Text = "Number of CSV Records successfully processed - " & nRecIn
                     Msg2Label.Text = "Number of Database Records - Added " & nRecOut & " Updated " & nChanged & _
-                                    " Invalid Codes " & nIsValid
+                                    " Invalid Codes " & nInvalid
                 Else
                     MsgLabel.Text = "CSV Load cancelled"
                 End If

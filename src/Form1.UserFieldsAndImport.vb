@@ -423,14 +423,14 @@ Partial Public Class Form1
     Public Sub Import()
         Dim dt As DateTime
         Dim i As Integer = 0
-        Dim bOK As Boolean
+        Dim bCancelled As Boolean
         Dim dr As Data.DataRow
         Dim nImportedCount As Integer = 0
         Dim nUpdateCount As Integer = 0
         Dim nSkipCount As Integer = 0
         Dim nErrorCount As Integer = 0
         Dim nFileLength As Integer = 0
-        Dim nCommasPosition As Integer = 0
+        Dim nPipePosition As Integer = 0
         Dim nCodeLength As Integer = 0
         Dim bUpdate As Boolean = False
         Dim mx As Integer = 0
@@ -470,21 +470,21 @@ Partial Public Class Form1
                         strCode = ""
                         fileline = LineInput(6)                         'Get the next line
 
-                        ' Setting bOK here makes the final message read "Import cancelled" and
+                        ' Setting bCancelled here makes the final message read "Import cancelled" and
                         ' suppresses the counts, even when other lines were imported.
                         If fileline.IndexOf("|") <= -1 Then
                             'There appear to be no commas - wrong format
-                            bOK = True
+                            bCancelled = True
                             Msg2Label.Text = "Input File Format Error"
                         End If
 
                         nFileLength = fileline.Length
-                        nCommasPosition = fileline.IndexOf("|")
-                        If nCommasPosition > -1 Then
-                            strCode = fileline.Substring(0, nCommasPosition)
+                        nPipePosition = fileline.IndexOf("|")
+                        If nPipePosition > -1 Then
+                            strCode = fileline.Substring(0, nPipePosition)
                             ' This keeps everything after the first pipe; for example, "ABC|DEF"
                             ' (length 7, pipe at 3) gives Substring(4, 3) = "DEF".
-                            fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                            fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
 
                         End If
 
@@ -495,52 +495,52 @@ Partial Public Class Form1
                         strCode = Replace(strCode, "I", "1")
                         ValidateCode(strCode, "")
                         If nCodeError = False Then
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
-                            nCommasPosition = fileline.IndexOf("|")
-                            If nCommasPosition > -1 Then
+                            nPipePosition = fileline.IndexOf("|")
+                            If nPipePosition > -1 Then
 
-                                strRegistration = fileline.Substring(0, nCommasPosition)
-                                fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                                strRegistration = fileline.Substring(0, nPipePosition)
+                                fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
                             End If
 
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
-                            nCommasPosition = fileline.IndexOf("|")
-                            If nCommasPosition > -1 Then
+                            nPipePosition = fileline.IndexOf("|")
+                            If nPipePosition > -1 Then
 
-                                strICAOType = fileline.Substring(0, nCommasPosition)
-                                fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                                strICAOType = fileline.Substring(0, nPipePosition)
+                                fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
                             End If
 
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
-                            nCommasPosition = fileline.IndexOf("|")
-                            If nCommasPosition > -1 Then
+                            nPipePosition = fileline.IndexOf("|")
+                            If nPipePosition > -1 Then
 
-                                strType = fileline.Substring(0, nCommasPosition)
-                                fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                                strType = fileline.Substring(0, nPipePosition)
+                                fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
                             End If
 
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
-                            nCommasPosition = fileline.IndexOf("|")
-                            If nCommasPosition > -1 Then
+                            nPipePosition = fileline.IndexOf("|")
+                            If nPipePosition > -1 Then
 
-                                strSerialNo = fileline.Substring(0, nCommasPosition)
-                                fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                                strSerialNo = fileline.Substring(0, nPipePosition)
+                                fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
                             End If
 
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
-                            nCommasPosition = fileline.IndexOf("|")
-                            If nCommasPosition > -1 Then
+                            nPipePosition = fileline.IndexOf("|")
+                            If nPipePosition > -1 Then
 
-                                strOperator = fileline.Substring(0, nCommasPosition)
-                                fileline = fileline.Substring(nCommasPosition + 1, nFileLength - nCommasPosition - 1)
+                                strOperator = fileline.Substring(0, nPipePosition)
+                                fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
                             End If
 
-                            nCodeLength = nCommasPosition
+                            nCodeLength = nPipePosition
                             nFileLength = fileline.Length
                             ' The last field takes the rest of the line, including any further
                             ' pipes.
@@ -634,14 +634,14 @@ Partial Public Class Form1
 
                 Else
                     ' No file chosen is reported the same way as a cancel.
-                    bOK = True
+                    bCancelled = True
                 End If
             Catch    'Trap CANCEL clicked on DIALOG
             End Try
         End If
-        ' An exception that escapes the loop is swallowed by the outer Catch. Unless bOK was set,
+        ' An exception that escapes the loop is swallowed by the outer Catch. Unless bCancelled was set,
         ' the counts reached so far are still reported as a normal finish.
-        If bOK Then
+        If bCancelled Then
             MsgLabel.Text = "Import cancelled"
         Else
             MsgLabel.Text = nImportedCount & " Imported Records added to Database and " & nUpdateCount & " updated and " & mx & " skipped"

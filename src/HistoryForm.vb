@@ -165,15 +165,14 @@ Public Class HistoryForm
         Dim nSelectedSessions As Long = 0
         Dim strSelectedSession As String = ""
         Dim strArchiveFileName As String = ""
-        Dim strEncAuthNo As String = ""
         Dim strCallsign As String = ""
-        Dim strFound As Integer = 0
+        Dim nFound As Integer = 0
         Dim strOperator1 As String = "="
         Dim strOperator2 As String = "="
         Dim strSearchCol1 As String = ""
         Dim strSearchCol2 As String = ""
         Dim strAndOr As String = "AND"
-        Dim strCallsignSort As String = ""
+        Dim strSearchHeader As String = ""
         Dim strSortTime As String = ""
         Dim strSearchCriteria As String = ""
         Dim bMsgBoxFlag As Boolean = False
@@ -182,7 +181,7 @@ Public Class HistoryForm
         Dim strTemp As String = ""
         Dim areply As Object
         Dim strSelectedSessions() As String
-        Dim strEncAuths() As String
+        Dim strResultLines() As String
 
         Try
             ClearHistoryMessages()
@@ -313,7 +312,7 @@ Public Class HistoryForm
 
             ' A copy is kept because strSearchCriteria grows with the result lines, while the file
             ' writes the header and the lines separately.
-            strCallsignSort = strSearchCriteria  'Stash the search string for the results file
+            strSearchHeader = strSearchCriteria  'Stash the search string for the results file
 
             For k = 0 To nSelectedSessions        'Loop through the sessions
                 If SessionSelectManualRadioButton.Checked = True Then         'Manually selected multiple sessions to search in?
@@ -423,7 +422,7 @@ Public Class HistoryForm
                 '
                 nFoundRowCount = Form1.BaseStation.Flights.Rows.Count    'Set the number of found rows for this iteration
                 ' nFoundRows is a running total across all sessions searched and sets the size of
-                ' strEncAuths.
+                ' strResultLines.
                 nFoundRows = nFoundRows + nFoundRowCount                 'Increment the total number of found rows
                 Application.DoEvents()
                 ' The question is asked at most once per search, because bMsgBoxFlag is set after
@@ -441,7 +440,7 @@ Public Class HistoryForm
                 ' ReDim Preserve to nFoundRows leaves one slot above the last filled index, which
                 ' stays Nothing. Example: 12 rows found fills slots 0 to 11 and leaves slot 12
                 ' empty. The empty-string test when building the output skips that slot.
-                ReDim Preserve strEncAuths(nFoundRows)                   'Resize the array
+                ReDim Preserve strResultLines(nFoundRows)                   'Resize the array
                 '
                 '*****************************************************************
                 'Process the flights found in this session
@@ -450,9 +449,9 @@ Public Class HistoryForm
                 For i = 1 To nFoundRowCount            'Get each search result in turn
                     SessionMsgLabel.Text = "Processing record " & i & " of " & nFoundRowCount
                     Application.DoEvents()
-                    ' strFound counts across sessions and also gives the next free index in
-                    ' strEncAuths (strFound - 1).
-                    strFound = strFound + 1          'set found rows count
+                    ' nFound counts across sessions and also gives the next free index in
+                    ' strResultLines (nFound - 1).
+                    nFound = nFound + 1          'set found rows count
                     ' Flight rows are walked through Form1.FlightsBindingSource. The MoveNext at
                     ' the end of the loop keeps it in step with GetFlightsRow.
                     FlightsRow = Form1.GetFlightsRow()   'Load the flights rows
@@ -472,22 +471,22 @@ Public Class HistoryForm
                     ' line is stored with no key and relies on ORDER BY StartTime within each
                     ' session and on the order sessions are searched.
                     If SessionButton.Checked = True Then  'Sort by session?
-                        strEncAuths(strFound - 1) = strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
+                        strResultLines(nFound - 1) = strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
                     End If
                     If RegistrationButton.Checked = True Then  'Sort by Registration?
                         ' Each sort entry is the sort field, then the year-first time, then "|",
                         ' then the display line. The display part is recovered after the first
                         ' "|", so the sort field and time must not contain one.
-                        strEncAuths(strFound - 1) = FlightsRow.Item("Registration") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
+                        strResultLines(nFound - 1) = FlightsRow.Item("Registration") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
                     End If
                     If ModeSButton.Checked = True Then  'Sort by Mode S?
-                        strEncAuths(strFound - 1) = FlightsRow.Item("ModeS") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
+                        strResultLines(nFound - 1) = FlightsRow.Item("ModeS") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
                     End If
                     If ICAOTypeButton.Checked = True Then  'Sort by ICAO Type?
-                        strEncAuths(strFound - 1) = FlightsRow.Item("ICAOTypeCode") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
+                        strResultLines(nFound - 1) = FlightsRow.Item("ICAOTypeCode") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
                     End If
                     If CallsignButton.Checked = True Then  'Sort by Callsign?
-                        strEncAuths(strFound - 1) = FlightsRow.Item("Callsign") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
+                        strResultLines(nFound - 1) = FlightsRow.Item("Callsign") & strSortTime & "|" & strStartTime & vbTab & FlightsRow.Item("ModeS") & vbTab & FlightsRow.Item("Registration") & vbTab & FlightsRow.Item("ICAOTypeCode") & vbTab & strCallsign
                     End If
                     Form1.FlightsBindingSource.MoveNext()    'Move to next Flights record
                 Next
@@ -501,40 +500,40 @@ Public Class HistoryForm
             Application.DoEvents()
             ' With Session order the entries are left as inserted.
             If SessionButton.Checked = False Then
-                Array.Sort(strEncAuths)         'Results by session are already in order
+                Array.Sort(strResultLines)         'Results by session are already in order
             End If
             '
             'Loop to extract the details back from the sort
             '
-            For i = 0 To UBound(strEncAuths)
-                SessionMsgLabel.Text = "Creating Result Line " & i & " of " & strFound
+            For i = 0 To UBound(strResultLines)
+                SessionMsgLabel.Text = "Creating Result Line " & i & " of " & nFound
                 Application.DoEvents()
                 ' This skips the Nothing slot left by the resize.
-                If strEncAuths(i) <> "" Then
+                If strResultLines(i) <> "" Then
                     If RegistrationButton.Checked = True Then   'Remove concat info if sorting by Registration
-                        iPoint = strEncAuths(i).IndexOf("|")
-                        strEncAuths(i) = strEncAuths(i).Substring(iPoint + 1, strEncAuths(i).Length - (iPoint + 1))
+                        iPoint = strResultLines(i).IndexOf("|")
+                        strResultLines(i) = strResultLines(i).Substring(iPoint + 1, strResultLines(i).Length - (iPoint + 1))
                     End If
                     If ModeSButton.Checked = True Then          'Remove concat info if sorting by Mode S
-                        iPoint = strEncAuths(i).IndexOf("|")
-                        strEncAuths(i) = strEncAuths(i).Substring(iPoint + 1, strEncAuths(i).Length - (iPoint + 1))
+                        iPoint = strResultLines(i).IndexOf("|")
+                        strResultLines(i) = strResultLines(i).Substring(iPoint + 1, strResultLines(i).Length - (iPoint + 1))
                     End If
                     If ICAOTypeButton.Checked = True Then       'Remove concat info if sorting by ICAO Type
-                        iPoint = strEncAuths(i).IndexOf("|")
-                        strEncAuths(i) = strEncAuths(i).Substring(iPoint + 1, strEncAuths(i).Length - (iPoint + 1))
+                        iPoint = strResultLines(i).IndexOf("|")
+                        strResultLines(i) = strResultLines(i).Substring(iPoint + 1, strResultLines(i).Length - (iPoint + 1))
                     End If
                     If CallsignButton.Checked = True Then       'Remove concat info if sorting by Callsign
-                        iPoint = strEncAuths(i).IndexOf("|")
-                        strEncAuths(i) = strEncAuths(i).Substring(iPoint + 1, strEncAuths(i).Length - (iPoint + 1))
+                        iPoint = strResultLines(i).IndexOf("|")
+                        strResultLines(i) = strResultLines(i).Substring(iPoint + 1, strResultLines(i).Length - (iPoint + 1))
                     End If
-                    strSearchCriteria = strSearchCriteria & strEncAuths(i) & vbCrLf
+                    strSearchCriteria = strSearchCriteria & strResultLines(i) & vbCrLf
                 End If
             Next
 
             ResultsBox.Text = strSearchCriteria
-            ResultsBox.Text = ResultsBox.Text & "Total matches found " & strFound
-            If strFound = 0 Then SessionMsgLabel.Text = "No Flights found matching your Request"
-            SessionMsgLabel.Text = "Total matches found " & strFound
+            ResultsBox.Text = ResultsBox.Text & "Total matches found " & nFound
+            If nFound = 0 Then SessionMsgLabel.Text = "No Flights found matching your Request"
+            SessionMsgLabel.Text = "Total matches found " & nFound
 
             ' The save prompt appears even when nothing was found.
             areply = MsgBox("Do you wish to save the search results to a file?", MsgBoxStyle.YesNo, "Historical Search Results")
@@ -552,20 +551,17 @@ Public Class HistoryForm
                 'Set the file up for writing
                 '
                 FileOpen(6, Form1.SaveFileDialog1.FileName, OpenMode.Output)      'Open the file for writing
-                strEncAuthNo = Now() & vbTab & "SEARCH RESULTS"
-                PrintLine(6, strEncAuthNo)
+                PrintLine(6, Now() & vbTab & "SEARCH RESULTS")
                 PrintLine(6, "")
-                strEncAuthNo = strCallsignSort
-                PrintLine(6, strEncAuthNo)
+                PrintLine(6, strSearchHeader)
                 ' These lines already have the sort prefix stripped, because the output loop
                 ' rewrote the array in place.
-                For i = 0 To UBound(strEncAuths)
-                    PrintLine(6, strEncAuths(i))
+                For i = 0 To UBound(strResultLines)
+                    PrintLine(6, strResultLines(i))
                 Next
-                strEncAuthNo = "Total matches found " & strFound
-                PrintLine(6, strEncAuthNo)
+                PrintLine(6, "Total matches found " & nFound)
                 FileClose(6)      'Close the file
-                SessionMsgLabel.Text = strFound & " Search Results written to file...." & vbCrLf & strArchiveFileName
+                SessionMsgLabel.Text = nFound & " Search Results written to file...." & vbCrLf & strArchiveFileName
             End If
 
         Catch ex As Exception

@@ -309,7 +309,7 @@ Public Class SessionsManagementForm
         Dim DispFlightStartTime As String = ""
         Dim CacheDate As String = ""
         Dim desiredCal As String = ""
-        Dim desiredCalWeek As String = ""
+        Dim desiredMonth As String = ""
         Dim desiredCalString As String = ""
         Dim desiredYear As String = ""
         Dim strPrompt As String = "Enter the Date (dd/mm/yyyy) within this Session(s) for which you wish to create your Log"
@@ -319,7 +319,7 @@ Public Class SessionsManagementForm
         Dim nFirstFound As Long = 0
         Dim nDupCount As Integer = 0
         Dim nTotalDupCount As Integer = 0
-        Dim strEMailLogFile As String = ""
+        Dim strLogLine As String = ""
         Dim dtTimeSelected As DateTime
         Dim strSpace As String = ""
         Dim strList() As String = Nothing
@@ -448,9 +448,9 @@ Public Class SessionsManagementForm
             SessionsRow = Form1.GetSessionsRow()
             ' Parse date only
             dtTimeSelected = CDate(SessionsRow("StartTime"))
-            desiredCalWeek = DatePart("m", FormatDateTime(dtTimeSelected, DateFormat.ShortDate))
-            If desiredCalWeek.Length < 2 Then
-                desiredCalWeek = "0" & desiredCalWeek
+            desiredMonth = DatePart("m", FormatDateTime(dtTimeSelected, DateFormat.ShortDate))
+            If desiredMonth.Length < 2 Then
+                desiredMonth = "0" & desiredMonth
             End If
             desiredYear = DatePart("yyyy", FormatDateTime(dtTimeSelected, DateFormat.ShortDate))
             ' This date is d/M/yyyy without zero padding and is used only in the confirmation
@@ -616,38 +616,38 @@ Public Class SessionsManagementForm
                         strOutput = desiredCalString
                         Select Case strSessionType
                             Case "L"
-                                strEMailLogFile = strLocalName & " DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = strLocalName & " DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
                             Case "A"
-                                strEMailLogFile = strLocalName & " DALTETEC-1 Arrivals Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = strLocalName & " DALTETEC-1 Arrivals Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
                             Case "M"
-                                strEMailLogFile = "DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = "DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & strOutput & ". Times are " & UCase(strTimeType) & "."
                         End Select
                     Else
                         Select Case strSessionType
                             Case "L"
-                                strEMailLogFile = strLocalName & " DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = strLocalName & " DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
                             Case "A"
-                                strEMailLogFile = strLocalName & " DALTETEC-1 Arrivals Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = strLocalName & " DALTETEC-1 Arrivals Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
                             Case "M"
-                                strEMailLogFile = "DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
+                                strLogLine = "DALTETEC-1 Log from " & UCase(strDALTETECLocation) & " beginning " & dtTimeSelected & ". Times are " & UCase(strTimeType) & "."
                         End Select
                     End If
-                    PrintLine(6, strEMailLogFile)
-                    strEMailLogFile = "Author " & strAuthor
-                    PrintLine(6, strEMailLogFile)
-                    strEMailLogFile = "Created by DALTETECPopulate " & strProgVersion
-                    PrintLine(6, strEMailLogFile)
-                    strEMailLogFile = ""
-                    PrintLine(6, strEMailLogFile)
+                    PrintLine(6, strLogLine)
+                    strLogLine = "Author " & strAuthor
+                    PrintLine(6, strLogLine)
+                    strLogLine = "Created by DALTETECPopulate " & strProgVersion
+                    PrintLine(6, strLogLine)
+                    strLogLine = ""
+                    PrintLine(6, strLogLine)
                     Select Case strSessionType
                         Case "A"
-                            strEMailLogFile = "Arr  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "Type" & vbTab & vbTab & vbTab & "Serial " & vbTab & " Operator"
+                            strLogLine = "Arr  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "Type" & vbTab & vbTab & vbTab & "Serial " & vbTab & " Operator"
                         Case "L"
-                            strEMailLogFile = "Arr  " & strSpace & "Dep  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "Type" & vbTab & vbTab & "Serial " & vbTab & " Operator"
+                            strLogLine = "Arr  " & strSpace & "Dep  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "Type" & vbTab & vbTab & "Serial " & vbTab & " Operator"
                         Case "M"
-                            strEMailLogFile = "Code  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "ICAO" & strSpace & "FAlt " & strSpace & "LAlt " & strSpace & "Date/Time (dd/mm/yyyy)"
+                            strLogLine = "Code  " & strSpace & "CallSign" & strSpace & "Reg     " & strSpace & "ICAO" & strSpace & "FAlt " & strSpace & "LAlt " & strSpace & "Date/Time (dd/mm/yyyy)"
                     End Select
-                    PrintLine(6, strEMailLogFile)
+                    PrintLine(6, strLogLine)
                 End If
 
                 ' Reset counters
@@ -756,7 +756,7 @@ Public Class SessionsManagementForm
                             ' callsign and registration to 8, ICAO type to 4, altitudes to 5.
                             ' Example: a 5-character callsign gets 3 spaces. Longer values are
                             ' left as they are.
-                            strEMailLogFile = strCode & strSpace
+                            strLogLine = strCode & strSpace
                             Select Len(CallSign) ' Tidy up output padding
                                 Case 1
                                     CallSign = CallSign & "       "
@@ -779,7 +779,7 @@ Public Class SessionsManagementForm
                                 Case "@@@@@@@@"
                                     CallSign = "--------"
                             End Select
-                            strEMailLogFile = strEMailLogFile & CallSign & strSpace
+                            strLogLine = strLogLine & CallSign & strSpace
                             Select Len(strRegistration) ' Tidy up output padding
                                 Case 0
                                     strRegistration = strRegistration & "--------"
@@ -798,7 +798,7 @@ Public Class SessionsManagementForm
                                 Case 7
                                     strRegistration = strRegistration & " "
                             End Select
-                            strEMailLogFile = strEMailLogFile & strRegistration & strSpace
+                            strLogLine = strLogLine & strRegistration & strSpace
                             Select Len(strICAOType)
                                 Case 0
                                     strICAOType = strICAOType & "----"
@@ -809,7 +809,7 @@ Public Class SessionsManagementForm
                                 Case 3
                                     strICAOType = strICAOType & " "
                             End Select
-                            strEMailLogFile = strEMailLogFile & strICAOType & strSpace
+                            strLogLine = strLogLine & strICAOType & strSpace
                             Select Len(FirstAltitude)
                                 Case 0
                                     FirstAltitude = FirstAltitude & "-----"
@@ -822,7 +822,7 @@ Public Class SessionsManagementForm
                                 Case 4
                                     FirstAltitude = FirstAltitude & " "
                             End Select
-                            strEMailLogFile = strEMailLogFile & FirstAltitude & strSpace
+                            strLogLine = strLogLine & FirstAltitude & strSpace
                             Select Len(LastAltitude)
                                 Case 0
                                     LastAltitude = LastAltitude & "-----"
@@ -835,13 +835,13 @@ Public Class SessionsManagementForm
                                 Case 4
                                     LastAltitude = LastAltitude & " "
                             End Select
-                            strEMailLogFile = strEMailLogFile & LastAltitude & strSpace
+                            strLogLine = strLogLine & LastAltitude & strSpace
                             ' For Mode S logs this line is the output. Local and Arrivals logs
-                            ' rebuild strEMailLogFile below.
+                            ' rebuild strLogLine below.
                             If DisplayTimeString = "" Then
-                                strEMailLogFile = strEMailLogFile & strSpace
+                                strLogLine = strLogLine & strSpace
                             Else
-                                strEMailLogFile = strEMailLogFile & DisplayTimeString
+                                strLogLine = strLogLine & DisplayTimeString
                             End If
 
                             ' When altitude falls (first > last) the flight is an arrival: the
@@ -875,7 +875,7 @@ Public Class SessionsManagementForm
                                 If (FlightsRow("FirstIsOnGround") = True Or FlightsRow("LastIsOnGround") = True) And nLastAltitude = nFirstAltitude Then
                                     FilterOut = True
                                 End If
-                                strEMailLogFile = ""
+                                strLogLine = ""
                                 ' The arrivals log writes only flights marked as arrivals; every
                                 ' other flight is dropped through FilterOut.
                                 If strSessionType = "A" Then
@@ -887,13 +887,13 @@ Public Class SessionsManagementForm
                                             strType = strType.Substring(0, 23)
                                         End If
                                         If strType.Length < 8 Then
-                                            strEMailLogFile = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
+                                            strLogLine = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
                                         End If
                                         If strType.Length > 7 And strType.Length < 16 Then
-                                            strEMailLogFile = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
+                                            strLogLine = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
                                         End If
                                         If strType.Length > 15 Then
-                                            strEMailLogFile = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & strSerialNo & vbTab & " " & strOperator
+                                            strLogLine = SortTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & strSerialNo & vbTab & " " & strOperator
                                         End If
                                         bArrival = False
                                     Else
@@ -910,13 +910,13 @@ Public Class SessionsManagementForm
                                         strType = strType.Substring(0, 30)
                                     End If
                                     If strType.Length < 10 Then
-                                        strEMailLogFile = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
+                                        strLogLine = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
                                     End If
                                     If strType.Length > 9 And strType.Length < 19 Then
-                                        strEMailLogFile = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
+                                        strLogLine = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & vbTab & strSerialNo & vbTab & " " & strOperator
                                     End If
                                     If strType.Length > 18 Then
-                                        strEMailLogFile = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & strSerialNo & vbTab & " " & strOperator
+                                        strLogLine = SortTimeString & strSpace & DisplayTimeString & strSpace & CallSign & strSpace & strRegistration & strSpace & strType & vbTab & strSerialNo & vbTab & " " & strOperator
                                     End If
                                 End If
                             End If
@@ -933,7 +933,7 @@ Public Class SessionsManagementForm
                                 ' at the first "|" after sorting, so a key containing "|" would
                                 ' cut the line in the wrong place.
                                 If DateTimeButton.Checked = True Then
-                                    strList(counter + p) = strEMailLogFile
+                                    strList(counter + p) = strLogLine
                                 End If
 
                                 If RegistrationButton.Checked = True Then
@@ -941,21 +941,21 @@ Public Class SessionsManagementForm
                                         ' "--------" is the padded value of a missing
                                         ' registration. "000000" stands in for it so these flights
                                         ' sort together.
-                                        strList(counter + p) = "000000" & DisplayTimeString & "|" & strEMailLogFile
+                                        strList(counter + p) = "000000" & DisplayTimeString & "|" & strLogLine
                                     Else
-                                        strList(counter + p) = strRegistration & DisplayTimeString & "|" & strEMailLogFile
+                                        strList(counter + p) = strRegistration & DisplayTimeString & "|" & strLogLine
                                     End If
                                 End If
 
                                 If ModeSButton.Checked = True Then
-                                    strList(counter + p) = strCode & DisplayTimeString & "|" & strEMailLogFile
+                                    strList(counter + p) = strCode & DisplayTimeString & "|" & strLogLine
                                 End If
 
                                 If CallsignButton.Checked = True Then
                                     If CallSign = "--------" Then
-                                        strList(counter + p) = "000000 " & DisplayTimeString & "|" & strEMailLogFile
+                                        strList(counter + p) = "000000 " & DisplayTimeString & "|" & strLogLine
                                     Else
-                                        strList(counter + p) = CallSign & DisplayTimeString & "|" & strEMailLogFile
+                                        strList(counter + p) = CallSign & DisplayTimeString & "|" & strLogLine
                                     End If
                                 End If
 
@@ -1009,10 +1009,10 @@ Public Class SessionsManagementForm
                 PrintLine(6, strList(m))
             End If
         Next m
-        strEMailLogFile = ""
+        strLogLine = ""
         ' The duplicates figure is the total flagged by the duplicate passes across all sessions.
-        strEMailLogFile = "Records Read from DB " & nTotalReadCount & "  Records Written to Log " & counter & "  Duplicates removed " & nTotalDupCount
-        PrintLine(6, strEMailLogFile)
+        strLogLine = "Records Read from DB " & nTotalReadCount & "  Records Written to Log " & counter & "  Duplicates removed " & nTotalDupCount
+        PrintLine(6, strLogLine)
         SessionMsgLabel.Text = CStr(counter) & " Flights exported to Log File"
         ' E-mail is offered only for Mode S logs, and the form closes after sending.
         If strSessionType = "M" Then
