@@ -10,7 +10,7 @@ Public Class DataCorrectionForm
     ''' </summary>
     Private Sub ChangeTypeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeTypeButton.Click
         '' Command to change Type in ALL relevant records of the database
-        Dim errHandler As Boolean
+        Dim bRetry As Boolean
         Dim nTypeCount As Integer
         Dim nRowCount As Integer
         Dim nChangeCount As Integer
@@ -25,7 +25,7 @@ Public Class DataCorrectionForm
         Dim strResponse As String = ""
         Dim strStoreType As String = ""
         strPrompt = ""
-        errHandler = False
+        bRetry = False
         nRowCount = 0
         strType = ""
 
@@ -68,7 +68,7 @@ Public Class DataCorrectionForm
                 Try
                     Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                 Catch When Err.Number = 5    ''Database is unavailable
-                    errHandler = True
+                    bRetry = True
                     ' The previous Msg2Label text is kept in strMsgStore before the retry notice
                     ' replaces it.
                     strMsgStore = Msg2Label.Text
@@ -77,15 +77,15 @@ Public Class DataCorrectionForm
                     ' Retries run back to back with no pause. nRetry counts failed retries, so
                     ' with nRetryCount = 3 the Fill is tried at most 5 times: once above and four
                     ' times here.
-                    While errHandler = True
+                    While bRetry = True
                         Try
-                            ' errHandler is cleared before each attempt. An error other than
+                            ' bRetry is cleared before each attempt. An error other than
                             ' number 5 therefore shows its message and still ends the loop instead
                             ' of repeating.
-                            errHandler = False
+                            bRetry = False
                             Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                         Catch When Err.Number = 5    ''Database is unavailable
-                            errHandler = True
+                            bRetry = True
                             nRetry += 1
                             If nRetry > nRetryCount Then
                                 MsgLabel.Text = "CT2 DB Read failed - Database unavailable"
@@ -123,16 +123,16 @@ Public Class DataCorrectionForm
                         ' nothing rolls them back.
                         Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                     Catch When Err.Number = 5    ''Database is unavailable
-                        errHandler = True
+                        bRetry = True
                         strMsgStore = Msg2Label.Text
                         Msg2Label.Text = "CT4 Database unavailable - Retrying"
                         nRetry = 0
-                        While errHandler = True
+                        While bRetry = True
                             Try
-                                errHandler = False
+                                bRetry = False
                                 Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                             Catch When Err.Number = 5    ''Database is unavailable
-                                errHandler = True
+                                bRetry = True
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CT5 DB Updated failed - Database unavailable"
@@ -181,7 +181,7 @@ Public Class DataCorrectionForm
     ''' </summary>
     Private Sub ChangeOperatorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeOperatorButton.Click
         '' Command to change Operator in ALL relevant records of the database
-        Dim errHandler As Boolean
+        Dim bRetry As Boolean
         Dim nOperatorCount As Integer
         Dim nRowCount As Integer
         Dim nChangeCount As Integer
@@ -196,7 +196,7 @@ Public Class DataCorrectionForm
         Dim strResponse As String = ""
         Dim strStoreOperator As String = ""
         strPrompt = ""
-        errHandler = False
+        bRetry = False
         nRowCount = 0
         strOperator = ""
         MsgLabel.Text = ""      '' Clear Message Box
@@ -229,16 +229,16 @@ Public Class DataCorrectionForm
                 Try
                     Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                 Catch When Err.Number = 5    ''Database is unavailable
-                    errHandler = True
+                    bRetry = True
                     strMsgStore = Msg2Label.Text
                     Msg2Label.Text = "CO1 Database unavailable - Retrying"
                     nRetry = 0
-                    While errHandler = True
+                    While bRetry = True
                         Try
-                            errHandler = False
+                            bRetry = False
                             Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                         Catch When Err.Number = 5    ''Database is unavailable
-                            errHandler = True
+                            bRetry = True
                             nRetry += 1
                             If nRetry > nRetryCount Then
                                 MsgLabel.Text = "CO2 DB Read failed - Database unavailable"
@@ -268,16 +268,16 @@ Public Class DataCorrectionForm
                     Try
                         Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                     Catch When Err.Number = 5    ''Database is unavailable
-                        errHandler = True
+                        bRetry = True
                         strMsgStore = Msg2Label.Text
                         Msg2Label.Text = "CO4 Database unavailable - Retrying"
                         nRetry = 0
-                        While errHandler = True
+                        While bRetry = True
                             Try
-                                errHandler = False
+                                bRetry = False
                                 Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                             Catch When Err.Number = 5    ''Database is unavailable
-                                errHandler = True
+                                bRetry = True
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CO5 DB Update failed - Database unavailable"
@@ -318,7 +318,7 @@ Public Class DataCorrectionForm
     ''' </summary>
     Private Sub ChangeICAOTypeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeICAOTypeButton.Click
         '' Command to change ICAO Type in ALL relevant records of the database
-        Dim errHandler As Boolean
+        Dim bRetry As Boolean
         Dim nICAOTypeCount As Integer
         Dim nRowCount As Integer
         Dim nChangeCount As Integer
@@ -333,7 +333,7 @@ Public Class DataCorrectionForm
         Dim strResponse As String = ""
         Dim strStoreICAOType As String = ""
         strPrompt = ""
-        errHandler = False
+        bRetry = False
         nRowCount = 0
         strICAOType = ""
         MsgLabel.Text = ""      '' Clear Message Box
@@ -370,16 +370,16 @@ Public Class DataCorrectionForm
                 Try
                     Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                 Catch When Err.Number = 5    ''Database is unavailable
-                    errHandler = True
+                    bRetry = True
                     strMsgStore = Msg2Label.Text
                     Msg2Label.Text = "CI1 Database unavailable - Retrying"
                     nRetry = 0
-                    While errHandler = True
+                    While bRetry = True
                         Try
-                            errHandler = False
+                            bRetry = False
                             Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                         Catch When Err.Number = 5    ''Database is unavailable
-                            errHandler = True
+                            bRetry = True
                             nRetry += 1
                             If nRetry > nRetryCount Then
                                 MsgLabel.Text = "CI2 DB Read failed - Database unavailable"
@@ -409,16 +409,16 @@ Public Class DataCorrectionForm
                     Try
                         Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                     Catch When Err.Number = 5    ''Database is unavailable
-                        errHandler = True
+                        bRetry = True
                         strMsgStore = Msg2Label.Text
                         Msg2Label.Text = "CI1 Database unavailable - Retrying"
                         nRetry = 0
-                        While errHandler = True
+                        While bRetry = True
                             Try
-                                errHandler = False
+                                bRetry = False
                                 Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                             Catch When Err.Number = 5    ''Database is unavailable
-                                errHandler = True
+                                bRetry = True
                                 nRetry += 1
                                 If nRetry > nRetryCount Then
                                     MsgLabel.Text = "CI2 DB Update failed - Database unavailable"
@@ -587,7 +587,7 @@ Public Class DataCorrectionForm
     Private Sub DePopulateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DePopulateButton.Click
         '' Command to DePopulate select codes in DB
         Dim nProgress As Integer = 100
-        Dim errHandler As Boolean
+        Dim bRetry As Boolean
         Dim nCount As Integer
         Dim nRetry As Integer
         Dim nRowCount As Integer
@@ -600,7 +600,7 @@ Public Class DataCorrectionForm
         Dim strStartCode As String = ""
         Dim strEndCode As String = ""
         strPrompt = ""
-        errHandler = False
+        bRetry = False
         Dim nReadCounter As Integer
         nReadCounter = 0
         nCountUpdates = 0
@@ -704,16 +704,16 @@ Public Class DataCorrectionForm
                         Try
                             Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                         Catch When Err.Number = 5    ''Database is unavailable
-                            errHandler = True
+                            bRetry = True
                             strMsgStore = Msg2Label.Text
                             Msg2Label.Text = "DP1 Database unavailable - Retrying"
                             nRetry = 0
-                            While errHandler = True
+                            While bRetry = True
                                 Try
-                                    errHandler = False
+                                    bRetry = False
                                     Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Aircraft)
                                 Catch When Err.Number = 5    ''Database is unavailable
-                                    errHandler = True
+                                    bRetry = True
                                     nRetry += 1
                                     If nRetry > nRetryCount Then
                                         MsgLabel.Text = "DP2 DB Read failed - Database unavailable"
@@ -756,16 +756,16 @@ Public Class DataCorrectionForm
                                 ' blanked stay blanked if a later row fails.
                                 Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                             Catch When Err.Number = 5    ''Database is unavailable
-                                errHandler = True
+                                bRetry = True
                                 strMsgStore = Msg2Label.Text
                                 Msg2Label.Text = "DP4 Database unavailable - Retrying"
                                 nRetry = 0
-                                While errHandler = True
+                                While bRetry = True
                                     Try
-                                        errHandler = False
+                                        bRetry = False
                                         Form1.SqLiteDataAdapter1.Update(Form1.BaseStation.Aircraft)
                                     Catch When Err.Number = 5    ''Database is unavailable
-                                        errHandler = True
+                                        bRetry = True
                                         nRetry += 1
                                         If nRetry > nRetryCount Then
                                             MsgLabel.Text = "DP5 DB Update failed - Database unavailable"

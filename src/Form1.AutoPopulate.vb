@@ -27,7 +27,7 @@ Partial Public Class Form1
         Dim nNextCall As Integer = 100
         Dim nRecordsPopulated As Integer = 0
         Dim nRecordsProcessed As Integer = 0
-        Dim r As Integer = 0
+        Dim nRestarts As Integer = 0
         Dim strMessage As String
         Dim strDetails As String = ""
         Dim strMsg3 As String = ""
@@ -41,13 +41,12 @@ Partial Public Class Form1
         Dim bFrozen As Boolean = False
 
         Dim bRetry As Boolean
-        Dim cntr1 As Long
-        Dim x1 As Long
-        Dim cnt As Integer
-        Dim cntr2 As Integer
+        Dim nLastAircraftID As Long
+        Dim nRetries As Integer
+        Dim nAircraftSeen As Integer
         Dim bControl As Boolean = True
         Dim nSessionID As Long
-        Dim gAircraftRef As Long
+        Dim nAircraftID As Long
         Dim bSeen As Boolean
         Dim nFileSize As Integer = 0
 
@@ -136,7 +135,7 @@ Partial Public Class Form1
                 bRetry = True
                 StoreMessages()
                 Msg2Label.Text = "AP21 Database unavailable - Retrying"
-                cnt = 0
+                nRetries = 0
 
                 ' bRetry is cleared before each attempt, so a successful Fill ends the loop. Only
                 ' error 5 sets it again, and there is no pause between attempts. After nRetryCount
@@ -149,8 +148,8 @@ Partial Public Class Form1
                     Catch
                         If Err.Number = 5 Then
                             bRetry = True
-                            cnt = cnt + 1
-                            If cnt > nRetryCount Then
+                            nRetries = nRetries + 1
+                            If nRetries > nRetryCount Then
                                 ' Critical failure - Warn and terminate
                                 MsgLabel.Text = "AP22 DB Read failed - Database unavailable"
                                 AutoPopReset()
@@ -199,7 +198,7 @@ Partial Public Class Form1
                     bRetry = True
                     StoreMessages()
                     Msg2Label.Text = "AP25 Database unavailable - Retrying"
-                    cnt = 0
+                    nRetries = 0
                     While bRetry = True
                         Try
                             bRetry = False
@@ -208,8 +207,8 @@ Partial Public Class Form1
                         Catch
                             If Err.Number = 5 Then
                                 bRetry = True
-                                cnt = cnt + 1
-                                If cnt > nRetryCount Then
+                                nRetries = nRetries + 1
+                                If nRetries > nRetryCount Then
                                     ' Critical failure - Warn and terminate
                                     MsgLabel.Text = Err.Number & " " & Err.Description
                                     AutoPopReset()
@@ -235,7 +234,7 @@ Partial Public Class Form1
             FlightsRow = GetFlightsRow()
 
             '' Populate the FlightsRow fields with the last flights data
-            gAircraftRef = FlightsRow("AircraftID")
+            nAircraftID = FlightsRow("AircraftID")
             strCallSign = FlightsRow("Callsign").ToString
             strLastLat = FlightsRow("LastLat").ToString
             strLastLong = FlightsRow("LastLon").ToString
@@ -256,7 +255,7 @@ Partial Public Class Form1
             End If
             '' Now check the Aircraft table for record matching AircraftID from current flight
 
-            sqliteSelectCommand1.CommandText = "Select * From Aircraft Where AircraftID = '" & gAircraftRef & "';"
+            sqliteSelectCommand1.CommandText = "Select * From Aircraft Where AircraftID = '" & nAircraftID & "';"
 
 
             ' Wraps the bar back to 0 before it fills, so with a step of 10 it cycles continuously
@@ -278,7 +277,7 @@ Partial Public Class Form1
                     StoreMessages()
                     Msg2Label.Text = "AP1 Database unavailable - Retrying"
 
-                    cnt = 0
+                    nRetries = 0
                     While bRetry = True
                         Try
                             bRetry = False
@@ -287,8 +286,8 @@ Partial Public Class Form1
                         Catch
                             If Err.Number = 5 Then
                                 bRetry = True
-                                cnt = cnt + 1
-                                If cnt > nRetryCount Then
+                                nRetries = nRetries + 1
+                                If nRetries > nRetryCount Then
                                     ' Critical failure - Warn and terminate
                                     MsgLabel.Text = "AP2 DB Read failed - Database unavailable"
                                     AutoPopReset()
@@ -328,13 +327,13 @@ Partial Public Class Form1
                 Try
 
                     '' New Aircraft Record detected
-                    If AircraftRow("AircraftID") <> cntr1 Then
+                    If AircraftRow("AircraftID") <> nLastAircraftID Then
 
-                        cntr2 = cntr2 + 1
+                        nAircraftSeen = nAircraftSeen + 1
                         MsgLabel.Text = "Last Code received " & AircraftRow("ModeS")
                         Application.DoEvents()
 
-                        cntr1 = AircraftRow("AircraftID")
+                        nLastAircraftID = AircraftRow("AircraftID")
 
                         ' Check if this is a Not Seen Aircraft
                         Select Case strSeenFieldName
@@ -378,8 +377,8 @@ Partial Public Class Form1
                             Application.DoEvents()
                         End If
 
-                        ' A lookup is made only when Registration or Type is empty. Complete
-                        ' records are still counted in cntr2 and checked for the Not Seen alert.
+                        ' A lookup is made only when Registration or Type is empty. Complete records
+                        ' are still counted in nAircraftSeen and checked for the Not Seen alert.
                         If NullTest(AircraftRow("Registration").ToString) OrElse NullTest(AircraftRow("Type").ToString) Then
                             RestartTimer.Enabled = True
                             ' strCode is set before EncCode and GetGASData, which take no
@@ -392,11 +391,10 @@ Partial Public Class Form1
 
                             GetGASData()
 
-                            x1 = x1 + 1
 
                             If bGASFail = False Then
                                 ''new code to initiate the retry cycle unpopulated record found
-                                r = 0
+                                nRestarts = 0
 
                                 ' The lookup reports "Not Found" in the registration. Such codes
                                 ' go to the Unknowns list and the record is left unchanged.
@@ -462,7 +460,7 @@ Partial Public Class Form1
                                             bRetry = True
                                             StoreMessages()
                                             Msg2Label.Text = "AP5 Database unavailable - Retrying"
-                                            cnt = 0
+                                            nRetries = 0
 
                                             While bRetry = True
                                                 Try
@@ -471,8 +469,8 @@ Partial Public Class Form1
                                                 Catch
                                                     If Err.Number = 5 Then
                                                         bRetry = True
-                                                        cnt = cnt + 1
-                                                        If cnt > nRetryCount Then
+                                                        nRetries = nRetries + 1
+                                                        If nRetries > nRetryCount Then
                                                             ' Critical failure - Warn and terminate
                                                             MsgLabel.Text = "AP6 DB Update failed - Database unavailable"
 
@@ -541,7 +539,7 @@ Partial Public Class Form1
                                 bGASFail = False
                                 MsgLabel.Text = "AP13 Website retrieval error - check connection " & Err.Description
                                 Msg2Label.Text = "Last Record processed " & strCode
-                                If r > 10 Then
+                                If nRestarts > 10 Then
                                     bAutoControl = False
                                     bStopped = True
                                     EnableButtons()
@@ -550,7 +548,7 @@ Partial Public Class Form1
                                     Exit Sub
                                 Else
                                     Msg3Label.Text = "Auto-Populate restarting"
-                                    r = r + 1
+                                    nRestarts = nRestarts + 1
                                     RestartTimer.Start()
 
                                 End If
@@ -598,18 +596,18 @@ NextPass:
         ' nPopulate 0 means no lookup reached the database update during this run.
         Select Case nPopulate
             Case 0
-                If cntr2 < 1 Then
+                If nAircraftSeen < 1 Then
                     MsgLabel.Text = "Records processed 0"
                 Else
-                    MsgLabel.Text = "Records processed " & cntr2
+                    MsgLabel.Text = "Records processed " & nAircraftSeen
                 End If
                 Msg2Label.Text = "No DALTETEC DB records have been updated"
             Case 1
                 If nRecordsPopulated = 1 Then
-                    MsgLabel.Text = "Records processed " & cntr2
+                    MsgLabel.Text = "Records processed " & nAircraftSeen
                     Msg2Label.Text = "Details from the Gatwick Aviation Society Website added to the DALTETEC DB for " & nRecordsPopulated & " record"
                 Else
-                    MsgLabel.Text = "Records processed " & cntr2
+                    MsgLabel.Text = "Records processed " & nAircraftSeen
                     Msg2Label.Text = "Details from the Gatwick Aviation Society Website added to the DALTETEC DB for " & nRecordsPopulated & " records"
                 End If
         End Select

@@ -18,16 +18,16 @@ Partial Public Class Form1
         Dim nAdded As Integer = 0
         Dim nUpdated As Integer = 0
         Dim nBadCodes As Integer = 0
-        Dim x As Long
-        Dim z As Long = 0
+        Dim nPrevCode As Long
+        Dim nRunLength As Long = 0
         Dim nCode As Long = 0
         Dim nCheck As Integer = 0
-        Dim bQueue As Boolean = False
+        Dim bRetry As Boolean = False
         Dim nTries As Integer = 0
         Dim msgResult As Object
         Dim dateNow As Date
         Dim FileLine As String
-        Dim nQueue As Integer = 0
+        Dim nResult As Integer = 0
         Dim strFileRegistration As String
         Dim bReadFail As Boolean = False
 
@@ -83,7 +83,7 @@ Partial Public Class Form1
                             ' This is tested before the next line is read, so the loop ends once
                             ' 2000 lines have been counted.
                             If nCount >= 2000 Then
-                                nQueue = 5
+                                nResult = 5
                                 Exit While
                             End If
                             FileLine = LineInput(3)
@@ -99,7 +99,7 @@ Partial Public Class Form1
                                 ' Only one pipe is allowed per line, so a registration containing
                                 ' a pipe stops the load as a format error.
                                 If FileLine.Substring(7, nCheck - 7).IndexOf("|") > -1 Then
-                                    nQueue = 9
+                                    nResult = 9
                                     Msg2Label.Text = "Input File Format Error"
                                     Exit While
                                 End If
@@ -107,7 +107,7 @@ Partial Public Class Form1
                             ' Only space, pipe or comma is accepted as the delimiter after the
                             ' code.
                             If FileLine.Substring(6, 1) <> " " And FileLine.Substring(6, 1) <> "|" And FileLine.Substring(6, 1) <> "," Then  'Not Space delimited, pipe delimited etc
-                                nQueue = 9
+                                nResult = 9
                                 Msg2Label.Text = "Input File Format Error"
                                 Exit While
                             End If
@@ -115,20 +115,20 @@ Partial Public Class Form1
                                 nCount = nCount + 1
                                 strCode = FileLine.Substring(0, 6)
                                 ' This counts runs of codes that each equal the previous code plus
-                                ' one. A run of 102 such lines makes z reach 101 and stops the
-                                ' load with result 99. Any gap resets z to 0. nCode starts at 0,
-                                ' so a first code of 1 also counts.
+                                ' one. A run of 102 such lines makes nRunLength reach 101 and stops
+                                ' the load with result 99. Any gap resets nRunLength to 0. nCode
+                                ' starts at 0, so a first code of 1 also counts.
                                 ValidateCode(strCode, "")
-                                x = nCode
+                                nPrevCode = nCode
                                 If nCodeError = False Then nCode = HexToDec(strCode)
-                                If x + 1 = nCode Then
-                                    z = z + 1
-                                    If z > 100 Then
-                                        nQueue = 99    'BSI Problem - Exit
+                                If nPrevCode + 1 = nCode Then
+                                    nRunLength = nRunLength + 1
+                                    If nRunLength > 100 Then
+                                        nResult = 99    'BSI Problem - Exit
                                         Exit While
                                     End If
                                 Else
-                                    z = 0
+                                    nRunLength = 0
                                 End If
                                 If nCodeError = False Then
                                     strRegistration = FileLine.Substring(7, FileLine.Length - 7)
@@ -140,7 +140,7 @@ Partial Public Class Form1
                                     ' code.
                                     If bGASFail = True Then
                                         bGASFail = False
-                                        nQueue = 6                  ' Lookup service problem
+                                        nResult = 6                  ' Lookup service problem
                                         Exit While
                                     End If
                                     ' One timestamp is used for both FirstCreated and LastModified
@@ -160,19 +160,19 @@ Partial Public Class Form1
                                         Try
                                             SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
                                         Catch When Err.Number = 5
-                                            bQueue = True                 ' Database is locked
+                                            bRetry = True                 ' Database is locked
                                             strMsgStore = Msg2Label.Text
                                             Msg2Label.Text = "BS1 Database unavailable - Retrying"
                                             nTries = 0
-                                            Do While bQueue = True
+                                            Do While bRetry = True
                                                 Try
-                                                    ' bQueue is cleared before each attempt so that a
+                                                    ' bRetry is cleared before each attempt so that a
                                                     ' success ends the loop. Only a further error 5 sets
                                                     ' it again.
-                                                    bQueue = False
+                                                    bRetry = False
                                                     SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
                                                 Catch When Err.Number = 5
-                                                    bQueue = True
+                                                    bRetry = True
                                                     nTries = nTries + 1
                                                     ' The first failure has already happened before the
                                                     ' loop, so the loop makes nRetryCount + 1 further
@@ -220,16 +220,16 @@ Partial Public Class Form1
                                                 ' alone.
                                                 SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                             Catch When Err.Number = 5
-                                                bQueue = True                 ' Database is locked
+                                                bRetry = True                 ' Database is locked
                                                 strMsgStore = Msg2Label.Text
                                                 Msg2Label.Text = "BS4 Database unavailable for Update - Retrying"
                                                 nTries = 0
-                                                Do While bQueue = True
+                                                Do While bRetry = True
                                                     Try
-                                                        bQueue = False
+                                                        bRetry = False
                                                         SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                                     Catch When Err.Number = 5
-                                                        bQueue = True
+                                                        bRetry = True
                                                         nTries = nTries + 1
                                                         If nTries > nRetryCount Then
                                                             MsgLabel.Text = "BS5 DB Update failed - Database unavailable for Update"
@@ -282,16 +282,16 @@ Partial Public Class Form1
                                         Try
                                             SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                         Catch When Err.Number = 5
-                                            bQueue = True                 ' Database is locked
+                                            bRetry = True                 ' Database is locked
                                             strMsgStore = Msg2Label.Text
                                             Msg2Label.Text = "BS7 Database unavailable - Retrying"
                                             nTries = 0
-                                            Do While bQueue = True
+                                            Do While bRetry = True
                                                 Try
-                                                    bQueue = False
+                                                    bRetry = False
                                                     SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                                 Catch When Err.Number = 5
-                                                    bQueue = True
+                                                    bRetry = True
                                                     nTries = nTries + 1
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS8 DB Update failed - Database unavailable"
@@ -330,13 +330,13 @@ Partial Public Class Form1
                     Else
                         ' Answering No is reported the same way as a format error, as "BSI Load
                         ' Cancelled".
-                        nQueue = 9
+                        nResult = 9
                     End If
 
                     ' Result codes: 0 means the file was fully processed, 6 means the lookup
                     ' failed, 9 means cancelled or a format error, and 99 means a run of
                     ' consecutive codes was found.
-                    Select Case nQueue
+                    Select Case nResult
 
                         Case 0
                             MsgLabel.Text = "Number of BSI Records successfully processed - " & nCount
@@ -371,13 +371,13 @@ Partial Public Class Form1
                             If FileLine.Substring(6, 1) = "|" Then
                                 nCheck = FileLine.Length
                                 If FileLine.Substring(7, nCheck - 7).IndexOf("|") > -1 Then
-                                    nQueue = 9
+                                    nResult = 9
                                     Msg2Label.Text = "Input File Format Error"
                                     Exit While
                                 End If
                             End If
                             If FileLine.Substring(6, 1) <> " " And FileLine.Substring(6, 1) <> "|" And FileLine.Substring(6, 1) <> "," Then  'Not Space delimited, pipe delimited etc
-                                nQueue = 9
+                                nResult = 9
                                 Msg2Label.Text = "Input File Format Error"
                                 Exit While
                             End If
@@ -400,19 +400,19 @@ Partial Public Class Form1
                                         Try
                                             SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
                                         Catch When Err.Number = 5
-                                            bQueue = True                 ' Database is locked
+                                            bRetry = True                 ' Database is locked
                                             strMsgStore = Msg2Label.Text
                                             Msg2Label.Text = "BS10 Database unavailable - Retrying"
                                             nTries = 0
-                                            Do While bQueue = True
+                                            Do While bRetry = True
                                                 ' This is cleared before each attempt, as in the
                                                 ' lookup path, so that a successful Fill ends the
                                                 ' loop.
-                                                bQueue = False
+                                                bRetry = False
                                                 Try
                                                     SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
                                                 Catch When Err.Number = 5
-                                                    bQueue = True
+                                                    bRetry = True
                                                     nTries = nTries + 1
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS11 DB Read failed - Database unavailable"
@@ -439,16 +439,16 @@ Partial Public Class Form1
                                         Try
                                             SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                         Catch When Err.Number = 5
-                                            bQueue = True                 ' Database is locked
+                                            bRetry = True                 ' Database is locked
                                             strMsgStore = Msg2Label.Text
                                             Msg2Label.Text = "BS13 Database unavailable - Retrying"
                                             nTries = 0
-                                            Do While bQueue = True
+                                            Do While bRetry = True
                                                 Try
-                                                    bQueue = False
+                                                    bRetry = False
                                                     SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                                 Catch When Err.Number = 5
-                                                    bQueue = True
+                                                    bRetry = True
                                                     nTries = nTries + 1
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS14 DB Update failed - Database unavailable"
@@ -482,16 +482,16 @@ Partial Public Class Form1
                                         Try
                                             SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                         Catch When Err.Number = 5
-                                            bQueue = True                 ' Database is locked
+                                            bRetry = True                 ' Database is locked
                                             strMsgStore = Msg2Label.Text
                                             Msg2Label.Text = "BS16 Database unavailable - Retrying"
                                             nTries = 0
-                                            Do While bQueue = True
+                                            Do While bRetry = True
                                                 Try
-                                                    bQueue = False
+                                                    bRetry = False
                                                     SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                                                 Catch When Err.Number = 5
-                                                    bQueue = True
+                                                    bRetry = True
                                                     nTries = nTries + 1
                                                     If nTries > nRetryCount Then
                                                         MsgLabel.Text = "BS17 DB Update failed - Database unavailable"
@@ -523,10 +523,10 @@ Partial Public Class Form1
                         End While
 
                     Else
-                        nQueue = 9
+                        nResult = 9
                     End If
 
-                    Select Case nQueue
+                    Select Case nResult
 
                         Case 0
                             MsgLabel.Text = "Number of BSI Records successfully processed - " & nCount

@@ -98,23 +98,23 @@ Partial Public Class Form1
     End Sub
 
     Public Sub BaseStation_Refresh()
-        Dim basestation As New System.Diagnostics.Process()
+        Dim receiverProcess As New System.Diagnostics.Process()
         Dim strMsgStore As String = ""
         'Basestation Refresh required
         If bRefresh Then
             ' BaseStation.exe is expected in the same folder as the database.
-            basestation.StartInfo.FileName = strFilePath & "BaseStation.exe"
+            receiverProcess.StartInfo.FileName = strFilePath & "BaseStation.exe"
             ' The current message is saved and restored after the refresh.
             strMsgStore = MsgLabel.Text
             MsgLabel.Text = "Basestation refreshing Aircraft List - Please wait"
-            basestation.Start()
+            receiverProcess.Start()
             Application.DoEvents()
             ' SendKeys goes to whichever window has focus. The half-second wait is what lets the
             ' started program come forward before F5 is sent.
             Thread.Sleep(500)
             SendKeys.SendWait("{F5}")
             ' Close only releases this Process object; the started program keeps running.
-            basestation.Close()
+            receiverProcess.Close()
             ' Focus is taken back so later key input does not go to the other program.
             Me.Activate()
             MsgLabel.Text = strMsgStore

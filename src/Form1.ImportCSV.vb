@@ -18,11 +18,11 @@ Partial Public Class Form1
         Dim nLen As Integer = 0
         Dim nPos As Integer = 0
         Dim strDump As String
-        Dim Now As DateTime
-        Dim str As String = ""
+        Dim dtNow As DateTime
+        Dim strLastModified As String = ""
         Dim strModeS As String = ""
         Dim strModeSCountry As String = ""
-        Dim str1 As String = ""
+        Dim strRecordedCountry As String = ""
         Dim strFirstCreated As String = ""
         Dim strCurrentRegDate As String = ""
         Dim strPrevID As String = ""
@@ -118,10 +118,10 @@ Partial Public Class Form1
                         strFirstCreated = ""
                         ' The local fields are reset for every line, so a field missing from one
                         ' line does not carry over the previous line's value.
-                        str = ""
+                        strLastModified = ""
                         strModeS = ""
                         strModeSCountry = ""
-                        str1 = ""
+                        strRecordedCountry = ""
                         strCurrentRegDate = ""
                         strPrevID = ""
                         strFirstRegDate = ""
@@ -206,7 +206,7 @@ Partial Public Class Form1
                             nLen = strDump.Length
                             nPos = strDump.IndexOf("""")
                             If nPos > -1 Then
-                                str = strDump.Substring(0, nPos)
+                                strLastModified = strDump.Substring(0, nPos)
                                 strDump = strDump.Substring(nPos + 3, nLen - nPos - 3)
                             End If
 
@@ -239,7 +239,7 @@ Partial Public Class Form1
                                 nLen = strDump.Length
                                 nPos = strDump.IndexOf("""")
                                 If nPos > -1 Then
-                                    str1 = strDump.Substring(0, nPos)
+                                    strRecordedCountry = strDump.Substring(0, nPos)
                                     strDump = strDump.Substring(nPos + 3, nLen - nPos - 3)
                                 End If
 
@@ -630,7 +630,7 @@ Partial Public Class Form1
 
                                 Try
                                     ' Look for an existing aircraft record
-                                    Now = DateTime.Now
+                                    dtNow = DateTime.Now
 
                                     ' Clearing the dataset leaves only this aircraft in the table,
                                     ' so the Update below writes just this record's change.
@@ -677,11 +677,11 @@ Partial Public Class Form1
                                     ' Catch, which builds and inserts a new row. That includes a
                                     ' missing aircraft and also a bad value or a failed step.
                                     AircraftRow = GetRow()
-                                    ' Now is the local set before the read, not the VB property,
-                                    ' so update and insert share one timestamp per record.
+                                    ' dtNow is set before the read, so update and insert share one
+                                    ' timestamp per record.
                                     ' LastModified changes on every update, even when nothing else
                                     ' does.
-                                    AircraftRow.Item("LastModified") = Now
+                                    AircraftRow.Item("LastModified") = dtNow
                                     ' A country given in the CSV wins; otherwise it is derived
                                     ' from the code through strCode and GetCountry.
                                     If strModeSCountry <> "" Then
@@ -693,8 +693,8 @@ Partial Public Class Form1
                                     End If
                                     ' Blank CSV fields are skipped, so an update keeps whatever
                                     ' the database already holds for them.
-                                    If str1 <> "" Then
-                                        AircraftRow.Item("Country") = str1
+                                    If strRecordedCountry <> "" Then
+                                        AircraftRow.Item("Country") = strRecordedCountry
                                     End If
                                     If strRegistration <> "" Then
                                         AircraftRow.Item("Registration") = strRegistration
@@ -935,17 +935,17 @@ Partial Public Class Form1
                                     Else
                                         ' A blank FirstCreated takes the same timestamp as
                                         ' LastModified.
-                                        new_row("FirstCreated") = Now
+                                        new_row("FirstCreated") = dtNow
                                     End If
-                                    new_row("LastModified") = Now
+                                    new_row("LastModified") = dtNow
                                     new_row("ModeS") = strModeS
                                     ' Unlike the update branch, a country from the CSV is not used
                                     ' here; the country is always derived from the code.
                                     strCode = strModeS
                                     GetCountry()
                                     new_row("ModeSCountry") = strCountry
-                                    If str1 <> "" Then
-                                        new_row("Country") = str1
+                                    If strRecordedCountry <> "" Then
+                                        new_row("Country") = strRecordedCountry
                                     End If
                                     If strRegistration <> "" Then
                                         new_row("Registration") = strRegistration

@@ -20,9 +20,9 @@ Partial Public Class Form1
         ' 3. Perform the Operation -  Read the Code in order from the Range supplied
 
         Dim strYesNo As String
-        ' strCodeToEdit holds the start code and sCode the end code. Either stays Nothing when its
-        ' box is empty, and VB treats Nothing as equal to "" in the comparisons below.
-        Dim sCode, strCodeToEdit As String
+        ' Either code stays Nothing when its box is empty, and VB treats Nothing as equal to "" in
+        ' the comparisons below.
+        Dim strEndCode, strStartCode As String
         Dim lCodeFromGAS As Long
         Dim nRPDB, x, nRecordsProcessed, nRetCode, nRPEndCode, nRPStartCode As Integer
 
@@ -72,21 +72,21 @@ Partial Public Class Form1
             If RPStartCodeBox.Text <> "" Then
                 ' Codes are uppercased before validation because the SQL filters below compare
                 ' ModeS as text.
-                strCodeToEdit = UCase(RPStartCodeBox.Text)
-                RPStartCodeBox.Text = strCodeToEdit
-                ValidateCode(strCodeToEdit, "Start")
+                strStartCode = UCase(RPStartCodeBox.Text)
+                RPStartCodeBox.Text = strStartCode
+                ValidateCode(strStartCode, "Start")
             End If
             If RPEndCodeBox.Text <> "" Then
-                sCode = UCase(RPEndCodeBox.Text)
-                RPEndCodeBox.Text = sCode
-                ValidateCode(sCode, "End")
+                strEndCode = UCase(RPEndCodeBox.Text)
+                RPEndCodeBox.Text = strEndCode
+                ValidateCode(strEndCode, "End")
             End If
 
             ' The order check needs both bounds. The codes are compared as numbers after hex
             ' conversion, e.g. start A00000 with end 9FFFFF is rejected.
             If RPStartCodeBox.Text <> "" And RPEndCodeBox.Text <> "" And nCodeError = False Then
-                nRPStartCode = CInt(HexToDec(strCodeToEdit))
-                nRPEndCode = CInt(HexToDec(sCode))
+                nRPStartCode = CInt(HexToDec(strStartCode))
+                nRPEndCode = CInt(HexToDec(strEndCode))
                 If nRPEndCode < nRPStartCode Then
                     MsgLabel.Text = "End Code must be greater than Start Code"
                     Msg2Label.Text = "Re-Populate Terminated"
@@ -101,27 +101,27 @@ Partial Public Class Form1
 
             Try
                 ' Check for range setting
-                    If strCodeToEdit <> "" And sCode <> "" Then
-                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database between codes " & strCodeToEdit & " and " & sCode & ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
+                    If strStartCode <> "" And strEndCode <> "" Then
+                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database between codes " & strStartCode & " and " & strEndCode & ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
                      "Populate")
                         If strYesNo = vbYes Then
                             ' The select command is reused between runs, so old parameters are
                             ' cleared before new ones are bound.
                             sqliteSelectCommand1.Parameters.Clear()
-                            sqliteSelectCommand1.Parameters.AddWithValue("@StartCode", strCodeToEdit)
-                            sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", sCode)
+                            sqliteSelectCommand1.Parameters.AddWithValue("@StartCode", strStartCode)
+                            sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", strEndCode)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS Between @StartCode and @EndCode"
                         Else
                             nRetCode = 2
                             Exit Sub
                         End If
                     End If
-                    If strCodeToEdit <> "" And sCode = "" Then
-                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database from code " & strCodeToEdit & " to the end of your Database. This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
+                    If strStartCode <> "" And strEndCode = "" Then
+                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database from code " & strStartCode & " to the end of your Database. This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
                      "Populate")
                         If strYesNo = vbYes Then
                             sqliteSelectCommand1.Parameters.Clear()
-                            sqliteSelectCommand1.Parameters.AddWithValue("@StartCode", strCodeToEdit)
+                            sqliteSelectCommand1.Parameters.AddWithValue("@StartCode", strStartCode)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS >= @StartCode"
                         Else
                             nRetCode = 2
@@ -129,19 +129,19 @@ Partial Public Class Form1
                         End If
 
                     End If
-                    If strCodeToEdit = "" And sCode <> "" Then
-                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database from the start of your database to code " & sCode & ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
+                    If strStartCode = "" And strEndCode <> "" Then
+                        strYesNo = MsgBox("You have chosen to Re-Populate entries in your DALTETEC Database from the start of your database to code " & strEndCode & ". This operation may take a long time depending on the size of this range and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
                      "Populate")
                         If strYesNo = vbYes Then
                             sqliteSelectCommand1.Parameters.Clear()
-                            sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", sCode)
+                            sqliteSelectCommand1.Parameters.AddWithValue("@EndCode", strEndCode)
                             sqliteSelectCommand1.CommandText = "Select * From Aircraft Where ModeS <= @EndCode"
                         Else
                             nRetCode = 2
                             Exit Sub
                         End If
                     End If
-                    If strCodeToEdit = "" And sCode = "" Then
+                    If strStartCode = "" And strEndCode = "" Then
                         strYesNo = MsgBox("You have chosen to Re-Populate your entire DALTETEC Database. This operation may take a long time depending on the size of your Database and your Internet connection speed. It will completely REPLACE all the major fields with input from the GAS Database. Are you sure you wish to proceed?", MsgBoxStyle.YesNo,
                      "Populate")
                         If strYesNo = vbYes Then
