@@ -295,45 +295,45 @@ Partial Public Class Form1
         ' File number 5 must not be open anywhere else while this runs.
         FileOpen(5, strCtryFile, OpenMode.Input) ' Open file.
         Try
-        Do Until EOF(5) ' Loop until end of file.
+            Do Until EOF(5) ' Loop until end of file.
 
-            strMsg = LineInput(5)
+                strMsg = LineInput(5)
 
-            iLineLength = strMsg.Length
+                iLineLength = strMsg.Length
 
-            iCommaPosition = strMsg.IndexOf(",")
+                iCommaPosition = strMsg.IndexOf(",")
 
-            ' Test if file is Comma  Delimited style
-            If iCommaPosition > -1 Then
-                'Strip out ID & store
-                strFileCountry(icnt) = strMsg.Substring(0, iCommaPosition)
+                ' Test if file is Comma  Delimited style
+                If iCommaPosition > -1 Then
+                    'Strip out ID & store
+                    strFileCountry(icnt) = strMsg.Substring(0, iCommaPosition)
 
-                strMsg = strMsg.Substring(iCommaPosition + 1, iLineLength - iCommaPosition - 1)
-            End If
+                    strMsg = strMsg.Substring(iCommaPosition + 1, iLineLength - iCommaPosition - 1)
+                End If
 
-            iFirstComma = iCommaPosition
+                iFirstComma = iCommaPosition
 
-            iLineLength = strMsg.Length
+                iLineLength = strMsg.Length
 
-            iCommaPosition = strMsg.IndexOf(",")
+                iCommaPosition = strMsg.IndexOf(",")
 
-            If iCommaPosition > -1 Then
-                ' Two zeros are appended so that the stored start is the lowest six-digit value in
-                ' the range.
-                strFileCodeStart(icnt) = strMsg.Substring(0, iCommaPosition) & "00"
+                If iCommaPosition > -1 Then
+                    ' Two zeros are appended so that the stored start is the lowest six-digit value in
+                    ' the range.
+                    strFileCodeStart(icnt) = strMsg.Substring(0, iCommaPosition) & "00"
 
-                strMsg = strMsg.Substring(iCommaPosition + 1, iLineLength - iCommaPosition - 1)
-            End If
+                    strMsg = strMsg.Substring(iCommaPosition + 1, iLineLength - iCommaPosition - 1)
+                End If
 
-            iLineLength = strMsg.Length
+                iLineLength = strMsg.Length
 
-            ' Only the first four characters of the end field are used, and anything after them is
-            ' dropped. A field shorter than four characters makes Substring throw.
-            strFileCodeEnd(icnt) = strMsg.Substring(0, 4) & "FF"
+                ' Only the first four characters of the end field are used, and anything after them
+                ' is dropped. A field shorter than four characters makes Substring throw.
+                strFileCodeEnd(icnt) = strMsg.Substring(0, 4) & "FF"
 
-            icnt = icnt + 1
+                icnt = icnt + 1
 
-        Loop
+            Loop
         Finally
             FileClose(5) ' Close file.
         End Try

@@ -475,115 +475,115 @@ Partial Public Class Form1
             Try
 
 
-            'populate DB
+                'populate DB
 
-            result = MsgBox("Loading a Database may take a long time depending on how many CSV records are being processed. Do you wish to continue?", MsgBoxStyle.YesNo, "CSV Load")
-            If result = MsgBoxResult.Yes Then
+                result = MsgBox("Loading a Database may take a long time depending on how many CSV records are being processed. Do you wish to continue?", MsgBoxStyle.YesNo, "CSV Load")
+                If result = MsgBoxResult.Yes Then
 
-                Do While Not EOF(6)
+                    Do While Not EOF(6)
 
-                    'this loop loads input from the text file into the DB
-                    sBuff = LineInput(6)
-                    If sBuff.Split(","c).Length < 5 Then Continue Do
+                        'this loop loads input from the text file into the DB
+                        sBuff = LineInput(6)
+                        If sBuff.Split(","c).Length < 5 Then Continue Do
 
-                    nLen = sBuff.Length
-                    nStart = sBuff.IndexOf(",")
-                    ' Lines with fewer than four commas are skipped above, so every field below
-                    ' is taken from the current line.
-                    If nStart > -1 Then
-                        strRegistration = sBuff.Substring(0, nStart)
-                        sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
-                    End If
-                    nStop = nStart
+                        nLen = sBuff.Length
+                        nStart = sBuff.IndexOf(",")
+                        ' Lines with fewer than four commas are skipped above, so every field below
+                        ' is taken from the current line.
+                        If nStart > -1 Then
+                            strRegistration = sBuff.Substring(0, nStart)
+                            sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
+                        End If
+                        nStop = nStart
 
-                    nLen = sBuff.Length
-                    nStart = sBuff.IndexOf(",")
-                    If nStart > -1 Then
-                        strCode = sBuff.Substring(0, nStart)
-                        sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
-                    End If
-                    nStop = nStart
+                        nLen = sBuff.Length
+                        nStart = sBuff.IndexOf(",")
+                        If nStart > -1 Then
+                            strCode = sBuff.Substring(0, nStart)
+                            sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
+                        End If
+                        nStop = nStart
 
-                    nLen = sBuff.Length
-                    nStart = sBuff.IndexOf(",")
-                    If nStart > -1 Then
-                        strType = sBuff.Substring(0, nStart)
-                        sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
-                    End If
-                    nStop = nStart
+                        nLen = sBuff.Length
+                        nStart = sBuff.IndexOf(",")
+                        If nStart > -1 Then
+                            strType = sBuff.Substring(0, nStart)
+                            sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
+                        End If
+                        nStop = nStart
 
-                    nLen = sBuff.Length
-                    nStart = sBuff.IndexOf(",")
-                    If nStart > -1 Then
-                        strSerialNo = sBuff.Substring(0, nStart)
-                        sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
-                    End If
-                    nStop = nStart
-                    nLen = sBuff.Length
-                    strOperator = sBuff.Substring(0, nLen)
+                        nLen = sBuff.Length
+                        nStart = sBuff.IndexOf(",")
+                        If nStart > -1 Then
+                            strSerialNo = sBuff.Substring(0, nStart)
+                            sBuff = sBuff.Substring(nStart + 1, nLen - nStart - 1)
+                        End If
+                        nStop = nStart
+                        nLen = sBuff.Length
+                        strOperator = sBuff.Substring(0, nLen)
 
-                    Try
-                        tStart = Date.Now 'sets timestamp for another row
-                        ' Cleared for each line so the table holds only the current code's row.
-                        BaseStation.Clear()
-                        sqliteSelectCommand1.CommandText = "Select * From Aircraft Where (ModeS = @ModeS)"
-                        sqliteSelectCommand1.Parameters.Clear()
-                        sqliteSelectCommand1.Parameters.AddWithValue("@ModeS", strCode)
-                        SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
+                        Try
+                            tStart = Date.Now 'sets timestamp for another row
+                            ' Cleared for each line so the table holds only the current code's row.
+                            BaseStation.Clear()
+                            sqliteSelectCommand1.CommandText = "Select * From Aircraft Where (ModeS = @ModeS)"
+                            sqliteSelectCommand1.Parameters.Clear()
+                            sqliteSelectCommand1.Parameters.AddWithValue("@ModeS", strCode)
+                            SqLiteDataAdapter1.Fill(BaseStation.Aircraft)
 
-                        AircraftRow = GetRow()
-                        AircraftRow = GetRow()
-                        AircraftRow.Item("LastModified") = tStart
-                        GetCountry()
-                        AircraftRow.Item("ModeSCountry") = strCountry
-                        AircraftRow.Item("Registration") = strRegistration
-                        AircraftRow.Item("ICAOTypeCode") = strICAOType
-                        AircraftRow.Item("Type") = strType
-                        AircraftRow.Item("SerialNo") = strSerialNo
-                        AircraftRow.Item("RegisteredOwners") = strOperator
+                            AircraftRow = GetRow()
+                            AircraftRow = GetRow()
+                            AircraftRow.Item("LastModified") = tStart
+                            GetCountry()
+                            AircraftRow.Item("ModeSCountry") = strCountry
+                            AircraftRow.Item("Registration") = strRegistration
+                            AircraftRow.Item("ICAOTypeCode") = strICAOType
+                            AircraftRow.Item("Type") = strType
+                            AircraftRow.Item("SerialNo") = strSerialNo
+                            AircraftRow.Item("RegisteredOwners") = strOperator
 
-                        ' If anything in this update fails, the Catch adds the line as a new row
-                        ' instead. nRowCount counts updates and nInsCount counts inserts.
-                        SqLiteDataAdapter1.Update(BaseStation.Aircraft)
-                        nRowCount += 1
-                    Catch
+                            ' If anything in this update fails, the Catch adds the line as a new row
+                            ' instead. nRowCount counts updates and nInsCount counts inserts.
+                            SqLiteDataAdapter1.Update(BaseStation.Aircraft)
+                            nRowCount += 1
+                        Catch
 
-                        newrowStart = BaseStation.Aircraft.NewRow
-                        ' tStart was set in the Try before any failure, so it is the timestamp for
-                        ' this line.
-                        newrowStart.Item("FirstCreated") = tStart
+                            newrowStart = BaseStation.Aircraft.NewRow
+                            ' tStart was set in the Try before any failure, so it is the timestamp for
+                            ' this line.
+                            newrowStart.Item("FirstCreated") = tStart
 
-                        newrowStart.Item("LastModified") = tStart
-                        GetCountry()
-                        newrowStart.Item("ModeSCountry") = strCountry
-                        newrowStart.Item("ModeS") = strCode
-                        newrowStart.Item("Interested") = False
+                            newrowStart.Item("LastModified") = tStart
+                            GetCountry()
+                            newrowStart.Item("ModeSCountry") = strCountry
+                            newrowStart.Item("ModeS") = strCode
+                            newrowStart.Item("Interested") = False
 
-                        newrowStart.Item("Registration") = strRegistration
-                        newrowStart.Item("ICAOTypeCode") = strICAOType
-                        newrowStart.Item("Type") = strType
-                        newrowStart.Item("SerialNo") = strSerialNo
-                        newrowStart.Item("RegisteredOwners") = strOperator
+                            newrowStart.Item("Registration") = strRegistration
+                            newrowStart.Item("ICAOTypeCode") = strICAOType
+                            newrowStart.Item("Type") = strType
+                            newrowStart.Item("SerialNo") = strSerialNo
+                            newrowStart.Item("RegisteredOwners") = strOperator
 
-                        newrowStart.Item("UserBool1") = False
-                        newrowStart.Item("UserBool2") = False
-                        newrowStart.Item("UserBool3") = False
-                        newrowStart.Item("UserBool4") = False
-                        newrowStart.Item("UserBool5") = False
+                            newrowStart.Item("UserBool1") = False
+                            newrowStart.Item("UserBool2") = False
+                            newrowStart.Item("UserBool3") = False
+                            newrowStart.Item("UserBool4") = False
+                            newrowStart.Item("UserBool5") = False
 
-                        BaseStation.Aircraft.Rows.Add(newrowStart)
-                        SqLiteDataAdapter1.Update(BaseStation.Aircraft)
-                        nInsCount += 1
-                    Finally
-                        MsgLabel.Text = ""
+                            BaseStation.Aircraft.Rows.Add(newrowStart)
+                            SqLiteDataAdapter1.Update(BaseStation.Aircraft)
+                            nInsCount += 1
+                        Finally
+                            MsgLabel.Text = ""
 
-                    End Try
-                    ' Lets the form repaint during a long load. The progress bar is not stepped in
-                    ' this loop.
-                    Application.DoEvents()
-                Loop
+                        End Try
+                        ' Lets the form repaint during a long load. The progress bar is not stepped in
+                        ' this loop.
+                        Application.DoEvents()
+                    Loop
 
-            End If
+                End If
             Finally
                 FileClose(6)
             End Try
