@@ -91,9 +91,9 @@ Partial Public Class Form1
                                 Continue While
                             End If
                             ' Each line must hold a six-character code, then one delimiter at
-                            ' position 7, then the registration. A non-empty line shorter than seven
-                            ' characters raises an exception here, which the outer Catch reports
-                            ' before ending the whole load.
+                            ' position 7, then the registration. A non-empty line shorter than
+                            ' seven characters raises an exception here, which the outer Catch
+                            ' reports before ending the whole load.
                             If FileLine.Substring(6, 1) = "|" Then
                                 nCheck = FileLine.Length
                                 ' Only one pipe is allowed per line, so a registration containing

@@ -651,11 +651,11 @@ Partial Public Class Form1
                                 ' Everything from here to the Catch is the update path for a code
                                 ' already stored. Any exception raised in this block, except a
                                 ' read or update whose retries failed, goes to the Catch, which
-                                ' builds a new row for this code and counts it as
-                                ' added. That includes errors from any call, assignment or
-                                ' conversion below. Inside the block, only a busy error on the
-                                ' first Fill or Update is handled; any other error on that first
-                                ' attempt also goes to the Catch.
+                                ' builds a new row for this code and counts it as added. That
+                                ' includes errors from any call, assignment or conversion below.
+                                ' Inside the block, only a busy error on the first Fill or Update
+                                ' is handled; any other error on that first attempt also goes to
+                                ' the Catch.
                                 Try
 
 
