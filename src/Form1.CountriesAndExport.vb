@@ -145,7 +145,6 @@ Partial Public Class Form1
                         While bFailed
                             Try
                                 bFailed = False
-                                BaseStation.Clear()
                                 SqLiteDataAdapter1.Update(BaseStation.Aircraft)
 
                             Catch When Err.Number = 5
@@ -298,7 +297,6 @@ Partial Public Class Form1
                             While bWriteFailed
                                 Try
                                     bWriteFailed = False
-                                    BaseStation.Clear()
                                     SqLiteDataAdapter1.Update(BaseStation.Aircraft)
 
                                 Catch When Err.Number = 5
@@ -435,6 +433,7 @@ Partial Public Class Form1
 
                 Catch
                     MsgLabel.Text = "Error loading Database"
+                    FileClose(6)
                     Exit Sub
 
                 End Try

@@ -697,8 +697,15 @@ Partial Public Class Form1
                     AircraftRow("UserBool5") = 0
                 End If
 
-                ' Update cached data set with new record
-                SqLiteDataAdapter1.Update(BaseStation.Aircraft)
+                ' Update cached data set with new record. A failed write ends the run with its
+                ' error; rows already corrected stay written.
+                Try
+                    SqLiteDataAdapter1.Update(BaseStation.Aircraft)
+                Catch
+                    MsgLabel.Text = "Code " & strCode & " Reset failed " & Err.Number & " " & Err.Description
+                    ProgressBar1.Value = ProgressBar1.Maximum
+                    Exit Sub
+                End Try
 
                 ' Increment Counter
                 iCounter = iCounter + 1

@@ -85,10 +85,32 @@ Public Class DataMenuTests
     Public Sub ResetCountriesRecomputesEveryRow()
         Dim main As Form1 = PrepareFleet()
         Answer("Yes")
+        LockBetween(main.MsgLabel, "Country field for", main.Msg2Label, "RC5")
 
         main.ResetCountriesToolStripMenuItem.PerformClick()
 
+        Assert.Equal("Country code changed for 4 Records", main.MsgLabel.Text)
         Assert.Equal("United Kingdom,United Kingdom,Ireland,Ireland", Column("ModeSCountry"))
+    End Sub
+
+    <Fact>
+    Public Sub EmptyFieldCorrectionNullsEmptyFieldsAndStopsAtAWriteThatFails()
+        Dim main As Form1 = PrepareFleet()
+        Query("UPDATE Aircraft SET SerialNo = ''")
+        main.EmptyFieldCorrectionToolStripMenuItem.Visible = True
+        Answer("Yes", "Yes")
+        main.EmptyFieldCorrectionToolStripMenuItem.PerformClick()
+        Assert.Equal("Field corrections made for 4 Records", main.Msg2Label.Text)
+        Assert.Equal(4, Query("SELECT * FROM Aircraft WHERE SerialNo IS NULL").Rows.Count)
+
+        LockBetween(main.MsgLabel, "Reset", Nothing, Nothing)
+        Try
+            main.EmptyFieldCorrectionToolStripMenuItem.PerformClick()
+        Finally
+            Unlock()
+        End Try
+
+        Assert.StartsWith("Code 4CA124 Reset failed 5", main.MsgLabel.Text)
     End Sub
 
     <Fact>

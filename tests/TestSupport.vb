@@ -195,6 +195,43 @@ Friend Module TestSupport
         AddHandler watched.TextChanged, handler
     End Sub
 
+    ''' <summary>
+    ''' Locks the test database, as a receiver program writing to it does, as soon as a control
+    ''' shows a text (Nothing: at once), and lets it go once a control shows another text
+    ''' (Nothing: when the test calls Unlock).
+    ''' </summary>
+    Friend Sub LockBetween(ByVal lockOn As Control, ByVal lockText As String, ByVal releaseOn As Control, ByVal releaseText As String)
+        Dim release As New Threading.ManualResetEvent(False)
+        Dim locked As New Threading.ManualResetEvent(False)
+        Dim holder As New Threading.Thread(
+            Sub()
+                Using conn As New SQLiteConnection("data source=" & DbFolder & "BaseStation.sqb")
+                    conn.Open()
+                    Using cmd As New SQLiteCommand("BEGIN EXCLUSIVE", conn)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    locked.Set()
+                    release.WaitOne()
+                    Using cmd As New SQLiteCommand("COMMIT", conn)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Using
+            End Sub)
+        Unlock = Sub()
+                     release.Set()
+                     If holder.IsAlive Then holder.Join()
+                 End Sub
+        Dim lockNow As Action = Sub()
+                                    holder.Start()
+                                    locked.WaitOne()
+                                End Sub
+        If lockOn Is Nothing Then lockNow() Else WhenShown(lockOn, lockText, lockNow)
+        If releaseOn IsNot Nothing Then WhenShown(releaseOn, releaseText, Unlock)
+    End Sub
+
+    ''' <summary>Lets the lock of LockBetween go.</summary>
+    Friend Unlock As Action
+
     Private Function FindButtons(ByVal parent As Control) As List(Of Button)
         Dim found As New List(Of Button)
         For Each c As Control In parent.Controls
