@@ -462,9 +462,8 @@ Partial Public Class Form1
                     ' One answer applies to every record in the file.
                     If Msgtxt = vbYes Then bUpdate = True Else bUpdate = False
 
-                    ' The field variables are reset once, before this loop, not per line. A line
-                    ' with fewer pipes leaves the missing fields holding the previous line's
-                    ' values.
+                    ' A line with fewer pipes puts its last field where it stands and leaves the
+                    ' fields after it empty.
                     While Not EOF(6)
                         Dim fileline As String
                         strCode = ""
@@ -502,6 +501,9 @@ Partial Public Class Form1
 
                                 strRegistration = fileline.Substring(0, nPipePosition)
                                 fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
+                            Else
+                                strRegistration = fileline
+                                fileline = ""
                             End If
 
                             nCodeLength = nPipePosition
@@ -511,6 +513,9 @@ Partial Public Class Form1
 
                                 strICAOType = fileline.Substring(0, nPipePosition)
                                 fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
+                            Else
+                                strICAOType = fileline
+                                fileline = ""
                             End If
 
                             nCodeLength = nPipePosition
@@ -520,6 +525,9 @@ Partial Public Class Form1
 
                                 strType = fileline.Substring(0, nPipePosition)
                                 fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
+                            Else
+                                strType = fileline
+                                fileline = ""
                             End If
 
                             nCodeLength = nPipePosition
@@ -529,6 +537,9 @@ Partial Public Class Form1
 
                                 strSerialNo = fileline.Substring(0, nPipePosition)
                                 fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
+                            Else
+                                strSerialNo = fileline
+                                fileline = ""
                             End If
 
                             nCodeLength = nPipePosition
@@ -538,6 +549,9 @@ Partial Public Class Form1
 
                                 strOperator = fileline.Substring(0, nPipePosition)
                                 fileline = fileline.Substring(nPipePosition + 1, nFileLength - nPipePosition - 1)
+                            Else
+                                strOperator = fileline
+                                fileline = ""
                             End If
 
                             nCodeLength = nPipePosition

@@ -84,12 +84,13 @@ Public Class FileMenuTests
     Public Sub ImportMajorFieldsAddsAndOverwritesRows()
         Dim main As Form1 = PrepareAircraft({"4CA123", "EI-OLD", "Old type"})
         Dim file As String = WriteFile("major.txt", "ModeS|Registration|ICAOTypeCode|Type|SerialNo|RegisteredOwners|OperatorFlagCode",
-                                       "4CA123|EI-ABC|B738|Boeing 737-8AS|30001|Ryanair|RYR", "400A01|G-ABCD|A320|Airbus A320|1234|British Airways|BAW")
+                                       "4CA123|EI-ABC|B738|Boeing 737-8AS|30001|Ryanair|RYR", "400A01|G-ABCD|A320|Airbus A320|1234|British Airways|BAW", "400A02|G-ABCE")
         Answer("Yes", "file:" & file, "Yes")
 
         main.ImportToolStripMenuItem.PerformClick()
 
-        Assert.Equal("1 Imported Records added to Database and 1 updated and 0 skipped", main.MsgLabel.Text)
+        Assert.Equal("2 Imported Records added to Database and 1 updated and 0 skipped", main.MsgLabel.Text)
+        Assert.Equal({"G-ABCE", "", ""}, {Row("400A02")("Registration"), Row("400A02")("Type").ToString(), Row("400A02")("OperatorFlagCode").ToString()})
         Assert.Equal("1 Records with invalid codes were not loaded.", main.Msg2Label.Text)
         Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
         Assert.Equal("RYR", Row("4CA123")("OperatorFlagCode"))
