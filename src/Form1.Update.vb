@@ -5,8 +5,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Validates the code and the three UserInt boxes, asks for confirmation, then writes the form
-    ''' values into the Aircraft row whose ModeS matches. Any exception after the Try below falls
-    ''' through to the catch, which tries to insert a new row instead.
+    ''' values into the Aircraft row whose ModeS matches. An exception after the Try below while no
+    ''' row was loaded falls through to the catch that tries to insert a new row instead.
     ''' </summary>
     Private Sub UpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
         Dim inputRow As DataRow
@@ -173,8 +173,8 @@ Partial Public Class Form1
                         UserBool3Box.Checked = False
                     End If
 
-                    ' If this or any later step throws, the catch below treats the code as new and
-                    ' tries to add it.
+                    ' If no row was loaded for the code, this throws and the catch below treats the
+                    ' code as new and tries to add it.
                     AircraftRow = GetRow()
                     AircraftRow("LastModified") = tNow
                     ' A blank box is stored as DBNull rather than an empty string, so clearing a
@@ -302,6 +302,9 @@ Partial Public Class Form1
                 MsgLabel.Text = "Code is invalid - please reenter"
             End If
 
+        Catch When BaseStation.Aircraft.Rows.Count > 0
+            ' A row was loaded, so the update itself failed and no new record is added.
+            MsgLabel.Text = "Code " & UCase(strCode) & " UPDATE failed " & Err.Number & " " & Err.Description
         Catch ex As Exception    ' ********** IF UPDATE FAILED TRY ADDING A NEW RECORD
             ' This path mixes two sources. Most text fields come straight from the boxes, while
             ' UserTag, UserString, UserInt and the flags come from the variables set in the update

@@ -74,6 +74,12 @@ Public Class SingleRecordsTests
         Assert.Equal("EI-ABC", Row("4CA123")("Registration"))
         Assert.True(CDate(Row("4CA123")("LastModified")) > #1/1/2026 10:00:00 AM#)
         Assert.Equal("Airbus A320", Row("400A01")("Type"))
+
+        main.UserInt1Box.Text = "99999999999999999999"
+        Answer("Yes")
+        main.UpdateButton.PerformClick()
+        Assert.StartsWith("Code 4CA123 UPDATE failed", main.MsgLabel.Text)
+        Assert.Equal(2, Query("SELECT * FROM Aircraft").Rows.Count)
     End Sub
 
     <Fact>
