@@ -769,11 +769,12 @@ Public Class DataCorrectionForm
                                         nRetry += 1
                                         If nRetry > nRetryCount Then
                                             MsgLabel.Text = "DP5 DB Update failed - Database unavailable"
-                                            Exit While
+                                            Throw
                                         End If
                                         Continue While
                                     Catch
                                         MsgLabel.Text = "DP6 Update Error " & Err.Number & " " & Err.Description
+                                        Throw
                                     End Try
                                 End While
                             End Try
@@ -785,9 +786,10 @@ Public Class DataCorrectionForm
                             nReadCounter = nReadCounter + 1
                             Msg2Label.Text = "Processing Code " & strCode & "  Records De-Populated " & nReadCounter
                         Catch
-                            ' A failure on any row stops the whole run, and the Finally message
-                            ' then replaces this text.
+                            ' A failure on any row, a save that still fails after the retries
+                            ' included, stops the whole run; code 7 keeps this message.
                             MsgLabel.Text = "De-Populating Code " & strCode & " failed"
+                            nCountUpdates = 7
                             Exit Sub
                         End Try
                         Form1.AircraftBindingSource.MoveNext()  ' Move to next record in database
@@ -798,12 +800,12 @@ Public Class DataCorrectionForm
                     nCountUpdates = 3
                 Finally
                     ' Finally also runs when Exit Sub leaves the Try above, so the message chosen
-                    ' here replaces the ones set at the cancel, no-records and failed-code exits.
-                    ' After such an exit with no row processed, the user sees "No DALTETEC DB records
-                    ' have been updated".
+                    ' here replaces the ones set at the cancel and no-records exits. After such an
+                    ' exit with no row processed, the user sees "No DALTETEC DB records have been
+                    ' updated". The failed-code exit sets 7, which has no case and keeps its message.
                     Msg2Label.Text = ""
-                    ' nCountUpdates is 0 until a row has been processed, 1 once any row has, and 3
-                    ' when an exception reaches the outer Catch.
+                    ' nCountUpdates is 0 until a row has been processed, 1 once any row has, 3
+                    ' when an exception reaches the outer Catch, and 7 when a row failed.
                     Select Case nCountUpdates
                         Case 0  ''No amendments
                             MsgLabel.Text = "No DALTETEC DB records have been updated"

@@ -234,6 +234,7 @@ Partial Public Class Form1
                         Else
                             'Stop Replace Populate
                             MsgLabel.Text = "Flag-Populate Terminated"
+                            nExitCode = 2
                             Exit Sub
                         End If
                     End If
@@ -247,6 +248,7 @@ Partial Public Class Form1
                         Else
                             'Stop Replace Populate
                             MsgLabel.Text = "Flag-Populate Terminated"
+                            nExitCode = 2
                             Exit Sub
                         End If
                     End If
@@ -260,6 +262,7 @@ Partial Public Class Form1
                         Else
                             'Stop Replace Populate
                             MsgLabel.Text = "Flag-Populate Terminated"
+                            nExitCode = 2
                             Exit Sub
                         End If
                     End If
@@ -272,6 +275,7 @@ Partial Public Class Form1
                     Else
                         'Stop Replace Populate
                         MsgLabel.Text = "Flag-Populate Terminated"
+                        nExitCode = 2
                         Exit Sub
                     End If
                 End If
@@ -325,6 +329,7 @@ Partial Public Class Form1
                     AircraftRow = GetRow()
                 Catch
                     MsgLabel.Text = "The DALTETEC Database has no records to populate within the specified range"
+                    nExitCode = 7
                     EnableButtons()
                     Exit Sub
                 End Try
@@ -375,9 +380,9 @@ Partial Public Class Form1
                                 Msg2Label.Text = "RP4 Database unavailable - Retrying"
                                 'Give up if failed after range of retries
                                 nRetryNum = 0
-                                ' This uses the same retry rule as the load: error 5 repeats the
-                                ' update until nRetryNum passes nRetryCount, and any other error
-                                ' is shown once and ends the loop.
+                                ' Error 5 repeats the update until nRetryNum passes nRetryCount.
+                                ' A save that still fails, or any other error, ends the run at
+                                ' RP7.
                                 Do While bRetry = True
                                     Try
                                         bRetry = False
@@ -387,11 +392,12 @@ Partial Public Class Form1
                                         nRetryNum = nRetryNum + 1
                                         If nRetryNum > nRetryCount Then
                                             MsgLabel.Text = "RP5 DB Update failed - Database unavailable"
-                                            Exit Do
+                                            Throw
                                         End If
                                     Catch exRetry As System.Exception
                                         'Unexpected error, display
                                         MsgLabel.Text = "RP6 Update Error " & CStr(Err.Number) & " " & Err.Description
+                                        Throw
                                     End Try
                                 Loop
 
@@ -411,9 +417,10 @@ Partial Public Class Form1
                             Msg2Label.Text = "Last Code updated " & strCode & "  Records Flag-Populated so far " & nEndCtr
                         End If
                     Catch
-                        ' Exiting here still runs the outer Finally, which sets the labels again
-                        ' from nExitCode.
+                        ' Exiting here still runs the outer Finally, which keeps this message
+                        ' for exit code 7.
                         MsgLabel.Text = "RP7 Re-Populating Code " & strCode & " failed"
+                        nExitCode = 7
                         EnableButtons()
                         Exit Sub
                     End Try
@@ -442,8 +449,8 @@ Partial Public Class Form1
             Finally
                 'Display warning or error if Flag-Populate completed/terminated early
                 Msg2Label.Text = ""
-                ' The Finally always runs, so the labels shown at the end come from nExitCode, not
-                ' from any message set just before an exit.
+                ' The Finally always runs, so the labels shown at the end come from nExitCode. Exit
+                ' code 7 has no case, so the message set just before that exit stays.
                 Select Case nExitCode
                     Case 0
                         'End of DB reached

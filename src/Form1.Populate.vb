@@ -364,8 +364,8 @@ Partial Public Class Form1
                                 strMsgStore = Msg2Label.Text
                                 Msg2Label.Text = "PO4 Database unavailable - Retrying"
                                 nDBCnt = 0
-                                ' Same retry rule as the Fill above. After giving up, the loop
-                                ' carries on with the next row.
+                                ' Same retry rule as the Fill above. After giving up, or on any
+                                ' other error, the row fails and the run ends.
                                 While bDBBusy = True                            'Retry while open error persists
                                     Try
                                         bDBBusy = False                         'Reset flag
@@ -376,10 +376,11 @@ Partial Public Class Form1
                                             nDBCnt = nDBCnt + 1
                                             If nDBCnt > nRetryCount Then        'Exit after retry period
                                                 MsgLabel.Text = "PO5 DB Update failed - Database unavailable"
-                                                Exit While
+                                                Throw
                                             End If
                                         Else
                                             MsgLabel.Text = "PO6 Update Error " & Err.Number() & " " & Err.Description
+                                            Throw
                                         End If
                                     End Try
                                 End While

@@ -193,6 +193,7 @@ Partial Public Class Form1
                     AircraftRow = GetRow()
                 Catch
                     MsgLabel.Text = "The DALTETEC Database has no records to populate within the specified range"
+                    nRetCode = 7 ' No records, keep message
                     EnableButtons()
                     Exit Sub
                 End Try
@@ -296,7 +297,8 @@ Partial Public Class Form1
 
                             Try
                                 ' The change is saved after every record so work already done
-                                ' survives a later failure. Busy handling matches the read above.
+                                ' survives a later failure. A save that still fails after the
+                                ' retries ends the run at RP7.
                                 SqLiteDataAdapter1.Update(BaseStation.Aircraft)
                             Catch When Err.Number = 5
                                 bRetry = True
@@ -312,10 +314,11 @@ Partial Public Class Form1
                                         nRetryCounter += 1
                                         If nRetryCounter > nRetryCount Then
                                             MsgLabel.Text = "RP5 DB Update failed - Database unavailable"
-                                            Exit While
+                                            Throw
                                         End If
                                     Catch
                                         MsgLabel.Text = "RP6 Update Error " & Err.Number & " " & Err.Description
+                                        Throw
                                     End Try
                                 End While
                             End Try
@@ -333,6 +336,7 @@ Partial Public Class Form1
                         End If
                     Catch
                         MsgLabel.Text = "RP7 Re-Populating Code " & strCode & " failed"
+                        nRetCode = 7 ' Row error, keep message
                         EnableButtons()
                         Exit Sub
                     End Try
@@ -369,7 +373,8 @@ ExitProcedure:
                 Msg2Label.Text = ""
 
                 ' Finally also runs on the Exit Sub paths inside the Try, so every exit from the
-                ' range prompts and the loop passes through this Select.
+                ' range prompts and the loop passes through this Select. Code 7 has no case, so
+                ' the message set at that exit stays.
                 Select Case nRetCode
 
                     Case 0  ' No records processed

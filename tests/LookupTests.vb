@@ -42,6 +42,17 @@ Public Class LookupTests
         Assert.Null(Row("4CA999"))
     End Sub
 
+    ''' <summary>Clicks a populate button and answers Yes, with the database locked from the first row written on.</summary>
+    Private Sub RunLockedFromTheFirstWrite(ByVal main As Form1, ByVal button As Button)
+        LockBetween(main.Msg2Label, "Last Code updated", Nothing, Nothing)
+        Answer("Yes")
+        Try
+            button.PerformClick()
+        Finally
+            Unlock()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PopulateFillsOnlyTheEmptyFieldsOfTheRange()
         Dim main As Form1 = PrepareAircraft("4CA120", "4CA123", "4CA124", "400A01")
@@ -63,6 +74,11 @@ Public Class LookupTests
         Assert.Equal("EI-ABD", Row("4CA124")("Registration"))
         Assert.True(IsDBNull(Row("4CA120")("Registration")))
         Assert.True(IsDBNull(Row("400A01")("Registration")))
+
+        Query("UPDATE Aircraft SET Type = NULL")
+        RunLockedFromTheFirstWrite(main, main.PopulateButton)
+        Assert.Equal("Populating Code 4CA124 failed", main.MsgLabel.Text)
+        Assert.True(IsDBNull(Row("4CA124")("Type")))
     End Sub
 
     <Fact>
@@ -80,6 +96,17 @@ Public Class LookupTests
         Assert.Equal("Boeing 737-8AS", Row("4CA123")("Type"))
         Assert.Equal("EI-ABD", Row("4CA124")("Registration"))
         Assert.Equal("EI-OLD", Row("400A01")("Registration"))
+
+        SetColumn("Registration", "EI-OLD", "4CA123", "4CA124")
+        RunLockedFromTheFirstWrite(main, main.RePopulateButton)
+        Assert.Equal("RP7 Re-Populating Code 4CA124 failed", main.MsgLabel.Text)
+        Assert.Equal("EI-OLD", Row("4CA124")("Registration"))
+
+        main.RPStartCodeBox.Text = "7C0000"
+        main.RPEndCodeBox.Text = "7C0010"
+        Answer("Yes")
+        main.RePopulateButton.PerformClick()
+        Assert.Equal("The DALTETEC Database has no records to populate within the specified range", main.MsgLabel.Text)
     End Sub
 
     <Fact>
@@ -154,6 +181,15 @@ Public Class LookupTests
         Assert.Equal("XXX", Row("4CA120")("OperatorFlagCode"))
         Assert.Equal("XXX", Row("400A01")("OperatorFlagCode"))
         Assert.True(IsDBNull(Row("4CA123")("Registration")))
+
+        SetColumn("OperatorFlagCode", "XXX", "4CA123", "4CA124")
+        RunLockedFromTheFirstWrite(main, main.FlagPopulateButton)
+        Assert.Equal("RP7 Re-Populating Code 4CA124 failed", main.MsgLabel.Text)
+        Assert.Equal("XXX", Row("4CA124")("OperatorFlagCode"))
+
+        Answer("No")
+        main.FlagPopulateButton.PerformClick()
+        Assert.Equal("Flag-Populate Terminated", main.MsgLabel.Text)
     End Sub
 
     <Fact>
