@@ -89,10 +89,10 @@ Partial Public Class Form1
             OperatorBox.Text = ""
             ' Lets the cleared boxes repaint before the fetch blocks the UI thread.
             Windows.Forms.Application.DoEvents()
-            ' The first two characters pick the register, so a registration shorter than two
-            ' characters throws here. The UCase above lets these case labels match lower-case
-            ' input too.
-            Dim strCountryCode As String = strReg.Substring(0, 2)
+            ' The first two characters pick the register; a one-character registration is taken
+            ' whole and goes on to the one-character check in Case Else. The UCase above lets these
+            ' case labels match lower-case input too.
+            Dim strCountryCode As String = Mid(strReg, 1, 2)
             Select Case strCountryCode
 
                 Case "C-"
@@ -524,6 +524,7 @@ LookupEnd:
                                 If strHTML.Contains("This aircraft's registration status may not be suitable for operation.") Then
                                     ' the aircraft and all data exists, but has not operation rights.
                                     strHTML = FetchURL("http://registry.faa.gov/aircraftinquiry/NNumSQL.asp?verified=1&NNumbertxt=" & strReg)
+                                    CodeLength = strHTML.Length
                                 End If
 
                                 ' Deregistered marks also count as not found, though the fields

@@ -69,6 +69,7 @@ Public Class RegLookupTests
     Public Sub AmericanRegistrationIsLookedUpOnTheFAARegistry()
         AssertShown(Lookup("n12345", ""), "FAA Registration details displayed", "N12345", "A061D9", "CESSNA 172S", "172S10001", "JOHN SMITH")
         Assert.Equal("Registration not found on FAA site", Lookup("N99999", "").MsgLabel.Text)
+        AssertShown(Lookup("N54321", ""), "FAA Registration details displayed", "N54321", "A70D4B", "PIPER PA-28-181", "2843001", "JANE DOE")
     End Sub
 
     <Fact>
@@ -79,6 +80,7 @@ Public Class RegLookupTests
         Assert.Contains("Please enter a either a code or Registration", shown(1))
         Assert.Equal("Register Lookup using Mode S Code not available for this Country", Lookup("", "3C6444").MsgLabel.Text)
         Assert.Equal("Official Register Lookup not available", Lookup("D-AIBA", "").MsgLabel.Text)
+        Assert.Equal("Official Register Lookup not available", Lookup("G", "").MsgLabel.Text)
     End Sub
 
 End Class

@@ -5,7 +5,8 @@
 '   code, and answers the six inputs GetGASData reads from aircraft.txt, or Registration "Not Found".
 '   The national registers that Reg Lookup reads (Canada, UK by registration and by code,
 '   Switzerland, Denmark, the Netherlands, the FAA): each page is built from registers.txt in the
-'   markup and at the places the program reads it, or is the site's not-found page.
+'   markup and at the places the program reads it, or is the site's not-found page. An FAA entry
+'   with a status gets only the status notice, and its record from NNumSQL.asp.
 ' Usage: mono WebStandIn.exe PORT
 
 Module WebStandIn
@@ -83,6 +84,10 @@ Module WebStandIn
             Case "www.newfoundland.nl/cgi-bin/rld_getlvr.cgi"
                 Return DutchList()
             Case "registry.faa.gov/aircraftinquiry/NNum_Results.aspx"
+                Dim entry() As String = Find("US", 1, "N" & query("NNumbertxt"))
+                If entry IsNot Nothing AndAlso entry.Length > 7 Then Return "<p>" & entry(7) & ": This aircraft's registration status may not be suitable for operation.</p>"
+                Return FAAPage(entry, query("NNumbertxt"))
+            Case "registry.faa.gov/aircraftinquiry/NNumSQL.asp"
                 Return FAAPage(Find("US", 1, "N" & query("NNumbertxt")), query("NNumbertxt"))
         End Select
         If address.AbsolutePath.EndsWith("/modeslookup.asp") Then Return LookupPage(DecodeCode(query))
