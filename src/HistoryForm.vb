@@ -403,12 +403,14 @@ Public Class HistoryForm
                                     End If
                                 Else
                                     SessionMsgLabel.Text = "CL7 Read Error " & CStr(Err.Number) & " " & Err.Description
+                                    Exit Sub
                                 End If
                             End Try
                         End While
                         If bError = False Then ReStoreHistoryMessages()   'Restore the message
                     Else
                         SessionMsgLabel.Text = "CL8 Read Error " & CStr(Err.Number) & " " & Err.Description
+                        Exit Sub
                     End If
                 End Try
                 ' A True bError ends the search for all remaining sessions, and results gathered
@@ -459,7 +461,7 @@ Public Class HistoryForm
                     strStartTime = CDate(strStartTime).ToString("dd/MM/yyyy HH:mm:ss")
                     ' The year-first format makes text order match time order, so entries with an
                     ' equal sort field fall into chronological order after Array.Sort.
-                    strSortTime = CDate(strStartTime).ToString("yyyy/MM/dd HH:mm:ss")
+                    strSortTime = CDate(FlightsRow.Item("StartTime")).ToString("yyyy/MM/dd HH:mm:ss")
                     ' A callsign of eight "@" characters is shown blank. The Callsign sort key
                     ' still uses the raw value.
                     If FlightsRow.Item("Callsign") = "@@@@@@@@" Then

@@ -415,8 +415,8 @@ Public Class SessionsManagementForm
                 Form1.BaseStation.Clear()
                 Form1.SqLiteDataAdapter1.Fill(Form1.BaseStation.Sessions)
             Catch When Err.Number = 5
-                ' This is the same retry scheme, but giving up leaves only the loop, and
-                ' processing continues after it.
+                ' This is the same retry scheme. Giving up, or any other error, closes the
+                ' output file and ends the log with the error shown.
                 bError = True
                 Form1.StoreMessages()
                 SessionMsg2Label.Text = "CL1 Database unavailable - Retrying"
@@ -435,13 +435,20 @@ Public Class SessionsManagementForm
                         End If
                     Catch
                         SessionMsgLabel.Text = "CL3 Read Error " & Err.Number & " " & Err.Description
+                        bError = True
+                        Exit While
                     End Try
                 End While
                 If bError = False Then
                     Form1.ReStoreMessages()
+                Else
+                    FileClose(6)
+                    Exit Sub
                 End If
             Catch
                 SessionMsgLabel.Text = "CL4 Read Error " & Err.Number & " " & Err.Description
+                FileClose(6)
+                Exit Sub
             End Try
             ' dtTimeSelected is reset for each session. The header uses the first session's value,
             ' and EMailLog receives the last session's value.
@@ -519,13 +526,20 @@ Public Class SessionsManagementForm
                             End If
                         Catch
                             SessionMsgLabel.Text = "CL7 Read Error " & Err.Number & " " & Err.Description
+                            bError = True
+                            Exit While
                         End Try
                     End While
                     If bError = False Then
                         ReStoreMessages()
+                    Else
+                        FileClose(6)
+                        Exit Sub
                     End If
                 Catch
                     SessionMsgLabel.Text = "CL8 Read Error " & Err.Number & " " & Err.Description
+                    FileClose(6)
+                    Exit Sub
                 End Try
 
                 nFlightsSelected = Form1.BaseStation.Flights.Rows.Count
@@ -669,6 +683,8 @@ Public Class SessionsManagementForm
                     CacheDate = FormatDateTime(FlightStartTime, DateFormat.ShortDate)
                     If Not NullTest(FlightsRow("EndTime").ToString) = True Then
                         FlightEndTime = CDate(FlightsRow("EndTime"))
+                    Else
+                        FlightEndTime = Nothing
                     End If
                     ' Determines whether the flight is duplicated
                     bDupFound = False
@@ -856,6 +872,8 @@ Public Class SessionsManagementForm
                                     DisplayTimeString = FormatDateTime(FlightStartTime, DateFormat.ShortTime).ToString
                                 End If
                                 SortTimeString = FormatDateTime(FlightEndTime, DateFormat.ShortTime).ToString
+                                ' A flight with no end time has no arrival time to show.
+                                If FlightEndTime = Nothing Then SortTimeString = "     "
                                 If nFirstAltitude > nLastAltitude Then
                                     If (nFirstAltitude - nLastAltitude) < nAltDiff Then
                                         FilterOut = True

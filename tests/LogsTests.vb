@@ -108,6 +108,7 @@ Public Class LogsTests
     <Fact>
     Public Sub LocalLogsListTheLowArrivalsAndDeparturesOfTheChosenSession()
         Dim main As Form1 = PrepareSessions()
+        Query("INSERT INTO Flights (SessionID, AircraftID, StartTime, Callsign, FirstAltitude, LastAltitude, FirstIsOnGround, LastIsOnGround) VALUES (1, 4, '2026-12-01 11:00:00', 'EZY9', 2500, 600, 0, 0)")
         Dim local As String = DbFolder & "local.txt"
         Dim arrivals As String = DbFolder & "arrivals.txt"
         Assert.Equal("Generate Field Log", main.GatwickLogToolStripMenuItem.Text)
@@ -120,6 +121,7 @@ Public Class LogsTests
         Assert.StartsWith("Field DALTETEC-1 Log from CRAWLEY", lines(0))
         Assert.Contains(lines, Function(l) l.StartsWith("09:00       RYR1AB   EI-ABC   Airliner"))
         Assert.Contains(lines, Function(l) l.StartsWith("      09:30 BAW123   G-ABCD   Airliner"))
+        Assert.Contains(lines, Function(l) l.StartsWith("            EZY9     G-ABCE   Airliner"))
         Assert.DoesNotContain(lines, Function(l) l.Contains("RYR2CD"))
         lines = IO.File.ReadAllLines(arrivals)
         Assert.StartsWith("Field DALTETEC-1 Arrivals Log", lines(0))
@@ -148,8 +150,36 @@ Public Class LogsTests
     End Sub
 
     <Fact>
+    Public Sub ALogStopsAtASessionReadThatFailsAndTheNextLogIsWritten()
+        Dim main As Form1 = PrepareSessions()
+        Dim messages As New List(Of String)
+        Answer("file:" & DbFolder & "locked.txt", "file:" & DbFolder & "unlocked.txt", "Yes")
+        OnForm(Of SessionsManagementForm)(
+            Sub(form)
+                form.SessionsListBox.SetSelected(1, True)
+                LockBetween(Nothing, Nothing, form.SessionMsgLabel, "CL2")
+                For Each attempt As Integer In {1, 2}
+                    Try
+                        form.GatwickLogButton.PerformClick()
+                        messages.Add(form.SessionMsgLabel.Text)
+                    Catch ex As Exception
+                        messages.Add(ex.GetType().Name)
+                    End Try
+                Next
+            End Sub)
+
+        main.GatwickLogToolStripMenuItem.PerformClick()
+
+        Assert.Equal({"CL2 DB Read failed - Database unavailable", "2 Flights exported to Log File"}, messages)
+    End Sub
+
+    <Fact>
     Public Sub SearchFlightsFindsTheFlightsOfACodeAndSavesThem()
         Dim main As Form1 = PrepareSessions()
+        Query("INSERT INTO Sessions (LocationID, StartTime, EndTime) VALUES (1, '2026-12-13 08:00:00', '2026-12-13 20:00:00')")
+        Query("INSERT INTO Flights (SessionID, AircraftID, StartTime, Callsign) VALUES (3, 1, '2026-12-13 08:00:00', 'RYR3EF')")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dim results As String = DbFolder & "search.txt"
         Dim messages As New List(Of String)
         Answer("Yes", "file:" & results)
@@ -162,17 +192,23 @@ Public Class LogsTests
                 form.FlightSearchButton.PerformClick()
                 messages.Add(form.SessionMsgLabel.Text)
                 form.SessionSelectAllRadioButton.Checked = True
+                form.RegistrationButton.Checked = True
                 form.FlightSearchButton.PerformClick()
                 messages.Add(form.ResultsBox.Text)
             End Sub)
 
-        main.SearchToolStripMenuItem.PerformClick()
+        Try
+            main.SearchToolStripMenuItem.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
 
         Assert.Equal("No Session(s) selected", messages(0))
         Assert.Contains("RYR1AB", messages(1))
         Dim lines() As String = IO.File.ReadAllLines(results)
         Assert.Contains("SEARCH RESULTS", lines(0))
-        Assert.Equal("Total matches found 2", lines.Last())
+        Assert.StartsWith("13/12/2026 08:00:00", lines(lines.Length - 2))
+        Assert.Equal("Total matches found 3", lines.Last())
     End Sub
 
 End Class
