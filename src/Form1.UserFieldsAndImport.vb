@@ -651,10 +651,11 @@ Partial Public Class Form1
                     bCancelled = True
                 End If
             Catch    'Trap CANCEL clicked on DIALOG
+                Msg3Label.Text = "Import stopped at Code " & strCode & " " & Err.Number & " " & Err.Description
             End Try
         End If
-        ' An exception that escapes the loop is swallowed by the outer Catch. Unless bCancelled was set,
-        ' the counts reached so far are still reported as a normal finish.
+        ' An exception that escapes the loop ends the import at that line, shown in Msg3Label. Unless
+        ' bCancelled was set, the counts reached so far are reported beside it.
         If bCancelled Then
             MsgLabel.Text = "Import cancelled"
         Else

@@ -96,6 +96,15 @@ Public Class FileMenuTests
         Assert.Equal("RYR", Row("4CA123")("OperatorFlagCode"))
         Assert.Equal("British Airways", Row("400A01")("RegisteredOwners"))
         Assert.Equal("United Kingdom", Row("400A01")("ModeSCountry"))
+
+        Answer("Yes", "file:" & file, "Yes")
+        LockBetween(main.Msg2Label, "Processing Code 400A01", Nothing, Nothing)
+        Try
+            main.ImportToolStripMenuItem.PerformClick()
+        Finally
+            Unlock()
+        End Try
+        Assert.StartsWith("Import stopped at Code 400A01 5", main.Msg3Label.Text)
     End Sub
 
     <Fact>
