@@ -152,11 +152,12 @@ Partial Public Class Form1
                                 nRetries = nRetries + 1
                                 If nRetries > nRetryCount Then
                                     MsgLabel.Text = "RC6 DB Update failed - Database unavailable"
-                                    Exit While
+                                    Throw
                                 End If
 
                             Catch
                                 MsgLabel.Text = "RC7 Update Error " & Err.Number & " " & Err.Description
+                                Throw
                             End Try
                         End While
 
@@ -169,8 +170,8 @@ Partial Public Class Form1
 
                     End Try
 
-                    ' Counted even when the update above reported an error, so the total is rows
-                    ' visited, not rows saved.
+                    ' Counted even when the update above reported RC8, so the total is rows visited,
+                    ' not rows saved. A busy database that does not clear ends the run at RC6.
                     nTotalReported = nTotalReported + 1
                     MsgLabel.Text = "Country field for " & strCode & " changed"
                     Msg2Label.Text = "Record # " & nTotalReported & " of " & nAircraftCount
@@ -304,11 +305,12 @@ Partial Public Class Form1
                                     nRetries = nRetries + 1
                                     If nRetries > nRetryCount Then
                                         MsgLabel.Text = "DI6 DB Update failed - Database unavailable"
-                                        Exit While
+                                        Throw
                                     End If
 
                                 Catch
                                     MsgLabel.Text = "DI7 Update Error " & Err.Number & " " & Err.Description
+                                    Throw
                                 End Try
                             End While
                             If bWriteFailed = False Then
@@ -320,8 +322,8 @@ Partial Public Class Form1
 
                         End Try
 
-                        ' Reported after the update attempt whatever its outcome, so the running
-                        ' count covers rows visited.
+                        ' Reported after the update attempt, also after DI8, so the running count
+                        ' covers rows visited. A busy database that does not clear ends the run at DI6.
                         MsgLabel.Text = "Code " & UCase(strCode) & " deleted from the DALTETEC Database"
                         Application.DoEvents()
                         nTotalReported = nTotalReported + 1
@@ -413,11 +415,12 @@ Partial Public Class Form1
                                 nRetries = nRetries + 1
                                 If nRetries > nRetryCount Then
                                     MsgLabel.Text = "EX2 DB Read failed - Database unavailable"
-                                    Exit While
+                                    Throw
                                 End If
 
                             Catch
                                 MsgLabel.Text = "EX3 Read Error " & Err.Number & " " & Err.Description
+                                Throw
                             End Try
                         End While
                         If bWriteFailed = False Then
@@ -426,6 +429,7 @@ Partial Public Class Form1
 
                     Catch
                         MsgLabel.Text = "EX4 Read Error " & Err.Number & " " & Err.Description
+                        Throw
 
                     End Try
 

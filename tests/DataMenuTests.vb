@@ -91,6 +91,16 @@ Public Class DataMenuTests
 
         Assert.Equal("Country code changed for 4 Records", main.MsgLabel.Text)
         Assert.Equal("United Kingdom,United Kingdom,Ireland,Ireland", Column("ModeSCountry"))
+
+        Query("UPDATE Aircraft SET ModeSCountry = 'France'")
+        LockBetween(main.MsgLabel, "Country field for", Nothing, Nothing)
+        Answer("Yes")
+        Try
+            main.ResetCountriesToolStripMenuItem.PerformClick()
+        Finally
+            Unlock()
+        End Try
+        Assert.Equal("Error at Code 4CA124", main.MsgLabel.Text)
     End Sub
 
     <Fact>

@@ -111,7 +111,14 @@ Public Class FileMenuTests
     Public Sub ExportMajorFieldsWritesEveryRow()
         Dim main As Form1 = PrepareAircraft({"4CA123", "EI-ABC", "Boeing 737-8AS"}, {"400A01", "G-ABCD", "Airbus A320"})
         Dim file As String = DbFolder & "export.txt"
-        Answer("file:" & file, "Yes")
+        Answer("file:" & DbFolder & "locked.txt", "Yes", "file:" & file, "Yes")
+        LockBetween(Nothing, Nothing, Nothing, Nothing)
+        Try
+            main.ExportToolStripMenuItem.PerformClick()
+        Finally
+            Unlock()
+        End Try
+        Assert.Equal("Error loading Database", main.MsgLabel.Text)
 
         main.ExportToolStripMenuItem.PerformClick()
 
