@@ -93,13 +93,8 @@ Public Class DataMenuTests
         Assert.Equal("United Kingdom,United Kingdom,Ireland,Ireland", Column("ModeSCountry"))
 
         Query("UPDATE Aircraft SET ModeSCountry = 'France'")
-        LockBetween(main.MsgLabel, "Country field for", Nothing, Nothing)
         Answer("Yes")
-        Try
-            main.ResetCountriesToolStripMenuItem.PerformClick()
-        Finally
-            Unlock()
-        End Try
+        WhileLocked(main.MsgLabel, "Country field for", AddressOf main.ResetCountriesToolStripMenuItem.PerformClick)
         Assert.Equal("Error at Code 4CA124", main.MsgLabel.Text)
     End Sub
 
@@ -113,12 +108,7 @@ Public Class DataMenuTests
         Assert.Equal("Field corrections made for 4 Records", main.Msg2Label.Text)
         Assert.Equal(4, Query("SELECT * FROM Aircraft WHERE SerialNo IS NULL").Rows.Count)
 
-        LockBetween(main.MsgLabel, "Reset", Nothing, Nothing)
-        Try
-            main.EmptyFieldCorrectionToolStripMenuItem.PerformClick()
-        Finally
-            Unlock()
-        End Try
+        WhileLocked(main.MsgLabel, "Reset", AddressOf main.EmptyFieldCorrectionToolStripMenuItem.PerformClick)
 
         Assert.StartsWith("Code 4CA124 Reset failed 5", main.MsgLabel.Text)
     End Sub

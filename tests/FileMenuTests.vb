@@ -98,12 +98,7 @@ Public Class FileMenuTests
         Assert.Equal("United Kingdom", Row("400A01")("ModeSCountry"))
 
         Answer("Yes", "file:" & file, "Yes")
-        LockBetween(main.Msg2Label, "Processing Code 400A01", Nothing, Nothing)
-        Try
-            main.ImportToolStripMenuItem.PerformClick()
-        Finally
-            Unlock()
-        End Try
+        WhileLocked(main.Msg2Label, "Processing Code 400A01", AddressOf main.ImportToolStripMenuItem.PerformClick)
         Assert.StartsWith("Import stopped at Code 400A01 5", main.Msg3Label.Text)
     End Sub
 
@@ -112,12 +107,7 @@ Public Class FileMenuTests
         Dim main As Form1 = PrepareAircraft({"4CA123", "EI-ABC", "Boeing 737-8AS"}, {"400A01", "G-ABCD", "Airbus A320"})
         Dim file As String = DbFolder & "export.txt"
         Answer("file:" & DbFolder & "locked.txt", "Yes", "file:" & file, "Yes")
-        LockBetween(Nothing, Nothing, Nothing, Nothing)
-        Try
-            main.ExportToolStripMenuItem.PerformClick()
-        Finally
-            Unlock()
-        End Try
+        WhileLocked(Nothing, Nothing, AddressOf main.ExportToolStripMenuItem.PerformClick)
         Assert.Equal("Error loading Database", main.MsgLabel.Text)
 
         main.ExportToolStripMenuItem.PerformClick()

@@ -44,13 +44,8 @@ Public Class LookupTests
 
     ''' <summary>Clicks a populate button and answers Yes, with the database locked from the first row written on.</summary>
     Private Sub RunLockedFromTheFirstWrite(ByVal main As Form1, ByVal button As Button)
-        LockBetween(main.Msg2Label, "Last Code updated", Nothing, Nothing)
         Answer("Yes")
-        Try
-            button.PerformClick()
-        Finally
-            Unlock()
-        End Try
+        WhileLocked(main.Msg2Label, "Last Code updated", AddressOf button.PerformClick)
     End Sub
 
     <Fact>

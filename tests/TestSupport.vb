@@ -232,6 +232,16 @@ Friend Module TestSupport
     ''' <summary>Lets the lock of LockBetween go.</summary>
     Friend Unlock As Action
 
+    ''' <summary>Runs a job with the test database locked from the moment a control shows a text (Nothing: at once) to the job's end.</summary>
+    Friend Sub WhileLocked(ByVal lockOn As Control, ByVal lockText As String, ByVal job As Action)
+        LockBetween(lockOn, lockText, Nothing, Nothing)
+        Try
+            job()
+        Finally
+            Unlock()
+        End Try
+    End Sub
+
     Private Function FindButtons(ByVal parent As Control) As List(Of Button)
         Dim found As New List(Of Button)
         For Each c As Control In parent.Controls
